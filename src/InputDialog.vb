@@ -1,0 +1,27 @@
+Public Class InputDialog
+    Public DialogKind As Int32 = 0
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
+        ' An empty entry leaves DialogResult unset, so the dialog stays open after the warning.
+        If InputBox.Text <> String.Empty Then
+            DialogResult = DialogResult.OK
+        Else
+            main.box("Please enter a value.", Form1.MessageButtons.Ok)
+        End If
+    End Sub
+    Private Sub inp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        Dim g As Graphics = Me.CreateGraphics
+        ' Width and height minus one keep the right and bottom edges inside the client area.
+        g.DrawRectangle(New Pen(Color.FromArgb(50, 50, 50)), 0, 0, Me.ClientRectangle.Width - 1, Me.ClientRectangle.Height - 1)
+        g.Dispose()
+    End Sub
+
+    Private Sub inp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = Application.ProductName
+        Me.Icon = main.Icon
+        font_efeito(OkButton, ControlMode.Highlight)
+    End Sub
+End Class

@@ -1,0 +1,78 @@
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Text
+Imports System.Windows.Forms
+Imports System
+
+
+Public Class __about
+    Private Sub about_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = System.Windows.Forms.Application.ProductName
+
+        ' Take the icon from rp so both windows show the same one.
+        Me.Icon = CType(MyServices.GetForms().rp().Icon, System.Drawing.Icon)
+
+        Dim imgmask As New System.Drawing.Bitmap(MyServices.GetForms().rp().BackgroundImage)
+
+        Dim img As New System.Drawing.Bitmap(Me.Width, Me.Height)
+        Dim gr As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CType(img, System.Drawing.Image))
+        gr.SmoothingMode = SmoothingMode.AntiAlias
+        ' Copy the middle of rp's background, sized to this client area, so the box shows what
+        ' lies under it. With rp's client at 800x600 and this one at 433x264, the source corner is
+        ' (184, 168).
+        gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(MyServices.GetForms().rp().ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(MyServices.GetForms().rp().ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
+
+        ' Alpha 150 of 255 dims the copied image so the light text stays readable.
+        gr.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(150, Color.Black)), 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
+        Dim r As Byte = 10
+
+        ' Add a faint tint inset by r pixels on every side, leaving a darker frame.
+        gr.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(30, Color.Sienna)), r, r, Me.ClientSize.Width - (2 * r), Me.ClientSize.Height - (2 * r))
+
+        gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
+
+
+        Dim aboutText As String = System.String.Format(StringDecoder.DecodeString(-1785296602), Environment.NewLine)
+        Dim f As Font = New Font(StringDecoder.DecodeString(-1785296002), 10, FontStyle.Regular)
+
+        Dim textSize As SizeF = gr.MeasureString(aboutText, f)
+
+        Dim pad As Byte = 20
+        Dim rec As RectangleF = New RectangleF(pad, pad, Me.ClientSize.Width - pad, Me.ClientSize.Height - pad)
+
+        gr.DrawString(aboutText, f, Brushes.WhiteSmoke, rec)
+
+        ' Centre the box over rp, then move it 13 pixels lower.
+        Me.Top = CInt(MyServices.GetForms().rp().Top + MyServices.GetForms().rp().Height / 2 - Me.Height / 2 + 13)
+        Me.Left = CInt(MyServices.GetForms().rp().Left + MyServices.GetForms().rp().Width / 2 - Me.Width / 2)
+
+        Me.BackgroundImage = CType(img, System.Drawing.Image)
+        ' With the activation link hidden, the two remaining links sit 80 pixels from opposite
+        ' edges.
+        If DebugFlags.ca Then
+            ActivationLink.Visible = False
+            WebLink.Left = 80
+            HelpLink.Left = Me.ClientSize.Width - HelpLink.Width - WebLink.Left
+        End If
+        ControlHelper.ce(OkButton, ControlHelper.ControlMode.Normal)
+
+    End Sub
+
+    Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub WebLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WebLink.LinkClicked
+        Call AppRegistry.bl(AppRegistry.ConfigKey.web, String.Empty)
+    End Sub
+
+    Private Sub ActivationLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ActivationLink.LinkClicked
+        Call AppRegistry.bl(AppRegistry.ConfigKey.aktivace, String.Empty)
+    End Sub
+
+    Private Sub HelpLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLink.LinkClicked
+        Call AppRegistry.bl(AppRegistry.ConfigKey.help, String.Empty)
+    End Sub
+
+
+End Class
