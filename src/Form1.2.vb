@@ -19,6 +19,7 @@ Partial Public Class Form1
         Next
 
         CurrentScreen = e
+        PRACUJE_SE = (e = obrazovky.testy)
 
     End Sub
 
@@ -107,10 +108,10 @@ Partial Public Class Form1
                                 .ForeColor = Color.WhiteSmoke
                             End With
                             bt.Left = 20
-                            ' Buttons are stacked down the form. With c_radku False and a button
+                            ' Buttons are stacked down the form. With DebugFlags.IsRegistered False and a button
                             ' 40 high, slot 1 sits at 1*(80+7)+120 = 207 and slot 2 at 2*87+120 =
                             ' 294.
-                            bt.Top = (i * (bt.Height * 2 + IIf(c_radku = False, 7, 10))) + IIf(c_radku = False, 120, 130)
+                            bt.Top = (i * (bt.Height * 2 + IIf(DebugFlags.IsRegistered = False, 7, 10))) + IIf(DebugFlags.IsRegistered = False, 120, 130)
 
                             bt.Visible = True
 
@@ -153,16 +154,16 @@ Partial Public Class Form1
 
                     For l = 0 To arr_temata.GetUpperBound(0)
 
-                        ' With c_radku False, only the first two topics are ever loaded.
-                        If l >= 2 And c_radku = False Then Exit For
+                        ' With DebugFlags.IsRegistered False, only the first two topics are ever loaded.
+                        If l >= 2 And DebugFlags.IsRegistered = False Then Exit For
 
                         ' A {0, 0} pair is added for every topic visited, whether it is selected
                         ' or not.
                         pocet_vseho_dobe.Add(New Int16() {0, 0})
 
-                        ' "O" marks a selected topic, the same test that sets the check boxes in
+                        ' The mark of a selected topic, the same test that sets the check boxes in
                         ' OnFormLoad.
-                        If arr_temata(l, 1) = "O" Then
+                        If arr_temata(l, 1) = StringDecoder.DecodeString(-1785295198) Then
                             Try
                                 Select Case l
                                     Case 0
@@ -240,7 +241,7 @@ Partial Public Class Form1
             End Select
 
         Catch ee As Exception
-            rb(ee.ToString)
+            AppRegistry.ReportError(ee.ToString)
         End Try
 
     End Sub
@@ -373,7 +374,7 @@ Partial Public Class Form1
             nacteni_nastaveni_fontu(_fontFamily, _fontChoice, "Print Outlined", FontSlot.Primary, 0)
             nacteni_nastaveni_fontu(_buttonFont, _buttonFontOffset, "Times New Roman", FontSlot.Secondary, 0)
 
-            If c_radku = False Then _displayMode = 7
+            If DebugFlags.IsRegistered = False Then _displayMode = 7
 
             LblLink.Text = CStr(hodnota_nastaveni(ConfigKey.web_adresa))
             LblLink.Left = Me.ClientSize.Width - LblLink.Width - 10
@@ -389,7 +390,7 @@ Partial Public Class Form1
 
                 ' Numbers get zero-padded to two digits: index 0 shows "01, …" and index 9 shows
                 ' "10, …".
-                Me.TopicsList.Items.Add(IIf(iz + 1 < 10, "0" & iz + 1, iz + 1) & ", " & arr_temata(iz, 0), IIf(arr_temata(iz, 1) = "O", True, False))
+                Me.TopicsList.Items.Add(IIf(iz + 1 < 10, "0" & iz + 1, iz + 1) & ", " & arr_temata(iz, 0), IIf(arr_temata(iz, 1) = StringDecoder.DecodeString(-1785295198), True, False))
             Next
 
             PicCas.Left = 265
@@ -414,7 +415,7 @@ Partial Public Class Form1
             nastaveni_barev_textu(RestartButton, ControlMode.Vycentrovat_vodorovne)
             nastaveni_barev_textu(MenuButton, ControlMode.Vycentrovat_vodorovne)
             nastaveni_barev_textu(BtnBadAnswer, ControlMode.Vycentrovat_vodorovne)
-            nastaveni_barev_textu(BtnFirst, ControlMode.Vpravo_nahore)
+            nastaveni_barev_textu(FirstButton, ControlMode.Vpravo_nahore)
             nastaveni_barev_textu(BtnLast, ControlMode.Vpravo_nahore)
             nastaveni_barev_textu(PreviousButton, ControlMode.Vpravo_nahore)
             nastaveni_barev_textu(NextButton, ControlMode.Vpravo_nahore)
@@ -423,7 +424,7 @@ Partial Public Class Form1
             Drag.AnimStep = 0
 
         Catch ee As Exception
-            rb(ee.ToString)
+            AppRegistry.ReportError(ee.ToString)
         End Try
 
     End Sub
@@ -505,7 +506,7 @@ Partial Public Class Form1
         Dim rb As RadioButton = sender
         ' Stored by RoundIndex, so RoundIndex must be within the bounds of _labels.
         _labels(RoundIndex) = rb.Tag
-        mazani_casovace(False)
+        UpdateButtons(False)
 
         If ToggledControlNames.Count > 0 Then
             Dim i As Int16

@@ -31,7 +31,7 @@ Partial Public Class Form1
                 Next
                 ' With no items, the navigation buttons keep whatever state they had.
                 If ActiveItems.Count > 0 Then
-                    ShowItems()
+                    ShowQuestion()
                     UpdateTotals() 'update sumu
                     PreviousButton.Visible = True
                     NextButton.Visible = True

@@ -1197,7 +1197,7 @@ Partial Public Class Form1
         Catch ex As Exception
             ' Any exception ends generation, and rows already added stay in ActiveItems.
             ' _questionCount and CountDuplicates are skipped in that case.
-            AppRegistry.rb(ex.ToString)
+            AppRegistry.ReportError(ex.ToString)
         End Try
     End Sub
 

@@ -28,7 +28,7 @@ Partial Public Class Form1
         Else
             NextButton.Text = StringDecoder.DecodeString(-1785284264)
             TBtn.Enabled = False
-            ControlHelper.ce(NextButton, ControlHelper.ControlMode.any)
+            ControlHelper.nastaveni_barev_textu(NextButton, ControlHelper.ControlMode.any)
             Exit Sub
         End If
 
@@ -43,7 +43,7 @@ Partial Public Class Form1
                 RoundIndex = RoundIndex + 1
             End If
             UpdateButtons(False)
-            mr()
+            ShowQuestion()
             Redraw()
         Else
             ' EvaluateResults works only when IsLocked is set, so the lock must come first.
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 End If
 
                 Redraw()
-                mr()
+                ShowQuestion()
 
 
                 If wrongCount > 0 Then
@@ -169,7 +169,7 @@ Partial Public Class Form1
                 End If
 
                 PicCas.Visible = False
-                Button2.Enabled = False
+                AnimationTimer.Enabled = False
                 If SET_VYSLEDKY_UKLADAT = True Then
 
 
@@ -195,7 +195,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
-            AppRegistry.rb(ex.ToString)
+            AppRegistry.ReportError(ex.ToString)
         End Try
 
 
@@ -239,7 +239,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
-            AppRegistry.rb(ex.ToString)
+            AppRegistry.ReportError(ex.ToString)
         End Try
 
 
@@ -254,7 +254,7 @@ Partial Public Class Form1
                 RoundIndex = RoundIndex - 1
             End If
             UpdateButtons(False)
-            mr()
+            ShowQuestion()
             Redraw()
         End If
 
@@ -417,7 +417,7 @@ Partial Public Class Form1
 
         End If
 
-        AppRegistry.bl(w, Me)
+        AppRegistry.CenterDialog(w, Me)
         w.ShowDialog()
 
         Return w.DialogResult
@@ -620,14 +620,14 @@ Partial Public Class Form1
                 Drag.MaxScroll = CShort(textHeight - _scaledBounds.Height + CSng(_lines(count - 1)(5)))
 
                 DrawBackdrop(True, False)
-                Cmd_Dalsi.Visible = True
+                PScroll.Visible = True
 
 
                 If Drag.AnimStep > -1 Then
                     Timer2.Enabled = True
                 End If
             Else
-                Cmd_Dalsi.Visible = False
+                PScroll.Visible = False
                 DrawBackdrop(False, False)
 
                 Dim centerOffset As Single
@@ -643,7 +643,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppRegistry.rb(ex.ToString)
+            AppRegistry.ReportError(ex.ToString)
         End Try
     End Sub
 
@@ -711,7 +711,7 @@ Partial Public Class Form1
             canvas.Dispose()
         Catch ex As Exception
 
-            AppRegistry.rb(ex.ToString)
+            AppRegistry.ReportError(ex.ToString)
         End Try
 
     End Sub

@@ -231,7 +231,7 @@ Partial Public Class Form1
 
                 ' The current word is drawn only when not busy and items exist.
                 If Not _isBusy And ActiveItems.Count > 0 Then
-                    Me.zobrazit_slovo(g)
+                    Me.PaintLines(g)
                 End If
 
                 Dim fnt1 As Font = New Font(_buttonFont, 17 + _buttonFontOffset, FontStyle.Italic)
@@ -407,7 +407,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub OnStartClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.IsLocked = False
-        Me.ResetRound()
+        Me.ResetRound(sender, e)
         Me.DrawBackdrop(False, False)
 
         Me._labels = New String(_questionCount - 1) {}
@@ -422,10 +422,10 @@ Partial Public Class Form1
         Me.Progress.SelectedIndex = 0
         Me.Progress.ListIndex = 0
         Me.BtnBadAnswer.Visible = False
-        Me.instance_timer.Interval = 1000
+        Me.AnimationTimer.Interval = 1000
         Me.MenuOpen = False
         Me.CurrentRound = 0
-        Me.Session.Caption = FormatCaption(0, False)
+        Me.Session.Caption = FormatTime(0, False)
         ' Counts tests started. It is drawn in the Generation label under the session area.
         Me.Generation = CType(Generation + 1, Short)
         Me.RoundIndex = 0
@@ -441,10 +441,10 @@ Partial Public Class Form1
         mazani_policek(False)
         Me.IsLocked = False
         Me._isLoaded = False
-        Me.instance_timer.Interval = 1000
+        Me.AnimationTimer.Interval = 1000
         Me.MenuOpen = False
         Me.CurrentRound = 0
-        Me.Session.Caption = FormatCaption(0, False)
+        Me.Session.Caption = FormatTime(0, False)
         Me.BtnBadAnswer.Visible = False
         Me._isLoaded = True
         Me.LoadGame()
@@ -456,7 +456,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub OnCheckBoxChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim g As CheckBox = CType(sender, CheckBox)
-        ulozit_policku(False)
+        StoreAnswer()
         If g.Checked Then
             g.BackColor = Color.Blue
         Else
@@ -471,7 +471,7 @@ Partial Public Class Form1
     Private Sub OnHoverCleared(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not IsLocked And Not MenuOpen Then
             Me.CurrentRound = 0
-            Me.Session.Caption = FormatCaption(0, False)
+            Me.Session.Caption = FormatTime(0, False)
         End If
     End Sub
 
@@ -630,11 +630,11 @@ Partial Public Class Form1
         Return sText
     End Function
 
-    Private Sub OnPreviousClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFirstClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         predchozi_otazka(True)
     End Sub
 
-    Private Sub OnNextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnLastClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         dalsi_otazka(True)
     End Sub
 
@@ -643,7 +643,7 @@ Partial Public Class Form1
 
         Me.TBtn.Enabled = False
 
-        ulozit_policku(True)
+        StoreAnswer()
     End Sub
 
 End Class

@@ -42,7 +42,7 @@ Partial Public Class Form1
         BtnBadAnswer.Visible = False
         MenuOpen = False
         CurrentRound = 0
-        Session.Caption = CStr(GetCaption(0, False))
+        Session.Caption = CStr(FormatTime(0, False))
         RoundIndex = 0
         OnFinishClick()
         ShowQuestion()
@@ -135,19 +135,19 @@ Partial Public Class Form1
 
         If redraw Then
             ' For example, a panel 200 high with MaxScroll 300 gives a 500-high backdrop.
-            Dim sy As Short = pnDny.Height + Drag.MaxScroll
-            Drag.Backdrop = New Bitmap(pnDny.ClientSize.Width, sy)
+            Dim sy As Short = PScroll.Height + Drag.MaxScroll
+            Drag.Backdrop = New Bitmap(PScroll.ClientSize.Width, sy)
             Dim k As Graphics = Graphics.FromImage(Drag.Backdrop)
             k.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-            Dim l As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, pnDny.Width, pnDny.Height), Color.FromArgb(25, 25, 25), Color.FromArgb(50, 50, 50), Drawing2D.LinearGradientMode.Horizontal)
-            k.FillRectangle(l, 0, 0, pnDny.ClientSize.Width, sy)
+            Dim l As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, PScroll.Width, PScroll.Height), Color.FromArgb(25, 25, 25), Color.FromArgb(50, 50, 50), Drawing2D.LinearGradientMode.Horizontal)
+            k.FillRectangle(l, 0, 0, PScroll.ClientSize.Width, sy)
 
             Dim p As New Pen(Color.FromArgb(10, 10, 10), 2)
             Dim x As Short
             For x = CShort(0) To sy Step 10
                 ' DragDelta was zeroed above, so the lines start at y = 0, 10, 20… and each drops
                 ' 2 px across the width.
-                k.DrawLine(p, 2, x + Drag.DragDelta, pnDny.ClientSize.Width - CInt(4), x + Drag.DragDelta + CInt(2))
+                k.DrawLine(p, 2, x + Drag.DragDelta, PScroll.ClientSize.Width - CInt(4), x + Drag.DragDelta + CInt(2))
             Next
             k.Dispose()
         End If
@@ -160,7 +160,7 @@ Partial Public Class Form1
         Dim j As Pen
         Dim k As Graphics
 
-        i = New Bitmap(pnDny.ClientSize.Width, pnDny.ClientSize.Height)
+        i = New Bitmap(PScroll.ClientSize.Width, PScroll.ClientSize.Height)
         k = Graphics.FromImage(i)
 
         ' Offset is ScrollY - MaxScroll, from -MaxScroll up to 0. With ScrollY 0 and MaxScroll
@@ -193,14 +193,14 @@ Partial Public Class Form1
             Timer2.Enabled = False
         End If
 
-        k.DrawLine(j, 0, 0, pnDny.Width, 0)
-        k.DrawLine(j, 0, 0, 0, pnDny.Height)
+        k.DrawLine(j, 0, 0, PScroll.Width, 0)
+        k.DrawLine(j, 0, 0, 0, PScroll.Height)
         ' The right and bottom edges use Width - 1 and Height - 1 so the lines fall inside the
         ' bitmap.
-        k.DrawLine(j, pnDny.Width - CInt(1), 0, pnDny.Width - CInt(1), pnDny.Height)
-        k.DrawLine(j, 0, pnDny.Height - CInt(1), pnDny.Width, pnDny.Height - CInt(1))
+        k.DrawLine(j, PScroll.Width - CInt(1), 0, PScroll.Width - CInt(1), PScroll.Height)
+        k.DrawLine(j, 0, PScroll.Height - CInt(1), PScroll.Width, PScroll.Height - CInt(1))
 
-        pnDny.BackgroundImage = i
+        PScroll.BackgroundImage = i
         k.Dispose()
     End Sub
 
@@ -211,7 +211,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DragScroll(ByVal sender As Object, ByVal e As MouseEventArgs)
-        If pnDny.Visible AndAlso Drag.IsDragging Then
+        If PScroll.Visible AndAlso Drag.IsDragging Then
             ' The offset is measured from where the drag started and is added to ScrollBase, the
             ' position left by the previous drag.
             Drag.DragDelta = CShort(e.Y - Drag.DragStartY)
@@ -305,7 +305,7 @@ Partial Public Class Form1
                 FirstButton.Enabled = False
                 BtnLast.Enabled = False
 
-                tmAnimace.Interval = 500
+                AnimationTimer.Interval = 500
                 For j = 0 To ToggledControlNames.Count - 1
                     ' Each name in ToggledControlNames must be a direct child of the form, because
                     ' it is looked up by key in Me.Controls.
@@ -317,7 +317,7 @@ Partial Public Class Form1
                 FirstButton.Enabled = True
                 BtnLast.Enabled = True
 
-                tmAnimace.Interval = 1000
+                AnimationTimer.Interval = 1000
                 For x = 0 To ToggledControlNames.Count - 1
                     Me.Controls(ToggledControlNames(x)).Enabled = True
                 Next
@@ -552,6 +552,17 @@ Partial Public Class Form1
     Public Enum Difficulty As Integer
         zakladni = 0
         pokrocila = 1
+    End Enum
+
+    ''' <summary>
+    ''' The buttons that box() lays out: OK alone, or Yes and No.
+    ''' </summary>
+    Public Enum MessageButtons As Integer
+        Ok = 0
+        YesNo = 1
+        Jen_OK = Ok
+        ano = YesNo
+        registrace = Ok
     End Enum
 
 

@@ -9,7 +9,7 @@ Public Class InputDialog
         If InputBox.Text <> String.Empty Then
             DialogResult = DialogResult.OK
         Else
-            main.box("Please enter a value.", Form1.MessageButtons.Ok)
+            Form1.box("Please enter a value.", Form1.MessageButtons.Ok)
         End If
     End Sub
     Private Sub inp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
@@ -21,7 +21,7 @@ Public Class InputDialog
 
     Private Sub inp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = Application.ProductName
-        Me.Icon = main.Icon
-        font_efeito(OkButton, ControlMode.Highlight)
+        Me.Icon = Form1.Icon
+        nastaveni_barev_textu(OkButton, ControlMode.Highlight)
     End Sub
 End Class

@@ -14,12 +14,12 @@ Public Class MessageDialog
     End Sub
     Private Sub msg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = Application.ProductName
-        Me.Icon = main.Icon
+        Me.Icon = Form1.Icon
         ' Height follows the label so longer text fits above the bottom-anchored buttons; label
         ' top 23, height 25 gives 93.
         Me.Height = PromptLabel.Top + PromptLabel.Height + 45
-        font_efeito(OkButton, ControlMode.Highlight)
-        font_efeito(NoButton, ControlMode.Highlight)
+        nastaveni_barev_textu(OkButton, ControlMode.Highlight)
+        nastaveni_barev_textu(NoButton, ControlMode.Highlight)
     End Sub
     Private Sub msg_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim g As Graphics = Me.CreateGraphics

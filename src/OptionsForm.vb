@@ -90,8 +90,8 @@ Public Class OptionsForm
 
 
         btnVymazatVysledky.ForeColor = Color.Black
-        ControlHelper.btn_v_default(btnOk, ControlHelper.ControlMode.Default)
-        ControlHelper.btn_v_default(btnVymazatVysledky, ControlHelper.ControlMode.Default)
+        ControlHelper.nastaveni_barev_textu(btnOk, ControlHelper.ControlMode.Default)
+        ControlHelper.nastaveni_barev_textu(btnVymazatVysledky, ControlHelper.ControlMode.Default)
         chkDobaAutori.Checked = Form1.SET_A_DOBY
         chkDobaDila.Checked = Form1.SET_D_DOBY
     End Sub
@@ -104,7 +104,7 @@ Public Class OptionsForm
     End Sub
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         ' The limit is overwritten only when timing is on; otherwise the earlier casMAX is kept
-        ' and still saved under Casovac.
+        ' and still saved under v_ot_max.
         If chkNaCas.Checked = True Then
             Form1.casMAX = (txtMin.Value * 60) + txtSec.Value
             Form1.TimeRemaining = Form1.casMAX
@@ -128,33 +128,32 @@ Public Class OptionsForm
         Form1.SET_NEGACE = chkNegace.Checked
         Form1.SET_JUMP = chkNext.Checked
 
-        Form1.reg.SetValue("SET OBTIZNOST", CInt(Form1.SET_OBTIZNOST))
-        Form1.reg.SetValue("SET VICE ODPOVEDI", Form1.SET_VICE_ODPOVEDI)
-        ' Key names do not mirror the fields: SET_TYP_AD goes under SET TYP DOBA OTAZEK, and
-        ' SET_TYP_DA goes under SET TYP DOBA AUTORI.
-        Form1.reg.SetValue("SET TYP DOBA OTAZEK", Form1.SET_TYP_AD)
-        Form1.reg.SetValue("SET TYP DOBA AUTORI", Form1.SET_TYP_DA)
-        Form1.reg.SetValue("SET TYP TEXT", Form1.SET_TYP_TX)
-        Form1.reg.SetValue("SET TYP OT", Form1.SET_TYP_OT)
-        Form1.reg.SetValue("SET TYP DOBA HRY", Form1.SET_TYP_HR)
+        Form1.reg.SetValue("ob", CInt(Form1.SET_OBTIZNOST))
+        Form1.reg.SetValue("v_o", Form1.SET_VICE_ODPOVEDI)
+        ' Each value goes under the name that OnFormLoad reads it from at the next start.
+        Form1.reg.SetValue("t_ad", Form1.SET_TYP_AD)
+        Form1.reg.SetValue("t_da", Form1.SET_TYP_DA)
+        Form1.reg.SetValue("t_tx", Form1.SET_TYP_TX)
+        Form1.reg.SetValue("t_ot", Form1.SET_TYP_OT)
+        Form1.reg.SetValue("t_hr", Form1.SET_TYP_HR)
 
         Form1.SET_VZHLED = cbVzhled.SelectedIndex
-        Form1.reg.SetValue("SET NA CAS", Form1.SET_NA_CAS)
-        Form1.reg.SetValue("SET POCET ODPOVEDI MIN", Form1.SET_POCET_ODPOVEDI_MIN)
-        Form1.reg.SetValue("SET POCET ODPOVEDI MAX", Form1.SET_POCET_ODPOVEDI_MAX)
-        Form1.reg.SetValue("SET POCET OTAZEK", Form1.SET_POCET_OTAZEK)
-        Form1.reg.SetValue("SET JED OTAZKY AUT", Form1.SET_JED_OTAZKY_AUT)
-        Form1.reg.SetValue("SET JED OTAZKY DIL", Form1.SET_JED_OTAZKY_DIL)
-        Form1.reg.SetValue("Casovac", Form1.casMAX)
-        Form1.reg.SetValue("SET A DOBY", Form1.SET_A_DOBY)
-        Form1.reg.SetValue("SET D DOBY", Form1.SET_D_DOBY)
-        Form1.reg.SetValue("SET VYSLEDKY UKLADAT", Form1.SET_VYSLEDKY_UKLADAT)
-        Form1.reg.SetValue("SET VYSLEDKY ZOBRAZIT", Form1.SET_VYSLEDKY_ZOBRAZIT)
-        Form1.reg.SetValue("SET VZHLED", Form1.SET_VZHLED)
+        Form1.reg.SetValue("na_ca", Form1.SET_NA_CAS)
+        Form1.reg.SetValue("po_min", Form1.SET_POCET_ODPOVEDI_MIN)
+        Form1.reg.SetValue("po_max", Form1.SET_POCET_ODPOVEDI_MAX)
+        Form1.reg.SetValue("p_o", Form1.SET_POCET_OTAZEK)
+        Form1.reg.SetValue("j_otaz_aut", Form1.SET_JED_OTAZKY_AUT)
+        Form1.reg.SetValue("j_otaz_dil", Form1.SET_JED_OTAZKY_DIL)
+        Form1.reg.SetValue("v_ot_max", Form1.casMAX)
+        Form1.reg.SetValue("all_dob", Form1.SET_A_DOBY)
+        Form1.reg.SetValue("def_dob", Form1.SET_D_DOBY)
+        Form1.reg.SetValue("vysl_uklad", Form1.SET_VYSLEDKY_UKLADAT)
+        Form1.reg.SetValue("vysl_zobraz", Form1.SET_VYSLEDKY_ZOBRAZIT)
+        Form1.reg.SetValue("vzhled", Form1.SET_VZHLED)
         ' This dialog has no control for this value, so it is saved back unchanged.
-        Form1.reg.SetValue("SET VYSLEDKY UKLADAT NA NET", Form1.SET_VYSLEDKY_UKLADAT_NA_NET)
-        Form1.reg.SetValue("SET NEGACE", Form1.SET_NEGACE)
-        Form1.reg.SetValue("SET NEXT", Form1.SET_JUMP)
+        Form1.reg.SetValue("vysl_uklad_net", Form1.SET_VYSLEDKY_UKLADAT_NA_NET)
+        Form1.reg.SetValue("o_n", Form1.SET_NEGACE)
+        Form1.reg.SetValue("o_s", Form1.SET_JUMP)
 
         Form1.nacteni_doby()
 
@@ -181,7 +180,7 @@ Public Class OptionsForm
     End Sub
 
     Private Sub btnVymazatVysledky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVymazatVysledky.Click
-        Dim fd As String = CStr(AppRegistry.GetDataPath(Application.StartupPath) & "vysledky.txt")
+        Dim fd As String = AppRegistry.NormalizePath(Application.UserAppDataPath) & StringDecoder.DecodeString(-1785279033)
         If IO.File.Exists(fd) = True Then
             IO.File.Delete(fd)
         End If

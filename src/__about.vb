@@ -10,9 +10,9 @@ Public Class __about
         Me.Text = System.Windows.Forms.Application.ProductName
 
         ' Take the icon from rp so both windows show the same one.
-        Me.Icon = CType(MyServices.GetForms().rp().Icon, System.Drawing.Icon)
+        Me.Icon = CType(MyServices.GetForms().Form1.Icon, System.Drawing.Icon)
 
-        Dim imgmask As New System.Drawing.Bitmap(MyServices.GetForms().rp().BackgroundImage)
+        Dim imgmask As New System.Drawing.Bitmap(MyServices.GetForms().Form1.BackgroundImage)
 
         Dim img As New System.Drawing.Bitmap(Me.Width, Me.Height)
         Dim gr As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CType(img, System.Drawing.Image))
@@ -20,7 +20,7 @@ Public Class __about
         ' Copy the middle of rp's background, sized to this client area, so the box shows what
         ' lies under it. With rp's client at 800x600 and this one at 433x264, the source corner is
         ' (184, 168).
-        gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(MyServices.GetForms().rp().ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(MyServices.GetForms().rp().ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
+        gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(MyServices.GetForms().Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(MyServices.GetForms().Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
 
         ' Alpha 150 of 255 dims the copied image so the light text stays readable.
         gr.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(150, Color.Black)), 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
@@ -43,18 +43,18 @@ Public Class __about
         gr.DrawString(aboutText, f, Brushes.WhiteSmoke, rec)
 
         ' Centre the box over rp, then move it 13 pixels lower.
-        Me.Top = CInt(MyServices.GetForms().rp().Top + MyServices.GetForms().rp().Height / 2 - Me.Height / 2 + 13)
-        Me.Left = CInt(MyServices.GetForms().rp().Left + MyServices.GetForms().rp().Width / 2 - Me.Width / 2)
+        Me.Top = CInt(MyServices.GetForms().Form1.Top + MyServices.GetForms().Form1.Height / 2 - Me.Height / 2 + 13)
+        Me.Left = CInt(MyServices.GetForms().Form1.Left + MyServices.GetForms().Form1.Width / 2 - Me.Width / 2)
 
         Me.BackgroundImage = CType(img, System.Drawing.Image)
         ' With the activation link hidden, the two remaining links sit 80 pixels from opposite
         ' edges.
-        If DebugFlags.ca Then
+        If DebugFlags.IsRegistered Then
             ActivationLink.Visible = False
             WebLink.Left = 80
             HelpLink.Left = Me.ClientSize.Width - HelpLink.Width - WebLink.Left
         End If
-        ControlHelper.ce(OkButton, ControlHelper.ControlMode.Normal)
+        ControlHelper.nastaveni_barev_textu(OkButton, ControlHelper.ControlMode.Normal)
 
     End Sub
 
@@ -63,15 +63,15 @@ Public Class __about
     End Sub
 
     Private Sub WebLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WebLink.LinkClicked
-        Call AppRegistry.bl(AppRegistry.ConfigKey.web, String.Empty)
+        Call AppRegistry.Execute(AppRegistry.ConfigKey.web, String.Empty)
     End Sub
 
     Private Sub ActivationLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ActivationLink.LinkClicked
-        Call AppRegistry.bl(AppRegistry.ConfigKey.aktivace, String.Empty)
+        Call AppRegistry.Execute(AppRegistry.ConfigKey.aktivace, String.Empty)
     End Sub
 
     Private Sub HelpLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLink.LinkClicked
-        Call AppRegistry.bl(AppRegistry.ConfigKey.help, String.Empty)
+        Call AppRegistry.Execute(AppRegistry.ConfigKey.help, String.Empty)
     End Sub
 
 

@@ -7,7 +7,7 @@ Public Class __err_form
         ' These texts replace the designer captions each time the form loads.
         Me.HeaderLabel.Text = AppState.cp(1)
         Me.ErrorLabel.Text = AppState.cp(2).Replace(StringDecoder.DecodeString(-1785296224), StringDecoder.DecodeString(-1785296197))
-        Me.TitleLabel.Text = System.Windows.Forms.Application.ProductName & StringDecoder.DecodeString(-1785296206) & AppRegistry.bl(AppRegistry.RegistryHandler.Version)
+        Me.TitleLabel.Text = System.Windows.Forms.Application.ProductName & StringDecoder.DecodeString(-1785296206) & AppRegistry.ReadValue(AppRegistry.RegistryHandler.Version)
 
 
         Me.CancelButton.Text = AppState.cp(3)

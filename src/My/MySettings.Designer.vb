@@ -39,5 +39,45 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8470/")> _
+        Public ReadOnly Property WebAddress() As String
+            Get
+                Return CType(Me("WebAddress"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8470/napoveda/")> _
+        Public ReadOnly Property HelpAddress() As String
+            Get
+                Return CType(Me("HelpAddress"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8471/")> _
+        Public ReadOnly Property ErrorReportAddress() As String
+            Get
+                Return CType(Me("ErrorReportAddress"), String)
+            End Get
+        End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.Gilgameš.My.MySettings
+            Get
+                Return Global.Gilgameš.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -1,0 +1,13 @@
+''' <summary>
+''' Fixed names of the program.
+''' </summary>
+Public Module ConfigConstants
+
+    ''' <summary>The program's name that the update check posts.</summary>
+    Public ReadOnly Property BaseName() As String
+        Get
+            Return GetType(ConfigConstants).Assembly.GetName().Name
+        End Get
+    End Property
+
+End Module
