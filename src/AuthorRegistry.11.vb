@@ -64,7 +64,7 @@ Partial Public NotInheritable Class AuthorRegistry
                                     Next
                                 ElseIf pair(1) = String.Empty Then
                                     Dim authorIndex As Short = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_autori.ToArray(), pair(0)))
-                                    Dim works() As String = MyServices.GetForms().Form1.autori(authorIndex)(9).ToString.Split("|"c)
+                                    Dim works() As String = Split(MyServices.GetForms().Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
                                     For workIndex As Short = 0 To works.Length - 1
                                         If works(workIndex) <> String.Empty Then
                                             related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workIndex)

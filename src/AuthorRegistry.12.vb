@@ -94,7 +94,7 @@ Partial Public NotInheritable Class AuthorRegistry
             If Not n_stav Then MyServices.GetForms.Form1.pocet_netazanych_hrdinu += CShort(1)
 
             'pokud není hrdina zapsán u odpovídajícího autora, tak je doplněn
-            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString.Split(CChar("|")), HeroCount.ToString) = -1 Then
+            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
 
                 ' The author's hero list is split on "|", so the index is appended only when
                 ' missing, and the separator only after existing entries.
@@ -103,7 +103,7 @@ Partial Public NotInheritable Class AuthorRegistry
             End If
 
             'pokud není hrdina zapsán u odpovídajícího díla, tak je doplněn
-            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString.Split(CChar("|")), HeroCount.ToString) = -1 Then
+            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
 
                 MyServices.GetForms.Form1.dila(ListIndex - 1)(8) = MyServices.GetForms.Form1.dila(ListIndex - 1)(8) & IIf(MyServices.GetForms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
 
@@ -116,7 +116,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Else
 
             'přiřazení pozic hrdiny do stringarraye
-            Dim vkladane() As String = MyServices.GetForms.Form1.hrdinove(t_index)(2).ToString.Split(CChar("|"))
+            Dim vkladane() As String = Split(MyServices.GetForms.Form1.hrdinove(t_index)(2).ToString, StringDecoder.DecodeString(-1785283527))
 
             'string pro vyhledání obou pozic
             Dim T_search As String = CStr(SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString
@@ -133,14 +133,14 @@ Partial Public NotInheritable Class AuthorRegistry
                 If SelectedIndex - 1 > -1 Then
 
                     'autor se doplní do seznamu autorů hrdiny
-                    If Array.IndexOf(Of String)(MyServices.GetForms.Form1.hrdinove(t_index)(5).ToString.Split(CChar("|")), (SelectedIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.hrdinove(t_index)(5).ToString, StringDecoder.DecodeString(-1785283527)), (SelectedIndex - 1).ToString) = -1 Then
 
                         MyServices.GetForms.Form1.hrdinove(t_index)(5) = MyServices.GetForms.Form1.hrdinove(t_index)(5) & IIf(MyServices.GetForms.Form1.hrdinove(t_index)(5) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (SelectedIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k autorovi
-                    If Array.IndexOf(Of String)(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString.Split(CChar("|")), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
                         MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) = MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) & IIf(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 
@@ -152,14 +152,14 @@ Partial Public NotInheritable Class AuthorRegistry
                 If ListIndex - 1 > -1 Then
 
                     'dílo se doplní do seznamu děl hrdiny
-                    If Array.IndexOf(Of String)(MyServices.GetForms.Form1.hrdinove(t_index)(6).ToString.Split(CChar("|")), (ListIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.hrdinove(t_index)(6).ToString, StringDecoder.DecodeString(-1785283527)), (ListIndex - 1).ToString) = -1 Then
 
                         MyServices.GetForms.Form1.hrdinove(t_index)(6) = MyServices.GetForms.Form1.hrdinove(t_index)(6) & IIf(MyServices.GetForms.Form1.hrdinove(t_index)(6) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k dílu
-                    If Array.IndexOf(Of String)(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString.Split(CChar("|")), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
                         MyServices.GetForms.Form1.dila(ListIndex - 1)(8) = MyServices.GetForms.Form1.dila(ListIndex - 1)(8) & IIf(MyServices.GetForms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 

@@ -125,7 +125,7 @@ Partial Public Class Form1
                         ans_autori.Remove(pm_Autor_dila.ToString)
                         pm_Mezitim.Add(pm_Autor_dila.ToString)
                         If dila.Item(mp_dobre)(7) <> String.Empty Then
-                            Dim pm_Souvisejici As Object() = dila.Item(mp_dobre)(7).ToString.Split("|")
+                            Dim pm_Souvisejici As Object() = Split(dila.Item(mp_dobre)(7).ToString, StringDecoder.DecodeString(-1785283527))
                             ' The loop starts at 1, so the first field of the split dila(7)
                             ' value is never read as a related work.
                             For i2 As Short = 1 To pm_Souvisejici.Length - 1
@@ -213,7 +213,7 @@ Partial Public Class Form1
 
                         mp_system = autori.Item(pm_Jaky_je_autor)(7)
                         If autori.Item(pm_Jaky_je_autor)(8) > 0 Then
-                            Dim pm_Dila_autora As Object() = autori.Item(pm_Jaky_je_autor)(9).ToString.Split("|")
+                            Dim pm_Dila_autora As Object() = Split(autori.Item(pm_Jaky_je_autor)(9).ToString, StringDecoder.DecodeString(-1785283527))
                             For i2 As Short = 0 To pm_Dila_autora.Length - 1
                                 If pm_Dila_autora(i2) <> String.Empty Then
                                     ' All of the author's own works (autori(9)) and joint
@@ -226,7 +226,7 @@ Partial Public Class Form1
                             Next
                         End If
                         If autori.Item(pm_Jaky_je_autor)(10) <> String.Empty Then
-                            Dim pm_Dila_spolecne As Object() = autori.Item(pm_Jaky_je_autor)(10).ToString.Split("|")
+                            Dim pm_Dila_spolecne As Object() = Split(autori.Item(pm_Jaky_je_autor)(10).ToString, StringDecoder.DecodeString(-1785283527))
                             For i2 As Short = 0 To pm_Dila_spolecne.Length - 1
                                 If pm_Dila_spolecne(i2) <> String.Empty Then
                                     ans_dila.Remove(pm_Dila_spolecne(i2).ToString)
@@ -250,7 +250,7 @@ Partial Public Class Form1
                                 If dila.Item(CInt(ans_dila.Item(i2)))(5) = mp_system Then pm_Moznosti_D.Add(ans_dila.Item(i2))
                             Next
                             If autori.Item(pm_Jaky_je_autor)(8) > 0 Then
-                                Dim pm_Dila As String() = autori.Item(pm_Jaky_je_autor)(9).ToString.Split("|")
+                                Dim pm_Dila As String() = Split(autori.Item(pm_Jaky_je_autor)(9).ToString, StringDecoder.DecodeString(-1785283527))
                                 For i2 As Short = 0 To pm_Dila.Length - 1
                                     If pm_Dila(i2) <> String.Empty Then
                                         If dila.Item(CInt(pm_Dila(i2)))(5) = mp_system Then pm_Ktery_je_Prvni.Add(pm_Dila(i2))
@@ -266,7 +266,7 @@ Partial Public Class Form1
                             ' Only autori(9) supplies the correct options. Works from
                             ' autori(10) are merely kept out of the distractors.
                             If autori.Item(pm_Jaky_je_autor)(8) > 0 Then
-                                Dim pm_Dila As String() = autori.Item(pm_Jaky_je_autor)(9).ToString.Split("|")
+                                Dim pm_Dila As String() = Split(autori.Item(pm_Jaky_je_autor)(9).ToString, StringDecoder.DecodeString(-1785283527))
                                 For i2 As Short = 0 To pm_Dila.Length - 1
                                     If pm_Dila(i2) <> String.Empty Then pm_Ktery_je_Prvni.Add(pm_Dila(i2))
                                 Next
@@ -441,7 +441,7 @@ Partial Public Class Form1
                                 ask_hrdinove_s_autorem.Remove(pm_Jaky_je_hrdina.ToString)
                                 If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
-                                Dim pm_Dila_hrdiny As String() = hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString.Split("|")
+                                Dim pm_Dila_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Mezitim As New ArrayList
                                 For i2 As Byte = 0 To pm_Dila_hrdiny.Length - 1
                                     If pm_Dila_hrdiny(i2) <> String.Empty Then
@@ -486,7 +486,7 @@ Partial Public Class Form1
                                 ' pm_Jaky_je_hrdina_Autor stays -1 when the drawn entry is
                                 ' empty or is the asked hero itself.
                                 If pm_Vice_odpovedi = 1 And Not pm_Negace Then
-                                    Dim pm_Je_Vsechno As String() = dila.Item(CInt(pm_Hlad(0)))(8).ToString.Split("|")
+                                    Dim pm_Je_Vsechno As String() = Split(dila.Item(CInt(pm_Hlad(0)))(8).ToString, StringDecoder.DecodeString(-1785283527))
                                     If pm_Je_Vsechno.Length > 1 Then
                                         Randomize()
                                         mp_zpatky = CShort(Rnd() * (pm_Je_Vsechno.Length - 1))
@@ -570,7 +570,7 @@ Partial Public Class Form1
                                 If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
                                 If ask_hrdinove_s_autorem.Count = 0 Then pm_Typ_stromu.Remove(StringDecoder.DecodeString(-1785282621))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
-                                Dim pm_Autori_hrdiny As String() = hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString.Split("|")
+                                Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Autori_hrdiny.Length - 1
                                     If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
@@ -660,7 +660,7 @@ Partial Public Class Form1
                                 ask_hrdinove.Remove(pm_Jaky_je_hrdina.ToString)
                                 If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
-                                Dim pm_Autori_hrdiny As String() = hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString.Split("|")
+                                Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Autori_hrdiny.Length - 1
                                     If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
@@ -673,7 +673,7 @@ Partial Public Class Form1
                                 ' pm_Existuje starts with the asked hero so that hero stays at
                                 ' index 0.
                                 pm_Jaky_je_autor = pm_Negace_Check.Item(mp_zpatky)
-                                Dim pm_Hrdinove_autora As String() = autori.Item(pm_Jaky_je_autor)(11).ToString.Split("|")
+                                Dim pm_Hrdinove_autora As String() = Split(autori.Item(pm_Jaky_je_autor)(11).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Existuje As New ArrayList
                                 pm_Existuje.Add(pm_Jaky_je_hrdina.ToString)
                                 For i2 As Short = 0 To pm_Hrdinove_autora.Length - 1
@@ -766,7 +766,7 @@ Partial Public Class Form1
                                 ask_hrdinove_s_autorem.Remove(pm_Jaky_je_hrdina.ToString)
                                 If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
-                                Dim pm_Dila_hrdiny As String() = hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString.Split("|")
+                                Dim pm_Dila_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Dila_hrdiny.Length - 1
                                     If (pm_Dila_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Dila_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Dila_hrdiny(i2))
@@ -777,7 +777,7 @@ Partial Public Class Form1
                                 mp_dobre = pm_Negace_Check.Item(mp_zpatky)
                                 ' One of the hero's works is chosen, and the heroes listed in
                                 ' its dila(8) become the candidate correct answers.
-                                Dim pm_Hrdinove_dila As String() = dila.Item(mp_dobre)(8).ToString.Split("|")
+                                Dim pm_Hrdinove_dila As String() = Split(dila.Item(mp_dobre)(8).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Existuje As New ArrayList
                                 pm_Existuje.Add(pm_Jaky_je_hrdina)
                                 For i2 As Short = 0 To pm_Hrdinove_dila.Length - 1
@@ -898,7 +898,7 @@ Partial Public Class Form1
                             ans_dila.Remove(pm_Jaky_je_text.ToString)
                             mp_system = dila.Item(pm_Jaky_je_text)(5)
 
-                            Dim pm_Jaky_je_text_string() As String = dila.Item(pm_Jaky_je_text)(7).ToString.Split("|")
+                            Dim pm_Jaky_je_text_string() As String = Split(dila.Item(pm_Jaky_je_text)(7).ToString, StringDecoder.DecodeString(-1785283527))
 
                             For i2 As Short = 0 To pm_Jaky_je_text_string.Length - 1
                                 If pm_Jaky_je_text_string(i2) <> String.Empty Then
@@ -923,7 +923,7 @@ Partial Public Class Form1
                                 ans_dila.RemoveAt(mp_zpatky)
                             Next
                         Else
-                            Dim pm_Jaky_je_text_string() As String = dila.Item(pm_Jaky_je_text)(7).ToString.Split("|")
+                            Dim pm_Jaky_je_text_string() As String = Split(dila.Item(pm_Jaky_je_text)(7).ToString, StringDecoder.DecodeString(-1785283527))
 
                             For i2 As Short = 0 To pm_Jaky_je_text_string.Length - 1
                                 If pm_Jaky_je_text_string(i2) <> String.Empty Then
@@ -1047,7 +1047,7 @@ Partial Public Class Form1
                         Randomize()
                         Dim pm_Kolika_otazkama As Short = CShort(Rnd() * (SET_POCET_ODPOVEDI_MAX - SET_POCET_ODPOVEDI_MIN) + SET_POCET_ODPOVEDI_MIN)
                         pm_Probehni = 1
-                        pm_odpoved = Questions.Item(pm_Do_Toho_Otazky)(3).ToString.Split("|")
+                        pm_odpoved = Split(Questions.Item(pm_Do_Toho_Otazky)(3).ToString, StringDecoder.DecodeString(-1785283527))
 
                         If CBool(Questions.Item(pm_Do_Toho_Otazky)(5)) Then
                             ' When Questions(5) is set, every listed answer is correct.

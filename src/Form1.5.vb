@@ -77,7 +77,7 @@ Partial Public Class Form1
                     questionErrors = 0
                     Dim givenAnswers() As String
                     If Not _labels(lb) = String.Empty Then
-                        givenAnswers = _labels(lb).Split("|")
+                        givenAnswers = Split(_labels(lb), StringDecoder.DecodeString(-1785283527))
                     Else
                         ' An unanswered question still counts as one given answer, the empty
                         ' string, and is scored like any other.
@@ -88,7 +88,7 @@ Partial Public Class Form1
 
                     ' Field 3 holds the correct answers separated by "|". Items and _labels are
                     ' matched by index, so ActiveItems needs an entry for every label.
-                    Dim correctAnswers() As String = ActiveItems(lb)(3).ToString().Split("|")
+                    Dim correctAnswers() As String = Split(ActiveItems(lb)(3).ToString(), StringDecoder.DecodeString(-1785283527))
 
                     ' The total counts correct answers, not questions, so a question with three
                     ' correct choices weighs three times as much.

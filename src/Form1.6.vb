@@ -524,11 +524,13 @@ Partial Public Class Form1
 
         If File.Exists(directoryname) Then
             Dim sr As New StreamReader(directoryname, System.Text.Encoding.UTF8)
-            While Not sr.EndOfStream
+            ' Lines end with the same separator that the file is written with below.
+            For Each radek As String In Split(sr.ReadToEnd(), StringDecoder.DecodeString(-1785296197))
+                If radek = String.Empty Then Continue For
                 ReDim Preserve if_vysledky(inp_3)
-                if_vysledky(inp_3) = sr.ReadLine
+                if_vysledky(inp_3) = radek
                 inp_3 += 1
-            End While
+            Next
             ' Newest lines are put first so truncation keeps the latest ones. The second reverse
             ' restores oldest-to-newest order before the new line is appended.
             Array.Reverse(if_vysledky)
@@ -574,9 +576,8 @@ Partial Public Class Form1
             Me.vysledky_pole = New String(0)() {}
             Me.vysledky_pole_num = 0
 
-            While Not vys.EndOfStream
-                Dim ln As String = vys.ReadLine
-                Dim lnp() As String = ln.Split("|"c)
+            For Each ln As String In Split(vys.ReadToEnd(), StringDecoder.DecodeString(-1785296197))
+                Dim lnp() As String = Split(ln, StringDecoder.DecodeString(-1785283527))
                 If lnp.Length = 4 Then
                     ' Grows the outer array by one row, then grows that row one slot at a time up
                     ' to four.
@@ -600,7 +601,7 @@ Partial Public Class Form1
                     max_vys += 1
                     Me.vysledky_pole_num += 1
                 End If
-            End While
+            Next
             vys.Close()
         End If
     End Sub

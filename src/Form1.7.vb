@@ -257,10 +257,10 @@ Partial Public Class Form1
             For j = 0 To autori.Count - 1
                 If autori(j)(7) = i Then
                     If autori(j)(8) > 0 Then
-                        dilaAutora = autori(j)(9).ToString.Split("|")
+                        dilaAutora = Split(autori(j)(9).ToString, StringDecoder.DecodeString(-1785283527))
                         ' Starts at 1 because the element before the first "|" is not an index.
                         For k = 1 To dilaAutora.Length - 1
-                            textyDila = dila(CInt(dilaAutora(k)))(7).ToString.Split("|")
+                            textyDila = Split(dila(CInt(dilaAutora(k)))(7).ToString, StringDecoder.DecodeString(-1785283527))
                             delitko = String.Empty
 
                             For n = 1 To textyDila.Length - 1
@@ -340,7 +340,7 @@ Partial Public Class Form1
         For i = 0 To ActiveItems.Count - 1
             ' Column 2 holds "|"-separated entries. For each entry it counts the other entries
             ' equal to it, so "a|b|a" gives 1, 0 and 1.
-            pol = ActiveItems(i)(2).ToString.Split("|")
+            pol = Split(ActiveItems(i)(2).ToString, StringDecoder.DecodeString(-1785283527))
             For j = 0 To pol.Length - 1
                 Dim pocetstejnych As Byte = 0
 
