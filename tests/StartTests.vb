@@ -1,0 +1,29 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub TheProgramStartsWithTheMainMenuOfAnUnregisteredCopy()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim popisky As New List(Of String)
+        beh.Run(Sub(hlavni)
+                    For i As Integer = 1 To 7
+                        Dim tlacitko As Control = hlavni.Controls("mnu_" & i)
+                        If tlacitko IsNot Nothing AndAlso tlacitko.Visible AndAlso tlacitko.Enabled Then popisky.Add(tlacitko.Text)
+                    Next
+                End Sub)
+        Assert.Equal(New String() {"Spustit test", "Aktivace", "Témata", "Parametry testu", "Nápověda", "O programu", "Konec"}, popisky.ToArray())
+        ' Closing the main form asked first, and the default answer let it close.
+        Assert.Equal(1, beh.Shown("box: Opravdu chcete ukončit aplikaci?"))
+    End Sub
+
+    <Fact>
+    Public Sub AStartWithTheArgumentRysovaniReportsAndEndsWithoutTheQuitQuestion()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        beh.Run(Nothing, "rysovani")
+        Assert.Equal(0, beh.Shown("box: Opravdu"))
+        ' ReportScore ran and ended in its own message: no network, or the server error.
+        Assert.Equal(1, beh.Shown("box: " & AppState.GetMessage(30)) + beh.Shown("box: Při komunikaci se serverem"))
+    End Sub
+
+End Class

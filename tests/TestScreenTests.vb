@@ -1,0 +1,154 @@
+Public Class TestScreenTests
+
+    Private Shared ReadOnly Oddelovac As String = StringDecoder.DecodeString(-1785283527)
+    Private Shared ReadOnly PrvniVolba As String = StringDecoder.DecodeString(-1785280344)
+
+    ''' <summary>
+    ''' Settings under which every question has one correct answer, no dialog and no countdown.
+    ''' </summary>
+    Private Shared Sub OneAnswerSettings(ByVal hlavni As Form1)
+        hlavni.SET_VICE_ODPOVEDI = False
+        hlavni.SET_NEGACE = False
+        hlavni.SET_TYP_OT = False
+        hlavni.SET_NA_CAS = False
+        hlavni.SET_VYSLEDKY_UKLADAT = False
+        hlavni.SET_POCET_OTAZEK = 4
+    End Sub
+
+    Private Shared Function Round(ByVal hlavni As Form1) As Integer
+        Return ProgramRun.Field(hlavni, "RoundIndex")
+    End Function
+
+    <Fact>
+    Public Sub AnAnswerPickedWithItsButtonIsKeptAndTheTestMovesOn()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim poKliknuti, poNavratu As Integer
+        Dim zvoleno As String = Nothing, ulozeno As String = Nothing
+        Dim znovuZaskrtnuto As Boolean
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    Dim volba As RadioButton = hlavni.Controls(PrvniVolba)
+                    zvoleno = volba.Tag
+                    volba.PerformClick()
+                    poKliknuti = Round(hlavni)
+                    ulozeno = CType(ProgramRun.Field(hlavni, "_labels"), String())(0)
+                    hlavni.PreviousButton.PerformClick()
+                    poNavratu = Round(hlavni)
+                    znovuZaskrtnuto = CType(hlavni.Controls(PrvniVolba), RadioButton).Checked
+                End Sub)
+        Assert.Equal(1, poKliknuti)
+        Assert.Equal(zvoleno, ulozeno)
+        Assert.Equal(0, poNavratu)
+        Assert.True(znovuZaskrtnuto)
+        Assert.Equal(0, beh.Shown("error:"))
+    End Sub
+
+    <Fact>
+    Public Sub FirstPreviousNextAndLastMoveThroughTheTestAndNextPastTheLastScoresIt()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim kroky As New List(Of Integer)
+        Dim pocet As Integer
+        Dim zamceno As Boolean
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    hlavni.SET_JUMP = False
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    pocet = ProgramRun.Field(hlavni, "_questionCount")
+                    hlavni.NextButton.PerformClick() : kroky.Add(Round(hlavni))
+                    hlavni.BtnLast.PerformClick() : kroky.Add(Round(hlavni))
+                    hlavni.PreviousButton.PerformClick() : kroky.Add(Round(hlavni))
+                    hlavni.FirstButton.PerformClick() : kroky.Add(Round(hlavni))
+                    hlavni.BtnLast.PerformClick()
+                    hlavni.NextButton.PerformClick()
+                    zamceno = ProgramRun.Field(hlavni, "IsLocked")
+                End Sub)
+        Assert.Equal(4, pocet)
+        Assert.Equal(New Integer() {1, 3, 2, 0}, kroky.ToArray())
+        Assert.True(zamceno)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingTheTimerBarPausesTheCountdownAndItsEndScoresTheTest()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim naZacatku, poPauze, naKonci As Integer
+        Dim navigacePriPauze, zamceno, bezi As Boolean
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    hlavni.SET_NA_CAS = True
+                    hlavni.casMAX = 3
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    naZacatku = hlavni.TimeRemaining
+                    Dim klik As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                    ProgramRun.Invoke(hlavni.PicCas, "OnMouseClick", klik)
+                    ProgramRun.Wait(2500)
+                    poPauze = hlavni.TimeRemaining
+                    navigacePriPauze = hlavni.NextButton.Enabled
+                    ProgramRun.Invoke(hlavni.PicCas, "OnMouseClick", klik)
+                    ProgramRun.Wait(8000, Function() ProgramRun.Field(hlavni, "IsLocked"))
+                    naKonci = hlavni.TimeRemaining
+                    zamceno = ProgramRun.Field(hlavni, "IsLocked")
+                    bezi = hlavni.AnimationTimer.Enabled
+                End Sub)
+        Assert.Equal(3, naZacatku)
+        Assert.Equal(3, poPauze)
+        Assert.False(navigacePriPauze)
+        Assert.Equal(0, naKonci)
+        Assert.True(zamceno)
+        Assert.False(bezi)
+    End Sub
+
+    <Fact>
+    Public Sub AQuestionShowsRadioButtonsOrCheckBoxesTheKeptAnswerAndTheScoredColours()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim jedna, vice As Control() : jedna = Nothing : vice = Nothing
+        Dim barvy As New List(Of Color)
+        Dim povoleno As Boolean = True
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    Dim otazky As ArrayList = ProgramRun.Field(hlavni, "ActiveItems")
+                    Dim typ As String = StringDecoder.DecodeString(-1785283160)
+                    Dim moznosti As String = Join({"0", "1", "2"}, Oddelovac)
+                    otazky.Clear()
+                    otazky.Add(New String() {typ, "otázka", moznosti, "1", "0"})
+                    otazky.Add(New String() {typ, "otázka", moznosti, "0" & Oddelovac & "2", "1"})
+                    ProgramRun.SetField(hlavni, "_labels", New String() {"2", "0" & Oddelovac & "1"})
+                    ProgramRun.SetField(hlavni, "RoundIndex", CShort(0))
+                    ProgramRun.Invoke(hlavni, "ShowQuestion")
+                    jedna = Answers(hlavni)
+                    ProgramRun.SetField(hlavni, "RoundIndex", CShort(1))
+                    ProgramRun.Invoke(hlavni, "ShowQuestion")
+                    vice = Answers(hlavni)
+                    ProgramRun.SetField(hlavni, "IsLocked", True)
+                    ProgramRun.Invoke(hlavni, "ShowQuestion")
+                    For Each volba As Control In Answers(hlavni)
+                        barvy.Add(volba.BackColor)
+                        povoleno = povoleno And volba.Enabled
+                    Next
+                    ProgramRun.SetField(hlavni, "IsLocked", False)
+                End Sub)
+        ' One correct answer: radio buttons, the kept answer (option 2) checked.
+        Assert.All(jedna, Sub(c) Assert.IsType(Of RadioButton)(c))
+        Assert.Equal(New Boolean() {False, False, True}, Array.ConvertAll(jedna, Function(c) CType(c, RadioButton).Checked))
+        ' Two correct answers: check boxes, the kept answers (options 0 and 1) checked.
+        Assert.All(vice, Sub(c) Assert.IsType(Of CheckBox)(c))
+        Assert.Equal(New Boolean() {True, True, False}, Array.ConvertAll(vice, Function(c) CType(c, CheckBox).Checked))
+        ' Scored: chosen and correct, chosen and wrong, correct but not chosen; all locked.
+        Assert.Equal(New Color() {Color.PaleGreen, Color.Crimson, Color.Orange}, barvy.ToArray())
+        Assert.False(povoleno)
+    End Sub
+
+    Private Shared Function Answers(ByVal hlavni As Form1) As Control()
+        Dim volby As New List(Of Control)
+        For Each jmeno As String In ProgramRun.Field(hlavni, "ToggledControlNames")
+            volby.Add(hlavni.Controls(jmeno))
+        Next
+        Return volby.ToArray()
+    End Function
+
+End Class
