@@ -113,8 +113,9 @@ Friend Class ProgramRun
     Public Shared Function Invoke(ByVal cil As Object, ByVal jmeno As String, ParamArray args() As Object) As Object
         Dim typ As Type = cil.GetType()
         While typ IsNot Nothing
-            Dim metoda As MethodInfo = typ.GetMethod(jmeno, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If metoda IsNot Nothing Then Return metoda.Invoke(cil, args)
+            For Each metoda As MethodInfo In typ.GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+                If metoda.Name = jmeno AndAlso metoda.GetParameters().Length = args.Length Then Return metoda.Invoke(cil, args)
+            Next
             typ = typ.BaseType
         End While
         Throw New MissingMethodException(jmeno)

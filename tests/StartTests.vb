@@ -17,6 +17,29 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheEndButtonAsksFirstAndClosesOnlyOnYes()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim otazek As Integer = 0
+        beh.Answer = Function(okno)
+                         If Not TypeOf okno Is MessageDialog Then Return False
+                         otazek += 1
+                         If otazek = 1 Then CType(okno, MessageDialog).NoButton.PerformClick() Else CType(okno, MessageDialog).OkButton.PerformClick()
+                         Return True
+                     End Function
+        Dim otevrenoPoNe, zavrenoPoAno As Boolean
+        beh.Run(Sub(hlavni)
+                    ProgramRun.MenuButton(hlavni, "Konec").PerformClick()
+                    otevrenoPoNe = hlavni.Visible
+                    ProgramRun.MenuButton(hlavni, "Konec").PerformClick()
+                    zavrenoPoAno = hlavni.IsDisposed OrElse Not hlavni.Visible
+                End Sub)
+        Assert.True(otevrenoPoNe)
+        Assert.True(zavrenoPoAno)
+        Assert.Equal(2, beh.Shown("box: Opravdu chcete ukončit aplikaci?"))
+    End Sub
+
+    <Fact>
     Public Sub AStartWithTheArgumentRysovaniReportsAndEndsWithoutTheQuitQuestion()
         ProgramRun.ClearSavedState()
         Dim beh As New ProgramRun

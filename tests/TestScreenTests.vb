@@ -46,12 +46,13 @@ Public Class TestScreenTests
     End Sub
 
     <Fact>
-    Public Sub FirstPreviousNextAndLastMoveThroughTheTestAndNextPastTheLastScoresIt()
+    Public Sub FirstPreviousNextAndLastMoveThroughTheTestNextPastTheLastScoresItAndF1LeavesIt()
         ProgramRun.ClearSavedState()
         Dim beh As New ProgramRun
         Dim kroky As New List(Of Integer)
         Dim pocet As Integer
-        Dim zamceno As Boolean
+        Dim zamceno, naTestu, poF1 As Boolean
+        Dim obrazovka As Form1.obrazovky
         beh.Run(Sub(hlavni)
                     OneAnswerSettings(hlavni)
                     hlavni.SET_JUMP = False
@@ -64,10 +65,17 @@ Public Class TestScreenTests
                     hlavni.BtnLast.PerformClick()
                     hlavni.NextButton.PerformClick()
                     zamceno = ProgramRun.Field(hlavni, "IsLocked")
+                    naTestu = hlavni.PRACUJE_SE
+                    ProgramRun.Invoke(hlavni, "OnKeyDown", New KeyEventArgs(Keys.F1))
+                    poF1 = hlavni.PRACUJE_SE
+                    obrazovka = hlavni.CurrentScreen
                 End Sub)
         Assert.Equal(4, pocet)
         Assert.Equal(New Integer() {1, 3, 2, 0}, kroky.ToArray())
         Assert.True(zamceno)
+        Assert.True(naTestu)
+        Assert.False(poF1)
+        Assert.Equal(Form1.obrazovky.hlavni_menu, obrazovka)
     End Sub
 
     <Fact>
