@@ -407,7 +407,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub OnStartClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.IsLocked = False
-        Me.ResetRound(sender, e)
+        Me.UpdateTotals()
+        If SET_NA_CAS Then PicCas.Visible = True
         Me.DrawBackdrop(False, False)
 
         Me._labels = New String(_questionCount - 1) {}

@@ -151,6 +151,68 @@ Public Class TestScreenTests
         Assert.False(povoleno)
     End Sub
 
+    <Fact>
+    Public Sub AfterScoringRestartRepeatsTheTestOtherQuestionsMakesANewOneAndMenuReturns()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim pocet, znovu, volby, testyPred, testyPo, casPo, casPozdeji, novyTest As Integer
+        Dim prvni As String = Nothing, prvniZnovu As String = Nothing
+        Dim odpovedi As String() = Nothing, noveOdpovedi As String() = Nothing
+        Dim zamceno, bezi, pruh, noveZamceno As Boolean
+        Dim obrazovka As Form1.obrazovky
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    hlavni.SET_NA_CAS = True
+                    hlavni.casMAX = 60
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    CType(hlavni.Controls(PrvniVolba), RadioButton).PerformClick()
+                    hlavni.BtnLast.PerformClick()
+                    hlavni.NextButton.PerformClick()
+                    Dim otazky As ArrayList = ProgramRun.Field(hlavni, "ActiveItems")
+                    pocet = otazky.Count : prvni = otazky(0)(1)
+                    testyPred = ProgramRun.Field(hlavni, "Generation")
+                    hlavni.RestartButton.PerformClick()
+                    otazky = ProgramRun.Field(hlavni, "ActiveItems")
+                    znovu = otazky.Count : prvniZnovu = otazky(0)(1)
+                    odpovedi = ProgramRun.Field(hlavni, "_labels")
+                    volby = Answers(hlavni).Length
+                    zamceno = ProgramRun.Field(hlavni, "IsLocked")
+                    casPo = hlavni.TimeRemaining
+                    bezi = hlavni.AnimationTimer.Enabled
+                    pruh = hlavni.PicCas.Visible
+                    testyPo = ProgramRun.Field(hlavni, "Generation")
+                    ProgramRun.Wait(1500)
+                    casPozdeji = hlavni.TimeRemaining
+                    hlavni.BtnLast.PerformClick()
+                    hlavni.NextButton.PerformClick()
+                    hlavni.OtherQuestionsButton.PerformClick()
+                    novyTest = ProgramRun.Field(hlavni, "Generation")
+                    noveOdpovedi = ProgramRun.Field(hlavni, "_labels")
+                    noveZamceno = ProgramRun.Field(hlavni, "IsLocked")
+                    hlavni.MenuButton.PerformClick()
+                    obrazovka = hlavni.CurrentScreen
+                End Sub)
+        Assert.Equal(4, pocet)
+        Assert.Equal(pocet, znovu)
+        Assert.Equal(prvni, prvniZnovu)
+        Assert.True(volby > 0)
+        Assert.All(odpovedi, Sub(o) Assert.Equal(String.Empty, o))
+        Assert.False(zamceno)
+        Assert.Equal(60, casPo)
+        Assert.True(bezi)
+        Assert.True(pruh)
+        Assert.True(casPozdeji < 60)
+        Assert.Equal(testyPred + 1, testyPo)
+        ' A new test starts its count of tests again, unanswered and unlocked.
+        Assert.Equal(1, novyTest)
+        Assert.Equal(4, noveOdpovedi.Length)
+        Assert.All(noveOdpovedi, Sub(o) Assert.Equal(String.Empty, o))
+        Assert.False(noveZamceno)
+        Assert.Equal(1, beh.Shown("box: " & StringDecoder.DecodeString(-1785280404)))
+        Assert.Equal(Form1.obrazovky.hlavni_menu, obrazovka)
+        Assert.Equal(0, beh.Shown("error:"))
+    End Sub
+
     Private Shared Function Answers(ByVal hlavni As Form1) As Control()
         Dim volby As New List(Of Control)
         For Each jmeno As String In ProgramRun.Field(hlavni, "ToggledControlNames")
