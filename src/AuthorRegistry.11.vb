@@ -64,12 +64,14 @@ Partial Public NotInheritable Class AuthorRegistry
                                     Next
                                 ElseIf pair(1) = String.Empty Then
                                     Dim authorIndex As Short = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_autori.ToArray(), pair(0)))
-                                    Dim works() As String = Split(MyServices.GetForms().Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
-                                    For workIndex As Short = 0 To works.Length - 1
-                                        If works(workIndex) <> String.Empty Then
-                                            related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workIndex)
-                                        End If
-                                    Next
+                                    If authorIndex > -1 Then
+                                        Dim works() As String = Split(MyServices.GetForms().Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
+                                        For workIndex As Short = 0 To works.Length - 1
+                                            If works(workIndex) <> String.Empty Then
+                                                related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workIndex)
+                                            End If
+                                        Next
+                                    End If
                                 Else
                                     Dim authorPosition As Short = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_autori.ToArray(), pair(0)))
                                     If authorPosition > -1 Then
@@ -87,11 +89,11 @@ Partial Public NotInheritable Class AuthorRegistry
             ' and AddText rely on this.
             ListIndex = CShort(MyServices.GetForms().Form1.dila.Count)
             MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(1) = CInt(MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(1)) + 1
-            If SelectedIndex > -1 Then
+            If SelectedIndex > 0 Then
                 ' Column 8 is the author's work count and column 9 lists their work indices.
                 MyServices.GetForms().Form1.autori(SelectedIndex - 1)(8) = CStr(CInt(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(8)) + 1)
                 MyServices.GetForms().Form1.autori(SelectedIndex - 1)(9) &= IIf(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(9) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
-                MyServices.GetForms().Form1.autori(SelectedIndex - 1)(10) &= related
+                MyServices.GetForms().Form1.autori(SelectedIndex - 1)(10) &= IIf(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(10) <> String.Empty And related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & related
             End If
         Else
             ' The work is already stored for this author, so no row is added. ListIndex is set one

@@ -221,7 +221,8 @@ Partial Public Class Form1
                                     Case 26
                                         Progress.BuildEntries(l)
                                 End Select
-                            Catch
+                            Catch ex As Exception
+                                AppRegistry.ReportError(ex.ToString)
                             End Try
 
                             _isLoaded = True

@@ -67,6 +67,7 @@ Partial Public Class Form1
             If SET_TYP_OT Then
                 If Questions.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785283142))
                 If ask_vyber.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785282652))
+                If ask_hadanky.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785282643))
             End If
             ' Hero questions also need more than 3 heroes in ans_hrdinove for distractors.
             If SET_TYP_HR AndAlso (ask_hrdinove.Count > 0 Or ask_hrdinove_s_autorem.Count > 0) And ans_hrdinove.Count > 3 Then _history.Add(StringDecoder.DecodeString(-1785283147))
@@ -311,6 +312,7 @@ Partial Public Class Form1
                         Dim pm_Dila_Nebyly_Tady As New ArrayList, pm_Jergav As String = String.Empty
                         For i2 As Short = 0 To pm_Kolika_otazkama - pm_Minulej_cyklus - 1
                             Randomize()
+                            pm_Jergav = String.Empty
                             If SET_D_DOBY Then
                                 If pm_Moznosti_D.Count > 0 Then
                                     Randomize()
@@ -327,6 +329,8 @@ Partial Public Class Form1
                                     ans_dila.Remove(pm_Jergav)
                                 End If
                             End If
+                            ' An empty pool gives no option, as with SET_A_DOBY above.
+                            If pm_Jergav = String.Empty Then Continue For
                             pm_Jaky_je_autor_AI.Add(pm_Jergav)
                             If pm_Dostali = True Then pm_Ktery_je_Prvni_AI.Add(pm_Jergav)
                         Next
@@ -573,7 +577,7 @@ Partial Public Class Form1
                                 Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Autori_hrdiny.Length - 1
-                                    If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
+                                    If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) = -1 Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
                                 Next
 
                                 If SET_VICE_ODPOVEDI And pm_Negace_Check.Count > 1 Then
@@ -663,7 +667,7 @@ Partial Public Class Form1
                                 Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Autori_hrdiny.Length - 1
-                                    If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
+                                    If (pm_Autori_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Autori_hrdiny(i2)) = -1 Then pm_Negace_Check.Add(pm_Autori_hrdiny(i2))
                                 Next
 
                                 Randomize()
@@ -769,7 +773,7 @@ Partial Public Class Form1
                                 Dim pm_Dila_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
                                 For i2 As Byte = 0 To pm_Dila_hrdiny.Length - 1
-                                    If (pm_Dila_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Dila_hrdiny(i2)) Then pm_Negace_Check.Add(pm_Dila_hrdiny(i2))
+                                    If (pm_Dila_hrdiny(i2) <> String.Empty) And Array.IndexOf(pm_Negace_Check.ToArray, pm_Dila_hrdiny(i2)) = -1 Then pm_Negace_Check.Add(pm_Dila_hrdiny(i2))
                                 Next
 
                                 Randomize()
@@ -923,13 +927,16 @@ Partial Public Class Form1
                                 ans_dila.RemoveAt(mp_zpatky)
                             Next
                         Else
-                            Dim pm_Jaky_je_text_string() As String = Split(dila.Item(pm_Jaky_je_text)(7).ToString, StringDecoder.DecodeString(-1785283527))
+                            ' The related works are those of this excerpt's work, texty(1).
+                            Dim pm_Jaky_je_text_string() As String = Split(dila.Item(CInt(texty.Item(pm_Do_Toho)(1)))(7).ToString, StringDecoder.DecodeString(-1785283527))
 
                             For i2 As Short = 0 To pm_Jaky_je_text_string.Length - 1
                                 If pm_Jaky_je_text_string(i2) <> String.Empty Then
                                     Dim pm_Jaky_je_text_string2 As String = dila.Item(CInt(pm_Jaky_je_text_string(i2)))(6)
-                                    pm_Jury.Add(pm_Jaky_je_text_string2)
-                                    ans_dila.Remove(pm_Jaky_je_text_string2)
+                                    ' Their authors leave the author pool; only those taken
+                                    ' out of it are put back.
+                                    If ans_autori.Contains(pm_Jaky_je_text_string2) Then pm_Jury.Add(pm_Jaky_je_text_string2)
+                                    ans_autori.Remove(pm_Jaky_je_text_string2)
                                 End If
                             Next
 
@@ -977,8 +984,9 @@ Partial Public Class Form1
                                 ans_dila.Add(pm_Jury.Item(i2).ToString)
                             Next
                         Else
+                            ' The pool holds index strings, each author once.
                             For i2 As Short = 0 To pm_Jury.Count - 1
-                                ans_autori.Add(pm_Jury.Item(i2))
+                                If Not ans_autori.Contains(pm_Jury.Item(i2).ToString) Then ans_autori.Add(pm_Jury.Item(i2).ToString)
                             Next
                         End If
                     Case StringDecoder.DecodeString(-1785282643)
@@ -1086,7 +1094,8 @@ Partial Public Class Form1
                                 Next
                             Case StringDecoder.DecodeString(-1785297130), StringDecoder.DecodeString(-1785297160)
                                 If pm_Kolika_otazkama > ans_dila.Count Then pm_Kolika_otazkama = ans_dila.Count
-                                For i2 As Short = 0 To pm_Probehni - 1
+                                ' Every listed answer leaves ans_dila, as with authors.
+                                For i2 As Short = 0 To pm_odpoved.Length - 1
                                     pm_AII.Add(pm_odpoved(i2))
                                     ans_dila.Remove(pm_odpoved(i2))
                                 Next
@@ -1103,16 +1112,19 @@ Partial Public Class Form1
                                 Next
                             Case StringDecoder.DecodeString(-1785297272)
                                 If pm_Kolika_otazkama > ans_mista.Count Then pm_Kolika_otazkama = ans_mista.Count
+                                For i2 As Short = 0 To pm_odpoved.Length - 1
+                                    pm_AII.Add(pm_odpoved(i2))
+                                    ans_mista.Remove(pm_odpoved(i2))
+                                Next
                                 For i2 As Short = 0 To pm_Probehni - 1
                                     pm_Spravne.Add(pm_odpoved(i2))
                                     pm_Vsechny.Add(pm_odpoved(i2))
-                                    ans_mista.Remove(pm_odpoved(i2))
                                 Next
                                 For i2 As Short = 0 To pm_Kolika_otazkama - pm_Probehni - 1
                                     mp_zpatky = CShort(Rnd() * (ans_mista.Count - 1))
                                     Dim pm_Misto As Short = ans_mista.Item(mp_zpatky)
-                                    pm_Vsechny.Add(pm_Misto)
-                                    pm_AII.Add(pm_Misto)
+                                    pm_Vsechny.Add(pm_Misto.ToString)
+                                    pm_AII.Add(pm_Misto.ToString)
                                     ans_mista.RemoveAt(mp_zpatky)
                                 Next
                             Case StringDecoder.DecodeString(-1785297145)
@@ -1137,16 +1149,19 @@ Partial Public Class Form1
                                 Next
                             Case StringDecoder.DecodeString(-1785297308)
                                 If pm_Kolika_otazkama > ans_umeni.Count Then pm_Kolika_otazkama = ans_umeni.Count
+                                For i2 As Short = 0 To pm_odpoved.Length - 1
+                                    pm_AII.Add(pm_odpoved(i2))
+                                    ans_umeni.Remove(pm_odpoved(i2))
+                                Next
                                 For i2 As Short = 0 To pm_Probehni - 1
                                     pm_Spravne.Add(pm_odpoved(i2))
                                     pm_Vsechny.Add(pm_odpoved(i2))
-                                    ans_umeni.Remove(pm_odpoved(i2))
                                 Next
                                 For i2 As Short = 0 To pm_Kolika_otazkama - pm_Probehni - 1
                                     mp_zpatky = CShort(Rnd() * (ans_umeni.Count - 1))
                                     Dim pm_Umeni As Short = ans_umeni.Item(mp_zpatky)
-                                    pm_Vsechny.Add(pm_Umeni)
-                                    pm_AII.Add(pm_Umeni)
+                                    pm_Vsechny.Add(pm_Umeni.ToString)
+                                    pm_AII.Add(pm_Umeni.ToString)
                                     ans_umeni.RemoveAt(mp_zpatky)
                                 Next
                         End Select
@@ -1181,6 +1196,8 @@ Partial Public Class Form1
                                     ans_mista.Add(pm_AII.Item(i2))
                                 Case StringDecoder.DecodeString(-1785297145)
                                     ans_mistaCZ.Add(pm_AII.Item(i2))
+                                Case StringDecoder.DecodeString(-1785297308)
+                                    ans_umeni.Add(pm_AII.Item(i2))
                             End Select
                         Next
                 End Select
@@ -1195,9 +1212,11 @@ Partial Public Class Form1
             End If
             CountDuplicates()
         Catch ex As Exception
-            ' Any exception ends generation, and rows already added stay in ActiveItems.
-            ' _questionCount and CountDuplicates are skipped in that case.
+            ' Any exception ends generation, and the rows already added stay in ActiveItems
+            ' and are counted as above.
             AppRegistry.ReportError(ex.ToString)
+            _questionCount = ActiveItems.Count
+            CountDuplicates()
         End Try
     End Sub
 

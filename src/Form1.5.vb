@@ -337,6 +337,7 @@ Partial Public Class Form1
                 If _barBounds.Width > 0 Then
                     gradient = New Drawing2D.LinearGradientBrush(_barBounds, Color.FromArgb(50, 0, 0), Color.FromArgb(150, 37, 0), LinearGradientMode.Horizontal)
                     g.FillRectangle(gradient, _barBounds)
+                    gradient.Dispose()
                 End If
                 Dim textSize As SizeF
                 textSize = g.MeasureString(Session.Caption, timerFont)
@@ -357,11 +358,16 @@ Partial Public Class Form1
             timerFont.Dispose()
         End If
         ' With SET_NA_CAS off, the bitmap stays blank but still replaces PicCas.Image.
+        g.Dispose()
+        Dim oldBmp As Image = PicCas.Image
         PicCas.Image = bmp
+        If oldBmp IsNot Nothing Then oldBmp.Dispose()
 
     End Sub
 
     Public Sub cas_vyprsel()
+        ' The answers checked on the current question count, as when moving on.
+        StoreAnswer()
         Session.Caption = StringDecoder.DecodeString(-1785280433)
         ' The lock must be set before EvaluateResults, which otherwise does nothing.
         IsLocked = True
@@ -419,8 +425,10 @@ Partial Public Class Form1
 
         AppRegistry.CenterDialog(w, Me)
         w.ShowDialog()
+        Dim result As System.Windows.Forms.DialogResult = w.DialogResult
+        w.Dispose()
 
-        Return w.DialogResult
+        Return result
 
     End Function
 
@@ -588,6 +596,7 @@ Partial Public Class Form1
                     Else
                         _lines(count)(2) = 0
                         _lines(count)(3) = 0
+                        lineWidth = CShort(itemSize.Width - 5)
                         lastLineStart = count
 
                     End If
@@ -639,6 +648,7 @@ Partial Public Class Form1
                 Next
 
             End If
+            m_font.Dispose()
 
 
         Catch ex As Exception
@@ -700,14 +710,18 @@ Partial Public Class Form1
                     Case StringDecoder.DecodeString(-1785296979)
                         style = style Or FontStyle.Underline
                 End Select
-                canvasGraphics.DrawString(_lines(i)(0), New Font(_fontFamily, (_baseFontSize + _fontChoice), style), New SolidBrush(Color.Black), CSng(_lines(i)(2) - 1), CSng(_lines(i)(3) + ScrollOffset - 1))
-                canvasGraphics.DrawString(_lines(i)(0), New Font(_fontFamily, (_baseFontSize + _fontChoice), style), New SolidBrush(Color.Black), CSng(_lines(i)(2) + 1), CSng(_lines(i)(3) + ScrollOffset + 1))
-                canvasGraphics.DrawString(_lines(i)(0), New Font(_fontFamily, (_baseFontSize + _fontChoice), style), brush, _lines(i)(2), CSng(_lines(i)(3) + ScrollOffset))
+                Dim wordFont As New Font(_fontFamily, (_baseFontSize + _fontChoice), style)
+                canvasGraphics.DrawString(_lines(i)(0), wordFont, Brushes.Black, CSng(_lines(i)(2) - 1), CSng(_lines(i)(3) + ScrollOffset - 1))
+                canvasGraphics.DrawString(_lines(i)(0), wordFont, Brushes.Black, CSng(_lines(i)(2) + 1), CSng(_lines(i)(3) + ScrollOffset + 1))
+                canvasGraphics.DrawString(_lines(i)(0), wordFont, brush, _lines(i)(2), CSng(_lines(i)(3) + ScrollOffset))
+                wordFont.Dispose()
+                brush.Dispose()
             Next
 
 
             g.DrawImage(canvas, _scaledBounds)
 
+            canvasGraphics.Dispose()
             canvas.Dispose()
         Catch ex As Exception
 

@@ -559,6 +559,7 @@ Partial Public Class Form1
             subor.Write(Join(arr_vysledky, StringDecoder.DecodeString(-1785296197)) & StringDecoder.DecodeString(-1785296197))
             subor.Close()
         Catch ex As Exception
+            AppRegistry.ReportError(ex.ToString)
         End Try
 
     End Sub
@@ -628,6 +629,7 @@ Partial Public Class Form1
         If clientForm.DialogResult = Windows.Forms.DialogResult.OK Then
             sText = clientForm.InputBox.Text
         End If
+        clientForm.Dispose()
 
         Return sText
     End Function

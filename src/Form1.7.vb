@@ -136,6 +136,7 @@ Partial Public Class Form1
         If redraw Then
             ' For example, a panel 200 high with MaxScroll 300 gives a 500-high backdrop.
             Dim sy As Short = PScroll.Height + Drag.MaxScroll
+            If Drag.Backdrop IsNot Nothing Then Drag.Backdrop.Dispose()
             Drag.Backdrop = New Bitmap(PScroll.ClientSize.Width, sy)
             Dim k As Graphics = Graphics.FromImage(Drag.Backdrop)
             k.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
@@ -149,6 +150,8 @@ Partial Public Class Form1
                 ' 2 px across the width.
                 k.DrawLine(p, 2, x + Drag.DragDelta, PScroll.ClientSize.Width - CInt(4), x + Drag.DragDelta + CInt(2))
             Next
+            p.Dispose()
+            l.Dispose()
             k.Dispose()
         End If
 
@@ -200,8 +203,12 @@ Partial Public Class Form1
         k.DrawLine(j, PScroll.Width - CInt(1), 0, PScroll.Width - CInt(1), PScroll.Height)
         k.DrawLine(j, 0, PScroll.Height - CInt(1), PScroll.Width, PScroll.Height - CInt(1))
 
+        j.Dispose()
+        ' The frame drawn last is released once the new one is shown.
+        Dim oldFrame As Image = PScroll.BackgroundImage
         PScroll.BackgroundImage = i
         k.Dispose()
+        If oldFrame IsNot Nothing Then oldFrame.Dispose()
     End Sub
 
 #Region " --- POSOUVAČKA ---"

@@ -127,7 +127,7 @@ Partial Public Class Form1
         Dim predpona As String = StringDecoder.DecodeString(-1785297261)
         If typ.StartsWith(predpona) Then typ = typ.Substring(predpona.Length)
         Select Case typ
-            Case StringDecoder.DecodeString(-1785283160), StringDecoder.DecodeString(-1785282621), StringDecoder.DecodeString(-1785282616), StringDecoder.DecodeString(-1785297025), StringDecoder.DecodeString(-1785297245), StringDecoder.DecodeString(-1785297369)
+            Case StringDecoder.DecodeString(-1785283160), StringDecoder.DecodeString(-1785282621), StringDecoder.DecodeString(-1785282616), StringDecoder.DecodeString(-1785282643), StringDecoder.DecodeString(-1785297025), StringDecoder.DecodeString(-1785297245), StringDecoder.DecodeString(-1785297369)
                 Return autori(index)(1)
             Case StringDecoder.DecodeString(-1785283183), StringDecoder.DecodeString(-1785282598), StringDecoder.DecodeString(-1785283535), StringDecoder.DecodeString(-1785297130), StringDecoder.DecodeString(-1785297160)
                 Return dila(index)(1)

@@ -15,7 +15,9 @@ Public Class InputDialog
     Private Sub inp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim g As Graphics = Me.CreateGraphics
         ' Width and height minus one keep the right and bottom edges inside the client area.
-        g.DrawRectangle(New Pen(Color.FromArgb(50, 50, 50)), 0, 0, Me.ClientRectangle.Width - 1, Me.ClientRectangle.Height - 1)
+        Dim frame As New Pen(Color.FromArgb(50, 50, 50))
+        g.DrawRectangle(frame, 0, 0, Me.ClientRectangle.Width - 1, Me.ClientRectangle.Height - 1)
+        frame.Dispose()
         g.Dispose()
     End Sub
 

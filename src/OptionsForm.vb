@@ -12,7 +12,11 @@ Public Class OptionsForm
         ' window and this 372-pixel dialog give a source x of 400 - 186 = 214.
         myGraph.DrawImage(srcBmp, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), New Rectangle(Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2, Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2, Me.ClientSize.Width, Me.ClientSize.Height), GraphicsUnit.Pixel)
         ' A black layer at alpha 150 of 255 dims the copied picture behind the controls.
-        myGraph.FillRectangle(New SolidBrush(Color.FromArgb(150, Color.Black)), 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
+        Dim shade As New SolidBrush(Color.FromArgb(150, Color.Black))
+        myGraph.FillRectangle(shade, 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
+        shade.Dispose()
+        myGraph.Dispose()
+        srcBmp.Dispose()
         Me.Top = Form1.Top + Form1.Height / 2 - Me.Height / 2 + 13
         Me.Left = Form1.Left + Form1.Width / 2 - Me.Width / 2
         Me.BackgroundImage = bgBmp
@@ -48,7 +52,7 @@ Public Class OptionsForm
             numMin.Value = 3
         End If
 
-        If numMax.Value <= Form1.SET_POCET_ODPOVEDI_MAX Then
+        If Form1.SET_POCET_ODPOVEDI_MAX >= numMax.Minimum And Form1.SET_POCET_ODPOVEDI_MAX <= numMax.Maximum Then
             numMax.Value = Form1.SET_POCET_ODPOVEDI_MAX
         Else
             numMax.Value = 5
@@ -195,8 +199,14 @@ Public Class OptionsForm
         Dim myGraph As Graphics
         myGraph = Graphics.FromImage(bgBmp)
         myGraph.DrawImage(srcBmp, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), New Rectangle(Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2, Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2, Me.ClientSize.Width, Me.ClientSize.Height), GraphicsUnit.Pixel)
-        myGraph.FillRectangle(New SolidBrush(Color.FromArgb(150, Color.Black)), 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
+        Dim shade As New SolidBrush(Color.FromArgb(150, Color.Black))
+        myGraph.FillRectangle(shade, 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
+        shade.Dispose()
+        myGraph.Dispose()
+        srcBmp.Dispose()
+        Dim oldBmp As Image = Me.BackgroundImage
         Me.BackgroundImage = bgBmp
+        oldBmp.Dispose()
     End Sub
 
     Private Sub numMinMax_ValueChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles numMax.ValueChanged

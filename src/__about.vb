@@ -41,6 +41,7 @@ Public Class __about
         Dim rec As RectangleF = New RectangleF(pad, pad, Me.ClientSize.Width - pad, Me.ClientSize.Height - pad)
 
         gr.DrawString(aboutText, f, Brushes.WhiteSmoke, rec)
+        gr.Dispose()
 
         ' Centre the box over rp, then move it 13 pixels lower.
         Me.Top = CInt(MyServices.GetForms().Form1.Top + MyServices.GetForms().Form1.Height / 2 - Me.Height / 2 + 13)

@@ -213,6 +213,61 @@ Public Class TestScreenTests
         Assert.Equal(0, beh.Shown("error:"))
     End Sub
 
+    ''' <summary>
+    ''' New tests made one after another with every question type and several answers on: each
+    ''' question offers an option once, a listed answer that is not among the correct ones is
+    ''' never offered as a wrong one, and each answer pool holds every index once again.
+    ''' </summary>
+    <Fact>
+    Public Sub EachQuestionOffersItsOptionsOnceAndThePoolsStayWhole()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim chyby As New List(Of String)
+        Dim otazek As Integer
+        beh.Run(Sub(hlavni)
+                    hlavni.SET_VICE_ODPOVEDI = True
+                    hlavni.SET_NA_CAS = False
+                    hlavni.SET_VYSLEDKY_UKLADAT = False
+                    hlavni.SET_POCET_OTAZEK = hlavni.MAX_POCET_OTAZEK
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    For pokus As Integer = 1 To 20
+                        If pokus > 1 Then ProgramRun.Invoke(hlavni, "OnResetClick", Nothing, EventArgs.Empty)
+                        Dim otazky As ArrayList = ProgramRun.Field(hlavni, "ActiveItems")
+                        otazek += otazky.Count
+                        For Each radek As String() In otazky
+                            Dim moznosti As String() = Split(radek(2), Oddelovac)
+                            If moznosti.Distinct().Count() <> moznosti.Length OrElse moznosti.Contains(String.Empty) Then chyby.Add("options " & radek(0) & ": " & radek(2))
+                            For Each zadana As String() In hlavni.Questions
+                                If radek(1) <> zadana(2) Then Continue For
+                                Dim spravne As String() = Split(radek(3), Oddelovac)
+                                For Each uvedena As String In Split(zadana(3), Oddelovac)
+                                    If moznosti.Contains(uvedena) AndAlso Not spravne.Contains(uvedena) Then chyby.Add("listed answer offered as wrong: " & radek(1))
+                                Next
+                            Next
+                        Next
+                        For Each pool As String() In {New String() {"ans_autori", "autori"}, New String() {"ans_dila", "dila"}, New String() {"ans_mista", "mista"}, New String() {"ans_mistaCZ", "mistaCZ"}, New String() {"ans_umeni", "umeni"}}
+                            Dim obsah As ArrayList = GetType(Form1).GetField(pool(0)).GetValue(hlavni)
+                            Dim zdroj As ArrayList = GetType(Form1).GetField(pool(1)).GetValue(hlavni)
+                            Dim indexy As New List(Of String)
+                            For Each polozka As Object In obsah
+                                indexy.Add(If(TypeOf polozka Is String, polozka, "not a string: " & polozka.ToString))
+                            Next
+                            indexy.Sort()
+                            Dim cekane As New List(Of String)
+                            For i As Integer = 0 To zdroj.Count - 1
+                                cekane.Add(i.ToString)
+                            Next
+                            cekane.Sort()
+                            If Not indexy.SequenceEqual(cekane) Then chyby.Add(pool(0) & ": " & String.Join(",", indexy))
+                        Next
+                    Next
+                End Sub)
+        Assert.True(otazek > 0)
+        Assert.Equal(New String() {}, chyby.Distinct().Take(10).ToArray())
+        ' No test was cut short by an error while it was made.
+        Assert.Equal(0, beh.Dialogs.Where(Function(d) d.Contains("GenerateQuiz")).Count())
+    End Sub
+
     Private Shared Function Answers(ByVal hlavni As Form1) As Control()
         Dim volby As New List(Of Control)
         For Each jmeno As String In ProgramRun.Field(hlavni, "ToggledControlNames")
