@@ -268,6 +268,23 @@ Public Class TestScreenTests
         Assert.Equal(0, beh.Dialogs.Where(Function(d) d.Contains("GenerateQuiz")).Count())
     End Sub
 
+    <Fact>
+    Public Sub ReleasingTheMouseOnTheTextPanelDrawsItsFrameAgainAndReleasesTheOldOne()
+        ProgramRun.ClearSavedState()
+        Dim beh As New ProgramRun
+        Dim stary, novy As Image : stary = Nothing : novy = Nothing
+        beh.Run(Sub(hlavni)
+                    OneAnswerSettings(hlavni)
+                    ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
+                    stary = hlavni.PScroll.BackgroundImage
+                    ProgramRun.Invoke(hlavni.PScroll, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                    novy = hlavni.PScroll.BackgroundImage
+                End Sub)
+        Assert.NotNull(stary)
+        Assert.NotSame(stary, novy)
+        Assert.Throws(Of ArgumentException)(Function() stary.Width)
+    End Sub
+
     Private Shared Function Answers(ByVal hlavni As Form1) As Control()
         Dim volby As New List(Of Control)
         For Each jmeno As String In ProgramRun.Field(hlavni, "ToggledControlNames")
