@@ -91,7 +91,7 @@ Public Module AppRegistry
 
     ''' <summary>The stored activation key, or an empty string when there is none.</summary>
     Public Function Execute(ByVal co As RegistryHandler) As String
-        Dim reg As RegistryKey = MyServices.GetForms().Form1.reg
+        Dim reg As RegistryKey = My.Forms.Form1.reg
         If reg Is Nothing Then Return String.Empty
         Return CStr(reg.GetValue(AktivacniKlic, String.Empty))
     End Function
@@ -120,7 +120,7 @@ Public Module AppRegistry
         Try
             Process.Start(adresa)
         Catch ex As Exception
-            MyServices.GetForms().Form1.box("Adresu " & adresa & " se nepodařilo otevřít v prohlížeči.", Form1.MessageButtons.Ok)
+            My.Forms.Form1.box("Adresu " & adresa & " se nepodařilo otevřít v prohlížeči.", Form1.MessageButtons.Ok)
         End Try
     End Sub
 
@@ -129,7 +129,7 @@ Public Module AppRegistry
     ''' registers this copy and is kept.
     ''' </summary>
     Private Sub Aktivovat()
-        Dim hlavni As Form1 = MyServices.GetForms().Form1
+        Dim hlavni As Form1 = My.Forms.Form1
         Dim okno As New InputDialog
         okno.PromptLabel.Text = "Zadejte aktivační klíč:"
         CenterDialog(okno, hlavni)
@@ -160,7 +160,7 @@ Public Module AppRegistry
                 klient.UploadValues(My.Settings.ErrorReportAddress, hodnoty)
             End Using
         Catch ex As Exception
-            MyServices.GetForms().Form1.box(AppState.GetMessage(5), Form1.MessageButtons.Ok)
+            My.Forms.Form1.box(AppState.GetMessage(5), Form1.MessageButtons.Ok)
         End Try
     End Sub
 

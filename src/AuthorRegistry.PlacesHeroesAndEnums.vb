@@ -10,22 +10,22 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' arr_mistacz holds names only, in step with mistaCZ, so a name's position here is its
         ' record position. Matching is exact and case-sensitive.
-        Dim t_id As Short = CShort(FindIndex(p_Value, MyServices.GetForms.Form1.arr_mistacz.ToArray))
+        Dim t_id As Short = CShort(FindIndex(p_Value, My.Forms.Form1.arr_mistacz.ToArray))
 
         'pokud místo ještě neexistuje, tak:
         If t_id = -1 Then
 
             'místo se doplní do arraylistu arr_mistacz
-            MyServices.GetForms.Form1.arr_mistacz.Add(p_Value)
+            My.Forms.Form1.arr_mistacz.Add(p_Value)
 
             'místo se doplní do arraylistu mistaCZ
-            MyServices.GetForms.Form1.mistaCZ.Add({p_Value, p_bool.ToString, Level.ToString})
+            My.Forms.Form1.mistaCZ.Add({p_Value, p_bool.ToString, Level.ToString})
 
             'získání indexu nového místa
-            CzechPlaceIndex = CShort(MyServices.GetForms.Form1.mistaCZ.Count)
+            CzechPlaceIndex = CShort(My.Forms.Form1.mistaCZ.Count)
 
             'zvýšení počtu netažených míst pro nastavení podmínek pro konec hry
-            If p_bool = False Then MyServices.GetForms.Form1.pocet_netazanych_mistcz += CShort(1)
+            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mistcz += CShort(1)
 
             'pokud místo už existuje, tak:
         Else
@@ -42,22 +42,22 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' </summary>
     Public Sub AddPlace(ByVal p_Value As String, ByVal p_bool As Boolean) 'funkce přidá nové místo do arraylistu mista a vypočte jeho index
 
-        Dim t_id As Short = CShort(FindIndex(p_Value, MyServices.GetForms.Form1.arr_mista.ToArray))
+        Dim t_id As Short = CShort(FindIndex(p_Value, My.Forms.Form1.arr_mista.ToArray))
 
         'pokud místo ještě neexistuje, tak:
         If t_id = -1 Then
 
             'místo se doplní do arraylistu arr_mista
-            MyServices.GetForms.Form1.arr_mista.Add(p_Value)
+            My.Forms.Form1.arr_mista.Add(p_Value)
 
             'místo se doplní do arraylistu mista
-            MyServices.GetForms.Form1.mista.Add({p_Value, p_bool.ToString, Level.ToString})
+            My.Forms.Form1.mista.Add({p_Value, p_bool.ToString, Level.ToString})
 
             'získání indexu nového místa
-            Group = CShort(MyServices.GetForms.Form1.mista.Count)
+            Group = CShort(My.Forms.Form1.mista.Count)
 
             'zvýšení počtu netažených míst pro nastavení podmínek pro konec hry
-            If p_bool = False Then MyServices.GetForms.Form1.pocet_netazanych_mist += CShort(1)
+            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mist += CShort(1)
 
             'pokud místo už existuje, tak:
         Else
@@ -76,36 +76,36 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddHero(ByVal n_jmeno As String, ByVal n_autor1 As String, ByVal n_stav As Boolean, ByVal n_postava As Boolean)
 
         'index hrdiny v arraylistu hrdinů
-        Dim t_index As Integer = Array.IndexOf(CType(MyServices.GetForms.Form1.arr_hrdinove.ToArray, Array), n_jmeno)
+        Dim t_index As Integer = Array.IndexOf(CType(My.Forms.Form1.arr_hrdinove.ToArray, Array), n_jmeno)
 
         'neexistuje-li hrdina, tak:
         If t_index = -1 Then
 
             'parametry hrdiny se doplní do arraylistu hrdinů
-            MyServices.GetForms.Form1.hrdinove.Add({n_jmeno, n_autor1, (SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString, _
+            My.Forms.Form1.hrdinove.Add({n_jmeno, n_autor1, (SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString, _
                                   n_stav.ToString, Level.ToString, CStr(IIf(SelectedIndex - 1 > -1, (SelectedIndex - 1).ToString, String.Empty)), _
                                   CStr(IIf(ListIndex - 1 > -1, (ListIndex - 1).ToString, String.Empty)), n_postava.ToString})
             'jméno do arraylistu hrdinů
-            MyServices.GetForms.Form1.arr_hrdinove.Add(n_jmeno)
+            My.Forms.Form1.arr_hrdinove.Add(n_jmeno)
             'index hrdiny
-            HeroCount = CShort(MyServices.GetForms.Form1.hrdinove.Count - 1)
+            HeroCount = CShort(My.Forms.Form1.hrdinove.Count - 1)
 
             'zvýšení počtu netažených hrdinů
-            If Not n_stav Then MyServices.GetForms.Form1.pocet_netazanych_hrdinu += CShort(1)
+            If Not n_stav Then My.Forms.Form1.pocet_netazanych_hrdinu += CShort(1)
 
             'pokud není hrdina zapsán u odpovídajícího autora, tak je doplněn
-            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
+            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
 
                 ' The author's hero list is split on "|", so the index is appended only when
                 ' missing, and the separator only after existing entries.
-                MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) = MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) & IIf(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
+                My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
 
             End If
 
             'pokud není hrdina zapsán u odpovídajícího díla, tak je doplněn
-            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
+            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
 
-                MyServices.GetForms.Form1.dila(ListIndex - 1)(8) = MyServices.GetForms.Form1.dila(ListIndex - 1)(8) & IIf(MyServices.GetForms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
+                My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
 
             End If
 
@@ -116,7 +116,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Else
 
             'přiřazení pozic hrdiny do stringarraye
-            Dim vkladane() As String = Split(MyServices.GetForms.Form1.hrdinove(t_index)(2).ToString, StringDecoder.DecodeString(-1785283527))
+            Dim vkladane() As String = Split(My.Forms.Form1.hrdinove(t_index)(2).ToString, StringDecoder.DecodeString(-1785283527))
 
             'string pro vyhledání obou pozic
             Dim T_search As String = CStr(SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString
@@ -127,22 +127,22 @@ Partial Public NotInheritable Class AuthorRegistry
                 ' A hero already known only gains new links when this author-work pair is new. Its
                 ' name, author text, drawn state and character flag from this call are ignored,
                 ' and it is not counted again as undrawn.
-                MyServices.GetForms.Form1.hrdinove(t_index)(2) = MyServices.GetForms.Form1.hrdinove(t_index)(2) & StringDecoder.DecodeString(-1785283527) & T_search
+                My.Forms.Form1.hrdinove(t_index)(2) = My.Forms.Form1.hrdinove(t_index)(2) & StringDecoder.DecodeString(-1785283527) & T_search
 
                 'pokud je zadán autor, tak se hrdina přiřadí k autorovi
                 If SelectedIndex - 1 > -1 Then
 
                     'autor se doplní do seznamu autorů hrdiny
-                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.hrdinove(t_index)(5).ToString, StringDecoder.DecodeString(-1785283527)), (SelectedIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(5).ToString, StringDecoder.DecodeString(-1785283527)), (SelectedIndex - 1).ToString) = -1 Then
 
-                        MyServices.GetForms.Form1.hrdinove(t_index)(5) = MyServices.GetForms.Form1.hrdinove(t_index)(5) & IIf(MyServices.GetForms.Form1.hrdinove(t_index)(5) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (SelectedIndex - 1).ToString
+                        My.Forms.Form1.hrdinove(t_index)(5) = My.Forms.Form1.hrdinove(t_index)(5) & IIf(My.Forms.Form1.hrdinove(t_index)(5) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (SelectedIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k autorovi
-                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
-                        MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) = MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) & IIf(MyServices.GetForms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
+                        My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 
                     End If
 
@@ -152,16 +152,16 @@ Partial Public NotInheritable Class AuthorRegistry
                 If ListIndex - 1 > -1 Then
 
                     'dílo se doplní do seznamu děl hrdiny
-                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.hrdinove(t_index)(6).ToString, StringDecoder.DecodeString(-1785283527)), (ListIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(6).ToString, StringDecoder.DecodeString(-1785283527)), (ListIndex - 1).ToString) = -1 Then
 
-                        MyServices.GetForms.Form1.hrdinove(t_index)(6) = MyServices.GetForms.Form1.hrdinove(t_index)(6) & IIf(MyServices.GetForms.Form1.hrdinove(t_index)(6) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
+                        My.Forms.Form1.hrdinove(t_index)(6) = My.Forms.Form1.hrdinove(t_index)(6) & IIf(My.Forms.Form1.hrdinove(t_index)(6) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k dílu
-                    If Array.IndexOf(Of String)(Split(MyServices.GetForms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
-                        MyServices.GetForms.Form1.dila(ListIndex - 1)(8) = MyServices.GetForms.Form1.dila(ListIndex - 1)(8) & IIf(MyServices.GetForms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
+                        My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 
                     End If
 
@@ -182,7 +182,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddArt(ByVal n_jmeno As String)
 
         'umělecké dílo se doplní do arraylistu umeni
-        MyServices.GetForms.Form1.umeni.Add({n_jmeno, Level.ToString})
+        My.Forms.Form1.umeni.Add({n_jmeno, Level.ToString})
 
         'počet uměleckých děl
         ArtCount = CShort(ArtCount + 1)
@@ -221,7 +221,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddRiddle(ByVal p_hadanka As String)
 
         'hádanky se zapisují do samostatného arraylistu
-        MyServices.GetForms.Form1.hadanky.Add({p_hadanka, CStr(SelectedIndex - 1), Level.ToString})
+        My.Forms.Form1.hadanky.Add({p_hadanka, CStr(SelectedIndex - 1), Level.ToString})
 
     End Sub
 

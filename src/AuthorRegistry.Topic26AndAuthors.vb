@@ -28,7 +28,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' SET_OBTIZNOST is read afresh at each check, so every block follows the setting in force
         ' while the list is built. This block runs with the author from the preceding
         ' RegisterAuthor current.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddCzechPlace(StringDecoder.DecodeString(-1785316224), True)
             AddCzechPlace(StringDecoder.DecodeString(-1785222676), True)
             AddCzechPlace(StringDecoder.DecodeString(-1785222667), True)
@@ -47,7 +47,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785232776), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785232875), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785231910), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785231989), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785231970), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785231962), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785231835), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785226802), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785204922), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddHero(StringDecoder.DecodeString(-1785226779), StringDecoder.DecodeString(-1785226870), True, True)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddHero(StringDecoder.DecodeString(-1785226779), StringDecoder.DecodeString(-1785226870), True, True)
         RegisterAuthor(StringDecoder.DecodeString(-1785226862), StringDecoder.DecodeString(-1785226824), FieldKind.muz, Gender.Male, StringDecoder.DecodeString(-1785226944), True)
         AddWork(StringDecoder.DecodeString(-1785226915), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddHero(StringDecoder.DecodeString(-1785226902), StringDecoder.DecodeString(-1785226999), True, True)
@@ -65,7 +65,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785302913), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785303035), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785302978), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             ' The three choice ids are the same ones passed to AddWork just before this question
             ' and in the lines above it, all under the current author.
@@ -84,7 +84,7 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
         ' This block is separate from the one above, but both test the same setting, so they
         ' always run together.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 
             AddWork(StringDecoder.DecodeString(-1785302445), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
 
@@ -93,7 +93,7 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
         ' These authors exist only at pokrocila, so the author totals and the author order differ
         ' between difficulties.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785204873), StringDecoder.DecodeString(-1785204972), FieldKind.muz, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785204937), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
 
@@ -117,14 +117,14 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785231687), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
 
         ' This is a single-line If, so only this AddWork depends on the difficulty.
-        If MyServices.GetForms(). _
+        If My.Forms. _
             Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785231797), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785301320), StringDecoder.DecodeString(-1785301427), FieldKind.muz, Gender.Male, StringDecoder.DecodeString(-1785301423), True)
         AddWork(StringDecoder.DecodeString(-1785230966), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785230411), StringDecoder.DecodeString(-1785230524), FieldKind.muz, Gender.Male, StringDecoder.DecodeString(-1785230506), True)
         AddWork(StringDecoder.DecodeString(-1785230493), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785230580), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785230551), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785230531), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785230653), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
@@ -142,7 +142,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddHero(StringDecoder.DecodeString(-1785305945), StringDecoder.DecodeString(-1785306024), True, True)
         AddWork(StringDecoder.DecodeString(-1785302489), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785302478), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785301561), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785301535), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785301612), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
@@ -211,7 +211,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785207703), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785207684), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
         ' Both authors in this block, with their works, are added only at pokrocila.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785207805), StringDecoder.DecodeString(-1785207786), FieldKind.muz, Gender.zena, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785207747), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785206822), ControlKind.prvni, True, True, Alignment.Left, Nothing, String.Empty)
@@ -268,26 +268,26 @@ Partial Public NotInheritable Class AuthorRegistry
         ' to the row at position i in autori. That makes existingIndex + 1 equal the Count read
         ' right after that row was added. For example, the third new author gets SelectedIndex 3,
         ' and re-registering that name later finds index 2 and also yields 3.
-        Dim existingIndex As Short = CShort(FindIndex(name, MyServices.GetForms().Form1.arr_autori _
+        Dim existingIndex As Short = CShort(FindIndex(name, My.Forms.Form1.arr_autori _
                                                 .ToArray))
         ' A name already in arr_autori adds no row and bumps no counter; it only becomes current
         ' again. So listing one author twice, or in both difficulty branches, is counted once.
         If existingIndex = -1 Then
-            MyServices.GetForms().Form1.autori.Add( _
+            My.Forms.Form1.autori.Add( _
                 New String() {ControlHelper.MakeLabel(name), name, description, kind, authorGender, extra, asked, _
                     Level, 0, "", "", ""})
             ' Only a new author registered with asked = False raises the not-yet-asked count.
             ' Every call in this file passes True, so these lists leave that count unchanged.
             If Not asked Then _
-                MyServices.GetForms().Form1.pocet_netazanych_autoru += 1
+                My.Forms.Form1.pocet_netazanych_autoru += 1
             CurrentLabel = ControlHelper.MakeLabel(name)
             ' CShort throws OverflowException once autori holds more than 32767 rows.
-            SelectedIndex = CShort(MyServices.GetForms().Form1.autori.Count)
-            MyServices.GetForms().Form1.arr_autori.Add(name)
+            SelectedIndex = CShort(My.Forms.Form1.autori.Count)
+            My.Forms.Form1.arr_autori.Add(name)
             ' The per-level author total is indexed by Level, so pocet_vseho_dobe must have an
             ' entry for each level passed to the builders. Authors registered only at pokrocila
             ' make this total depend on the difficulty chosen.
-            MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(0) = CInt(MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(0)) + 1
+            My.Forms.Form1.pocet_vseho_dobe(Level)(0) = CInt(My.Forms.Form1.pocet_vseho_dobe(Level)(0)) + 1
         Else
             CurrentLabel = ControlHelper.MakeLabel(name)
             ' This is the 1-based position, matching the value set for a newly added author.

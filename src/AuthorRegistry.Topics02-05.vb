@@ -35,10 +35,10 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' Advanced only. It adds a second work right after the scene 3 author's first one, so that
         ' author has one work in basic mode and two in advanced mode.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785315744), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785315744), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
         '                                           SCENA 4'
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785315801), StringDecoder.DecodeString(-1785318950), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785318925), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             RegisterAuthor(StringDecoder.DecodeString(-1785319040), StringDecoder.DecodeString(-1785318983), FieldKind.Standard, Gender.Male, String.Empty, True)
@@ -54,8 +54,8 @@ Partial Public NotInheritable Class AuthorRegistry
         ' This has the same guard as the block below but stays a separate statement. That keeps
         ' this work right after the previous author's works and ahead of the author registered in
         ' the next block. Merging the two Ifs must keep that order.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785318416), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785318416), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785318512), StringDecoder.DecodeString(-1785318480), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785318574), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785318655), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -67,7 +67,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785318716), StringDecoder.DecodeString(-1785319346), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785318680), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785318767), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785318732), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785318825), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785318797), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -77,7 +77,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785317993), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785317962), StringDecoder.DecodeString(-1785318031), FieldKind.Standard, Gender.Male, String.Empty, True)
             ' This work id is also used by a work in ApplyTierTwo, so the same text appears in
             ' both levels.
@@ -85,7 +85,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785318082), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785318205), StringDecoder.DecodeString(-1785318171), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785318247), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -94,7 +94,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785317430), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785317601), StringDecoder.DecodeString(-1785317690), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785317755), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Both arguments decode from the same id, so the first and second values of this
             ' author are identical.
             RegisterAuthor(StringDecoder.DecodeString(-1785317878), StringDecoder.DecodeString(-1785317878), FieldKind.Standard, Gender.Male, String.Empty, True)
@@ -122,14 +122,14 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' Advanced-only second work for the author above. It is placed before the next author so
         ' that the two stay adjacent in the sequence.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785313254), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785313254), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
         RegisterAuthor(StringDecoder.DecodeString(-1785313241), StringDecoder.DecodeString(-1785312306), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785312279), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785312266), StringDecoder.DecodeString(-1785312367), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785312325), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785312437), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785312437), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785312408), StringDecoder.DecodeString(-1785312398), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785312482), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785312477), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -137,7 +137,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785312462), StringDecoder.DecodeString(-1785312552), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785312543), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785312620), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785312589), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785312589), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
         ' Added in both difficulties. In basic mode it comes after the fourth author of this
         ' block.
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785311808), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785311761), StringDecoder.DecodeString(-1785311863), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785311854), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785311826), StringDecoder.DecodeString(-1785311925), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785311913), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -155,12 +155,12 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785311874), StringDecoder.DecodeString(-1785311982), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785324392), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785324540), StringDecoder.DecodeString(-1785324503), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785324486), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785312055), StringDecoder.DecodeString(-1785312033), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785312027), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             ' This question exists only in advanced mode. Basic mode gives the block two questions
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785325017), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
 
         AddWork(StringDecoder.DecodeString(-1785324080), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785324043), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785324135), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785324114), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
@@ -218,43 +218,43 @@ Partial Public NotInheritable Class AuthorRegistry
         SelectedIndex = -1
         '////////////////////////////////////LOOOOOOOOOOOOOODKA OBLAST
         '---MOSTDOWN
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311396), StringDecoder.DecodeString(-1785311396), FieldKind.Standard, Gender.Female, String.Empty, False)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311396), StringDecoder.DecodeString(-1785311396), FieldKind.Standard, Gender.Female, String.Empty, False)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785311369), StringDecoder.DecodeString(-1785311468), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785311433), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' This advanced-only author has no work of its own. In advanced mode the next author
         ' follows it directly.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311545), StringDecoder.DecodeString(-1785311516), FieldKind.Standard, Gender.Male, String.Empty, True)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311545), StringDecoder.DecodeString(-1785311516), FieldKind.Standard, Gender.Male, String.Empty, True)
         RegisterAuthor(StringDecoder.DecodeString(-1785323523), StringDecoder.DecodeString(-1785323620), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785311612), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785311579), StringDecoder.DecodeString(-1785311666), FieldKind.Foreign, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785311638), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311735), StringDecoder.DecodeString(-1785311714), FieldKind.Modern, Gender.Male, String.Empty, False)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311735), StringDecoder.DecodeString(-1785311714), FieldKind.Modern, Gender.Male, String.Empty, False)
         RegisterAuthor(StringDecoder.DecodeString(-1785311707), StringDecoder.DecodeString(-1785314859), FieldKind.Modern, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785314938), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785314967), StringDecoder.DecodeString(-1785314949), FieldKind.Classic, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785315057), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785315056), StringDecoder.DecodeString(-1785315010), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785315105), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785315075), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785315075), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785315258), StringDecoder.DecodeString(-1785315205), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785315312), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785315273), StringDecoder.DecodeString(-1785314339), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785314332), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785314425), StringDecoder.DecodeString(-1785314387), FieldKind.Standard, Gender.Female, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785314381), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785314470), StringDecoder.DecodeString(-1785314464), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785314552), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' Added in both difficulties with its last argument False and no work after it. Advanced
         ' mode registers another such author right after it.
         RegisterAuthor(StringDecoder.DecodeString(-1785314541), StringDecoder.DecodeString(-1785314510), FieldKind.Standard, Gender.Male, String.Empty, False)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785314603), StringDecoder.DecodeString(-1785314586), FieldKind.Standard, Gender.Male, String.Empty, False)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785314603), StringDecoder.DecodeString(-1785314586), FieldKind.Standard, Gender.Male, String.Empty, False)
 
         '	HLAVNI
         RegisterAuthor(StringDecoder.DecodeString(-1785326314), StringDecoder.DecodeString(-1785326383), FieldKind.Standard, Gender.Male, String.Empty, False)
@@ -264,8 +264,8 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785326438), ChoiceKind.Single, True, Nothing, False)
         RegisterAuthor(StringDecoder.DecodeString(-1785314632), StringDecoder.DecodeString(-1785314738), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785314730), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785313829), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785313829), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785313884), StringDecoder.DecodeString(-1785313977), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785313924), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -276,7 +276,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' the two levels.
         AddWork(StringDecoder.DecodeString(-1785330849), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Two advanced-only authors with their last argument False and no works. In basic mode
             ' the sequence goes from the author above straight to the next author.
             RegisterAuthor(StringDecoder.DecodeString(-1785313326), StringDecoder.DecodeString(-1785313293), FieldKind.Standard, Gender.Male, String.Empty, False)
@@ -286,7 +286,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         RegisterAuthor(StringDecoder.DecodeString(-1785313452), StringDecoder.DecodeString(-1785313413), FieldKind.Standard, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785313536), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785313499), StringDecoder.DecodeString(-1785313582), FieldKind.Standard, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785313661), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -302,7 +302,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785309055), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785309033), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785309064), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785309141), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785308210), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785308194), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -324,7 +324,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785323744), StringDecoder.DecodeString(-1785323831), FieldKind.Ancient, Gender.Male, StringDecoder.DecodeString(-1785323810), True)
         AddWork(StringDecoder.DecodeString(-1785270974), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785323794), StringDecoder.DecodeString(-1785323792), FieldKind.Ancient, Gender.Male, StringDecoder.DecodeString(-1785323899), True)
             AddWork(StringDecoder.DecodeString(-1785323883), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -342,7 +342,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' These advanced works come after the AddText and hero, not directly after the author's
         ' other works.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785327575), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785327567), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785326632), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -354,7 +354,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785326702), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
         AddHero(StringDecoder.DecodeString(-1785326775), StringDecoder.DecodeString(-1785326757), True, True)
         AddHero(StringDecoder.DecodeString(-1785326739), StringDecoder.DecodeString(-1785326724), True, True)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Both arguments come from the same id, so this hero's two values are identical.
             AddHero(StringDecoder.DecodeString(-1785326833), StringDecoder.DecodeString(-1785326833), True, True)
             AddHero(StringDecoder.DecodeString(-1785326828), StringDecoder.DecodeString(-1785326812), True, True)
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' mode and five in advanced mode.
         AddWork(StringDecoder.DecodeString(-1785326874), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785308386), StringDecoder.DecodeString(-1785308354), FieldKind.Ancient, Gender.Male, StringDecoder.DecodeString(-1785308462), True)
             AddWork(StringDecoder.DecodeString(-1785308446), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785308543), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -377,11 +377,11 @@ Partial Public NotInheritable Class AuthorRegistry
 
 
         ' An advanced-only work for the author above, added before the next author is registered.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785308621), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785308621), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785307694), StringDecoder.DecodeString(-1785307673), FieldKind.Classic, Gender.Male, StringDecoder.DecodeString(-1785307765), True)
         AddWork(StringDecoder.DecodeString(-1785307749), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785307743), StringDecoder.DecodeString(-1785307724), FieldKind.Classic, Gender.Male, StringDecoder.DecodeString(-1785307812), True)
             AddWork(StringDecoder.DecodeString(-1785307796), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -393,17 +393,17 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785307975), StringDecoder.DecodeString(-1785308091), FieldKind.Ancient, Gender.Male, StringDecoder.DecodeString(-1785308061), True)
         AddWork(StringDecoder.DecodeString(-1785308045), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The only author in this tier whose fifth argument is String.Empty.
             RegisterAuthor(StringDecoder.DecodeString(-1785308114), StringDecoder.DecodeString(-1785307185), FieldKind.Ancient, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785307154), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785307150), StringDecoder.DecodeString(-1785307246), FieldKind.Modern, Gender.Male, StringDecoder.DecodeString(-1785307209), True)
             AddWork(StringDecoder.DecodeString(-1785307321), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785307285), StringDecoder.DecodeString(-1785307383), FieldKind.Modern, Gender.Male, StringDecoder.DecodeString(-1785307352), True)
             AddWork(StringDecoder.DecodeString(-1785307336), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -415,7 +415,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' List entry.
         AddWork(StringDecoder.DecodeString(-1785307403), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785326184), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785307502), ControlKind.Table, True, True, Alignment.Left, Nothing, String.Empty)
             ' ControlKind.List appears only here in these loaders.
             AddWork(StringDecoder.DecodeString(-1785307545), ControlKind.List, True, True, Alignment.Left, Nothing, String.Empty)
@@ -426,7 +426,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785326261), StringDecoder.DecodeString(-1785326253), FieldKind.Modern, Gender.Male, StringDecoder.DecodeString(-1785326211), True)
         AddWork(StringDecoder.DecodeString(-1785307530), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785326323), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785307622), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785307615), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
         End If

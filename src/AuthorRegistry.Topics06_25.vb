@@ -30,7 +30,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Each advanced-only block reads the difficulty from the main form again, so that form
         ' must be reachable for the whole build. Any value other than pokrocila skips the block,
         ' so the entries around it still run without it.
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785278094), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
 
@@ -40,7 +40,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785278450), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         ' At the advanced level this work comes between the work on the line above and the
         ' question below it. At other levels the question follows that work directly.
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785278424), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
         AddQuestion(StringDecoder.DecodeString(-1785278401), ChoiceKind.Single, True, Nothing, False)
@@ -52,7 +52,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         RegisterAuthor(StringDecoder.DecodeString(-1785277637), StringDecoder.DecodeString(-1785277749), FieldKind.samohl, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785277736), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785277737), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277724), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -61,7 +61,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785277889), StringDecoder.DecodeString(-1785276991), FieldKind.samohl, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785276976), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276959), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785276931), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277052), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277038), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785276737), StringDecoder.DecodeString(-1785276837), FieldKind.nesklonne, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785276830), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276903), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The third argument is False here. In BuildOptions, this is the only AddWork call
             ' that passes False there; BuildSimpleOptions uses False in several places.
             AddWork(StringDecoder.DecodeString(-1785276881), ControlKind.Standard, False, True, Alignment.None, Nothing, String.Empty)
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785325030), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785325017), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785324080), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785324043), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785324135), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785324114), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
@@ -113,13 +113,13 @@ Partial Public NotInheritable Class AuthorRegistry
         AddHero(StringDecoder.DecodeString(-1785324433), StringDecoder.DecodeString(-1785324432), True, True)
         ' This whole author and its work are added only at the advanced level. At other levels the
         ' author from the line above is followed directly by the next unconditional author.
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785324540), StringDecoder.DecodeString(-1785324503), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785324486), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
 
         ' This whole block is advanced-only. At other levels none of these four entries exist.
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785323523), StringDecoder.DecodeString(-1785323620), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785323586), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785323695), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' kind.
         RegisterAuthor(StringDecoder.DecodeString(-1785323744), StringDecoder.DecodeString(-1785323831), FieldKind.podst_meduz_atd_slabik, Gender.Male, StringDecoder.DecodeString(-1785323810), True)
         AddWork(StringDecoder.DecodeString(-1785270974), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785323794), StringDecoder.DecodeString(-1785323792), FieldKind.podst_meduz_atd_slabik, Gender.Male, StringDecoder.DecodeString(-1785323899), True)
             AddWork(StringDecoder.DecodeString(-1785323883), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -148,7 +148,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' moving it changes what it follows.
         AddText(StringDecoder.DecodeString(-1785327149), String.Empty)
         AddHero(StringDecoder.DecodeString(-1785327608), StringDecoder.DecodeString(-1785327591), True, True)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785327575), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785327567), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785326632), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
@@ -162,7 +162,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' At other levels two heroes follow the author's work. The advanced block adds three more,
         ' for five.
         AddHero(StringDecoder.DecodeString(-1785326739), StringDecoder.DecodeString(-1785326724), True, True)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Both arguments use the same key, so this hero receives the same string twice.
             AddHero(StringDecoder.DecodeString(-1785326833), StringDecoder.DecodeString(-1785326833), True, True)
             AddHero(StringDecoder.DecodeString(-1785326828), StringDecoder.DecodeString(-1785326812), True, True)
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785326314), StringDecoder.DecodeString(-1785326383), FieldKind.neurcity, Gender.Male, String.Empty, False)
         AddQuestion(StringDecoder.DecodeString(-1785326438), ChoiceKind.Single, True, Nothing, False)
 
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The same keys are used in BuildSimpleOptions, where the block is also advanced-only.
             ' Edit both places together. This author's fifth argument key also appears in
             ' BuildSimpleOptions on a different author.
@@ -211,7 +211,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' the end of this method and the matching work in BuildSimpleOptions.
         AddWork(StringDecoder.DecodeString(-1785325796), ControlKind.Combined, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785325877), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785325854), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785325945), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -246,7 +246,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' At the advanced level the work inside the block below comes before the two unconditional
         ' works. So the position of these works differs between levels.
         RegisterAuthor(StringDecoder.DecodeString(-1785320914), StringDecoder.DecodeString(-1785319997), FieldKind.neurcity, Gender.Male, StringDecoder.DecodeString(-1785319944), True)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785320056), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
         AddWork(StringDecoder.DecodeString(-1785320058), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
@@ -257,7 +257,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785320013), StringDecoder.DecodeString(-1785320092), FieldKind.neurcity, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785320145), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785320242), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785320199), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
         ' This is one of the authors registered with False as the last argument. It still has one
@@ -315,7 +315,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785322619), StringDecoder.DecodeString(-1785322581), FieldKind.neurcity, Gender.Male, String.Empty, False)
         AddQuestion(StringDecoder.DecodeString(-1785322575), ChoiceKind.Single, True, Nothing, False)
 
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785322698), StringDecoder.DecodeString(-1785322769), FieldKind.neurcity, Gender.Male, String.Empty, False)
             AddQuestion(StringDecoder.DecodeString(-1785322880), ChoiceKind.Single, True, Nothing, False)
         End If
@@ -332,7 +332,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785322477), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785321534), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785321515), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785321590), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785321655), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -345,21 +345,21 @@ Partial Public NotInheritable Class AuthorRegistry
         ' This author has three works at every level and six at the advanced level. The advanced
         ' ones all pass False as the third argument.
         AddWork(StringDecoder.DecodeString(-1785331135), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785331158), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785330223), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785330192), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785321821), StringDecoder.DecodeString(-1785321806), FieldKind.cizi, Gender.Male, StringDecoder.DecodeString(-1785321913), True)
         AddWork(StringDecoder.DecodeString(-1785321897), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785321863), StringDecoder.DecodeString(-1785321942), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785316909), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785316980), StringDecoder.DecodeString(-1785316933), FieldKind.cizi, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785317014), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
 
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785317103), StringDecoder.DecodeString(-1785317182), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785317239), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -369,7 +369,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785325722), StringDecoder.DecodeString(-1785325816), FieldKind.neurcity, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785325796), ControlKind.Combined, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785325877), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785325854), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785325945), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
@@ -377,19 +377,19 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785317308), StringDecoder.DecodeString(-1785317278), FieldKind.neurcity, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785317374), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785317331), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785316410), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785316361), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785316438), StringDecoder.DecodeString(-1785316531), FieldKind.neurcity, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785316511), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785316582), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
 
         ' At the advanced level this adds two whole authors. The second one matches the
         ' advanced-only block in BuildOptions key for key.
-        If MyServices.GetForms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785316555), StringDecoder.DecodeString(-1785316638), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785316695), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785316790), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)

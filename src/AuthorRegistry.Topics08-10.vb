@@ -45,7 +45,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' levelValue and Level play no part in it, and the setting is read again at every check
         ' rather than once per build. This author gets 7 works at the basic level and 7 + 9 = 16
         ' at the advanced level.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785218556), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785218541), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785218524), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -64,7 +64,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785217892), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217871), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217958), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785217941), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785217926), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785218029), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -77,7 +77,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785217103), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217198), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217159), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785217254), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785303592), StringDecoder.DecodeString(-1785303555), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785217231), True)
@@ -89,7 +89,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785217301), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217295), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217378), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785217374), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785217360), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785217455), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -99,7 +99,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785220631), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785220611), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785220736), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785220697), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220776), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220857), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -122,7 +122,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785319924), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         ' At the advanced level this author ends up with 2 + 4 = 6 works; the question is added at
         ' every level.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785221076), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220147), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220114), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -153,7 +153,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785220229), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785269796), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785323107), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785220341), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220345), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785220331), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -164,14 +164,14 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
         ' At the basic level the whole author, with its single ListBox work, is skipped. The next
         ' author then follows directly after the works above.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785220375), StringDecoder.DecodeString(-1785220454), FieldKind.Literature, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785220537), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785220501), StringDecoder.DecodeString(-1785220482), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785220601), True)
         AddWork(StringDecoder.DecodeString(-1785220585), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785220550), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785219648), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219697), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219764), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -180,7 +180,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785219727), StringDecoder.DecodeString(-1785219833), FieldKind.Literature, Gender.zena, StringDecoder.DecodeString(-1785319764), True)
         AddWork(StringDecoder.DecodeString(-1785219795), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785219779), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785219878), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219857), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785220070), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785220035), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785219127), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785219090), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219191), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219168), ControlKind.ListBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -202,14 +202,14 @@ Partial Public NotInheritable Class AuthorRegistry
         ' One work at every level. The two advanced blocks below add five more.
         RegisterAuthor(StringDecoder.DecodeString(-1785219261), StringDecoder.DecodeString(-1785219221), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785219214), True)
         AddWork(StringDecoder.DecodeString(-1785219326), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785219269), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219391), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' This second advanced block still follows the author registered before the previous
         ' block, because no RegisterAuthor call comes between them. At the advanced level that
         ' author gets 1 + 2 + 3 = 6 works; at the basic level it gets 1.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785219342), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219433), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219408), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785214510), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785214492), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785214563), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785214557), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785214632), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785214610), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -228,7 +228,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' taken from that entry. Unlike there, the fifth argument is empty.
         RegisterAuthor(StringDecoder.DecodeString(-1785319489), StringDecoder.DecodeString(-1785319598), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785218426), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785218393), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' Same author identifiers as the female author in BuildFirstSection, including the fifth
@@ -237,7 +237,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785217834), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217795), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217958), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785217926), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785214593), StringDecoder.DecodeString(-1785214690), FieldKind.Literature, Gender.Male, String.Empty, True)
@@ -248,7 +248,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' empty. Its one work is one of that entry's TextBox works.
         RegisterAuthor(StringDecoder.DecodeString(-1785320340), StringDecoder.DecodeString(-1785320321), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785218178), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The whole author and both its works exist only at the advanced level.
             RegisterAuthor(StringDecoder.DecodeString(-1785214784), StringDecoder.DecodeString(-1785214738), FieldKind.Literature, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785214847), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -262,14 +262,14 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785323245), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785213998), StringDecoder.DecodeString(-1785214073), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785214132), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785214118), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785214105), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' No work or question is added right after this author at the basic level. The work after
         ' the advanced block is its only entry there.
         RegisterAuthor(StringDecoder.DecodeString(-1785214196), StringDecoder.DecodeString(-1785214163), FieldKind.Literature, Gender.Male, String.Empty, True)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Both this author's question and its first work exist only at the advanced level. At
             ' the basic level the author is registered with no question and gets just the one work
             ' added after the block. The work added at every level therefore comes last at the
@@ -287,7 +287,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785217103), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217198), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785217159), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785217254), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785214454), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -309,7 +309,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785213483), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785213465), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785213558), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785213545), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785213530), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785213613), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -327,14 +327,14 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785213715), ChoiceKind.Multiple, False, New String() {StringDecoder.DecodeString(-1785213483), StringDecoder.DecodeString(-1785213465), StringDecoder.DecodeString(-1785213558)}, True)
         RegisterAuthor(StringDecoder.DecodeString(-1785213874), StringDecoder.DecodeString(-1785213865), FieldKind.Drama, Gender.Male, StringDecoder.DecodeString(-1785213825), True)
         AddWork(StringDecoder.DecodeString(-1785213937), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785213934), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785213895), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785213897), StringDecoder.DecodeString(-1785212985), FieldKind.Drama, Gender.Male, StringDecoder.DecodeString(-1785212970), True)
         AddWork(StringDecoder.DecodeString(-1785212954), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785212942), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785213053), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785213022), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -350,12 +350,12 @@ Partial Public NotInheritable Class AuthorRegistry
         ' one work at every level.
         RegisterAuthor(StringDecoder.DecodeString(-1785328325), StringDecoder.DecodeString(-1785328416), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785213273), True)
         AddWork(StringDecoder.DecodeString(-1785328465), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785328517), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785213257), StringDecoder.DecodeString(-1785213316), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785213381), True)
         AddWork(StringDecoder.DecodeString(-1785216565), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785216559), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785216528), StringDecoder.DecodeString(-1785216601), FieldKind.Philosophy, Gender.Male, String.Empty, True)
@@ -365,7 +365,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785216874), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785216949), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785216953), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785216898), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' At the advanced level this author gets 4 + 3 = 7 works, one of them a CheckBox, unlike
@@ -375,7 +375,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785216124), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785216095), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785216067), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785216168), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785216151), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785216246), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -383,31 +383,31 @@ Partial Public NotInheritable Class AuthorRegistry
         ' From here on the Religion, Art and both Music authors exist only at the advanced level.
         ' At the basic level this section goes straight from the Philosophy authors to the Science
         ' author.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785216239), StringDecoder.DecodeString(-1785216200), FieldKind.Religion, Gender.Male, StringDecoder.DecodeString(-1785216315), True)
             AddWork(StringDecoder.DecodeString(-1785216299), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785216268), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785216380), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785216341), StringDecoder.DecodeString(-1785216324), FieldKind.Art, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785216445), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' No author is registered here, so in call order these two works come right after the Art
         ' author registered in the block above. Both blocks test the same setting, so neither runs
         ' at the basic level. These works are never added without that author before them.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785216420), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785216404), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The only female author in this section. It is also one of only two Music authors,
             ' both of them advanced-only.
             RegisterAuthor(StringDecoder.DecodeString(-1785216400), StringDecoder.DecodeString(-1785216488), FieldKind.Music, Gender.zena, StringDecoder.DecodeString(-1785216480), True)
             AddWork(StringDecoder.DecodeString(-1785216464), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785215548), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' All six works of this author are advanced-only, like the author itself.
             RegisterAuthor(StringDecoder.DecodeString(-1785215532), StringDecoder.DecodeString(-1785215502), FieldKind.Music, Gender.Male, StringDecoder.DecodeString(-1785215595), True)
             AddWork(StringDecoder.DecodeString(-1785215579), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)

@@ -20,25 +20,25 @@ Partial Public NotInheritable Class AuthorRegistry
 		' SET_OBTIZNOST is read again from Form1 at every check rather than once per build. The
 		' basic and advanced parts of one build agree only while the setting stays the same for
 		' the whole call.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785215054), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785215054), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' This advanced-only speaker is the only one here that passes the same id twice, an empty
 		' fifth argument and False. No AddWork follows it before the next speaker.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785215121), StringDecoder.DecodeString(-1785215121), CType(5, FieldKind), Gender.Male, "", False)
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785215121), StringDecoder.DecodeString(-1785215121), CType(5, FieldKind), Gender.Male, "", False)
 		' Its first id is also one of the question's choices below.
 		RegisterAuthor(StringDecoder.DecodeString(-1785215116), StringDecoder.DecodeString(-1785215208), CType(5, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785215185), True)
 		AddWork(StringDecoder.DecodeString(-1785215169), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785215278), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785215351), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785215344), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
 		RegisterAuthor(StringDecoder.DecodeString(-1785215297), StringDecoder.DecodeString(-1785215422), CType(5, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785215381), True)
 		AddWork(StringDecoder.DecodeString(-1785215365), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785215475), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785215446), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785215446), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' Under pokrocila this adds a whole speaker plus one work. On the basic difficulty neither
 		' is added.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785215430), StringDecoder.DecodeString(-1785210429), CType(5, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785210389), True)
 			AddWork(StringDecoder.DecodeString(-1785210373), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -49,23 +49,23 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddQuestion(StringDecoder.DecodeString(-1785210493), CType(0, ChoiceKind), False, New String() {StringDecoder.DecodeString(-1785215121), StringDecoder.DecodeString(-1785215035), StringDecoder.DecodeString(-1785215430), StringDecoder.DecodeString(-1785215297), StringDecoder.DecodeString(-1785215116)}, False)
 		RegisterAuthor(StringDecoder.DecodeString(-1785210622), StringDecoder.DecodeString(-1785210601), CType(3, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785210566), True)
 		AddWork(StringDecoder.DecodeString(-1785210678), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210657), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210657), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' This speaker's basic works use ControlKind 2, while the works around it use 1.
 		RegisterAuthor(StringDecoder.DecodeString(-1785210653), StringDecoder.DecodeString(-1785210635), CType(2, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785210746), True)
 		AddWork(StringDecoder.DecodeString(-1785210730), CType(2, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785210805), CType(2, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' Unlike this speaker's two basic works, this advanced-only work uses ControlKind 0.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210762), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210762), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785210864), StringDecoder.DecodeString(-1785210821), CType(4, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785209915), True)
 		AddWork(StringDecoder.DecodeString(-1785209899), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785209863), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785209978), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785209939), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785209936), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785210021), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785210006), StringDecoder.DecodeString(-1785210089), CType(4, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785210154), True)
 			AddWork(StringDecoder.DecodeString(-1785210138), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -74,11 +74,11 @@ Partial Public NotInheritable Class AuthorRegistry
 		RegisterAuthor(StringDecoder.DecodeString(-1785310496), StringDecoder.DecodeString(-1785310475), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785210219), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785310644), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785310639), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785310639), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785310994), StringDecoder.DecodeString(-1785311101), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785311066), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785311151), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785311171), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785311171), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785310364), StringDecoder.DecodeString(-1785310439), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785310525), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785310406), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
@@ -89,7 +89,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddWork(StringDecoder.DecodeString(-1785210190), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785223001), CType(2, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785310075), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210283), CType(2, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785210283), CType(2, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' Passed False like the advanced-only speaker near the top. The question follows directly,
 		' with no AddWork in between.
 		RegisterAuthor(StringDecoder.DecodeString(-1785310776), StringDecoder.DecodeString(-1785310761), CType(0, FieldKind), Gender.Male, "", False)
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddQuestion(StringDecoder.DecodeString(-1785210258), CType(0, ChoiceKind), True, Nothing, False)
 		RegisterAuthor(StringDecoder.DecodeString(-1785310142), StringDecoder.DecodeString(-1785310085), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785310190), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785309223), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785306926), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -121,7 +121,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		' Its first id is also the first choice of the question further down.
 		RegisterAuthor(StringDecoder.DecodeString(-1785209487), StringDecoder.DecodeString(-1785209570), CType(3, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785209552), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785209659), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785209659), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785209629), StringDecoder.DecodeString(-1785209720), CType(3, FieldKind), Gender.Male, "", True)
 		' Same Nothing/True form as the open question in the intro set. It comes right after the
 		' speaker and before that speaker's works.
@@ -129,11 +129,11 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddWork(StringDecoder.DecodeString(-1785209840), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785209817), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785208884), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785208849), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785208849), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785208838), StringDecoder.DecodeString(-1785208957), CType(3, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785208918), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785209019), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785208990), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785209075), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -144,14 +144,14 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddWork(StringDecoder.DecodeString(-1785209096), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785209191), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785226538), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785226437), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785209158), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785209251), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
 		' Its first id is the fourth choice of the question below, even though the speaker is
 		' added only under pokrocila.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785209334), StringDecoder.DecodeString(-1785209327), CType(5, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785209306), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -161,25 +161,25 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddQuestion(StringDecoder.DecodeString(-1785209289), CType(0, ChoiceKind), False, New String() {StringDecoder.DecodeString(-1785209487), StringDecoder.DecodeString(-1785212492), StringDecoder.DecodeString(-1785226382), StringDecoder.DecodeString(-1785209334), StringDecoder.DecodeString(-1785208838)}, False)
 		' This advanced-only speaker is registered after the question, so its id is not among the
 		' question's choices.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785212582), StringDecoder.DecodeString(-1785212573), CType(3, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785212661), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
 		RegisterAuthor(StringDecoder.DecodeString(-1785212653), StringDecoder.DecodeString(-1785212634), CType(3, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785212721), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785212692), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785212692), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785212793), StringDecoder.DecodeString(-1785212755), CType(3, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785212750), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785212863), StringDecoder.DecodeString(-1785212844), CType(5, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785212805), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
 		RegisterAuthor(StringDecoder.DecodeString(-1785212900), StringDecoder.DecodeString(-1785212893), CType(5, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785211960), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785211945), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785211912), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785211985), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -190,18 +190,18 @@ Partial Public NotInheritable Class AuthorRegistry
 		RegisterAuthor(StringDecoder.DecodeString(-1785212203), StringDecoder.DecodeString(-1785212186), CType(1, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785221374), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785212275), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785212258), StringDecoder.DecodeString(-1785212233), CType(1, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785212320), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785212304), StringDecoder.DecodeString(-1785212375), CType(1, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785211454), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
 		RegisterAuthor(StringDecoder.DecodeString(-1785211415), StringDecoder.DecodeString(-1785211407), CType(4, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785211493), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785211488), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			AddWork(StringDecoder.DecodeString(-1785211559), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785211540), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 			AddWork(StringDecoder.DecodeString(-1785211645), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
@@ -209,7 +209,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		RegisterAuthor(StringDecoder.DecodeString(-1785211612), StringDecoder.DecodeString(-1785211707), CType(5, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785211678), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785211661), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785211774), StringDecoder.DecodeString(-1785211754), CType(4, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785211716), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
@@ -222,15 +222,15 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddHero(StringDecoder.DecodeString(-1785211901), StringDecoder.DecodeString(-1785211888), True, True)
 		AddWork(StringDecoder.DecodeString(-1785211872), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785211849), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785210941), StringDecoder.DecodeString(-1785210921), CType(5, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785210883), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			RegisterAuthor(StringDecoder.DecodeString(-1785210976), StringDecoder.DecodeString(-1785210958), CType(2, FieldKind), Gender.Male, "", True)
 			AddWork(StringDecoder.DecodeString(-1785211065), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		End If
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
 			' The only speaker in this set passed Gender.Female. It is added only under pokrocila.
 			RegisterAuthor(StringDecoder.DecodeString(-1785211052), StringDecoder.DecodeString(-1785211012), CType(2, FieldKind), Gender.Female, "", True)
 			AddWork(StringDecoder.DecodeString(-1785211132), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddWork(StringDecoder.DecodeString(-1785329931), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785330023), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' Added only under pokrocila, yet the question below always lists it as a choice.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785325129), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785325129), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785330026), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785330089), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' The six choices are the speaker's works above except the first, reordered. The fifth is
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		RegisterAuthor(StringDecoder.DecodeString(-1785211115), StringDecoder.DecodeString(-1785211100), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785211082), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		AddWork(StringDecoder.DecodeString(-1785211177), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785211138), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785211138), CType(1, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785307113), StringDecoder.DecodeString(-1785307086), CType(0, FieldKind), Gender.Male, "", True)
 		' Like any CType to an Enum, the cast does not check that 10 is a defined ControlKind
 		' member.
@@ -310,7 +310,7 @@ Partial Public NotInheritable Class AuthorRegistry
 		AddWork(StringDecoder.DecodeString(-1785205734), CType(10, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		' Added only under pokrocila. It is the only conditional call after the question in this
 		' method.
-		If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785205720), CType(10, ControlKind), True, True, CType(0, Alignment), Nothing, "")
+		If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then AddWork(StringDecoder.DecodeString(-1785205720), CType(10, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 		RegisterAuthor(StringDecoder.DecodeString(-1785205705), StringDecoder.DecodeString(-1785204776), CType(0, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785204753), CType(10, ControlKind), True, True, CType(0, Alignment), Nothing, "")
 	End Sub

@@ -24,7 +24,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785228541), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         ' The difficulty is read again at every check instead of once per build. All blocks in one
         ' call see the same setting only while SET_OBTIZNOST is not changed during the build.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785228600), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
@@ -32,31 +32,31 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785228659), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785228614), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785228707), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785228678), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         RegisterAuthor(StringDecoder.DecodeString(-1785228785), StringDecoder.DecodeString(-1785228764), FieldKind.hrdina, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785307154), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785227823), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785227892), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         RegisterAuthor(StringDecoder.DecodeString(-1785227873), StringDecoder.DecodeString(-1785227848), FieldKind.hrdina, Gender.Male, String.Empty, True)
         ' The question is added before this author's first work, and only on advanced difficulty.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddQuestion(StringDecoder.DecodeString(-1785227941), ChoiceKind.v_namitka, True, Nothing, False)
         End If
         AddWork(StringDecoder.DecodeString(-1785228080), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785228049), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785228158), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         RegisterAuthor(StringDecoder.DecodeString(-1785228138), StringDecoder.DecodeString(-1785228100), FieldKind.hrdina, Gender.zena, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785228222), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The whole author is advanced-only, and its works sit inside the same block. The next
             ' unconditional call is a new RegisterAuthor. Because of that, on base difficulty no
             ' work lands under the author registered before this block. An unconditional AddWork
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785228179), StringDecoder.DecodeString(-1785228284), FieldKind.hrdina, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785228239), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785227327), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
@@ -82,10 +82,10 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785306460), StringDecoder.DecodeString(-1785306442), FieldKind.hrdina, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785306534), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785227445), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785227439), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Same shape as the advanced-only author above: the author and its work share one
             ' block, and the next unconditional call registers a new author.
             RegisterAuthor(StringDecoder.DecodeString(-1785227399), StringDecoder.DecodeString(-1785227492), FieldKind.hrdina, Gender.Male, String.Empty, True)
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785227734), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785222707), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' AddCzechPlace appears only here in the file, and only on advanced difficulty.
             AddCzechPlace(StringDecoder.DecodeString(-1785316224), True)
             AddCzechPlace(StringDecoder.DecodeString(-1785222676), True)
@@ -159,7 +159,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785320914), StringDecoder.DecodeString(-1785319997), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785319944), True)
         ' This advanced-only work sits before this author's base works. Removing the check would
         ' change the order of works, not just their number.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785320056), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         AddWork(StringDecoder.DecodeString(-1785320058), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
@@ -171,7 +171,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785320242), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785320199), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
@@ -192,7 +192,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' passes String.Empty for the same author.
         RegisterAuthor(StringDecoder.DecodeString(-1785228785), StringDecoder.DecodeString(-1785228764), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785223078), True)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223062), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
@@ -207,7 +207,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785223165), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223122), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223117), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785222206), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
@@ -216,17 +216,17 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' Three advanced-only authors follow in separate blocks, each holding its own works. None
         ' leaves works to be picked up by the unconditional author that follows.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785222152), StringDecoder.DecodeString(-1785222267), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785222226), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785222319), StringDecoder.DecodeString(-1785222274), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785222381), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785222342), StringDecoder.DecodeString(-1785222439), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785222408), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785222518), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
@@ -254,7 +254,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785221704), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785221795), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785221779), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785221762), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
@@ -283,13 +283,13 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785221832), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785303474), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         ' Advanced-only author. Its work is in the same block, and the next unconditional call is
         ' a RegisterAuthor.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785221925), StringDecoder.DecodeString(-1785221892), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785221993), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -308,7 +308,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785221150), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' This hero is added only on advanced difficulty. Works before and after it follow the
             ' same author whether or not it is added.
             AddHero(StringDecoder.DecodeString(-1785221131), StringDecoder.DecodeString(-1785221243), True, True)
@@ -340,14 +340,14 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785221491), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785221488), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785221451), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         ' Advanced-only author with its single work inside the block. The unconditional
         ' RegisterAuthor after it keeps the next works separate.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785221534), StringDecoder.DecodeString(-1785221518), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785221628), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -358,13 +358,13 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224816), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785224777), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785224850), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         ' Advanced-only author with two works, both inside the block.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785224931), StringDecoder.DecodeString(-1785224900), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785224993), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785225086), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -398,7 +398,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224215), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' In BuildCoreOptions this same argument is a base-difficulty work. Here it is added
             ' only on advanced difficulty.
             AddWork(StringDecoder.DecodeString(-1785228239), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -406,7 +406,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' Advanced-only author. The unconditional RegisterAuthor right after it starts a new
         ' author for the base works.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785233073), StringDecoder.DecodeString(-1785233070), FieldKind.hrdina, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785224207), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -444,7 +444,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224476), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785224571), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785224628), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785224693), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -458,7 +458,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785223688), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223781), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223773), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223745), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -484,7 +484,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' with ControlKind.v_pohladitit.
         AddWork(StringDecoder.DecodeString(-1785227823), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785224020), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785224123), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -500,7 +500,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785223230), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223183), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223278), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223264), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -518,7 +518,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785223485), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223457), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223444), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -531,7 +531,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785223605), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785223670), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785223657), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785218612), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -540,7 +540,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' The only author in the file with FieldKind.vedec, and it is added only on advanced
         ' difficulty. Its question comes after its work, unlike the ones in BuildCoreOptions and
         ' BuildDisplayOptions.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785218579), StringDecoder.DecodeString(-1785218571), FieldKind.vedec, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785218657), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddQuestion(StringDecoder.DecodeString(-1785218652), ChoiceKind.v_namitka, True, Nothing, False)
@@ -554,13 +554,13 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddQuestion(StringDecoder.DecodeString(-1785218832), ChoiceKind.v_namitka, True, Nothing, False)
 
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785218881), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
         ' The last entry of the method is an advanced-only author. Nothing follows it, so on base
         ' difficulty the method ends with the author registered above.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785218986), StringDecoder.DecodeString(-1785218950), FieldKind.filozof, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785219071), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If

@@ -5,17 +5,17 @@ Partial Public NotInheritable Class AuthorRegistry
         Dim related As String = String.Empty
         ' SelectedIndex is one-based, so the author row is SelectedIndex - 1. A work is keyed by
         ' that row, the separator and its name, so one title can exist once per author.
-        existing = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_aut_dila.ToArray(), (SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & name))
+        existing = CShort(Array.IndexOf(My.Forms.Form1.arr_aut_dila.ToArray(), (SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & name))
         If existing = -1 Then
             ' Before the add, dila.Count is the index the new row will get, so other rows can
             ' already store it as a link.
-            ListIndex = CShort(MyServices.GetForms().Form1.dila.Count)
+            ListIndex = CShort(My.Forms.Form1.dila.Count)
             ' Works with the same title, by any author, are linked both ways: each old row's
             ' column 7 gets the new index, and the new row's related list gets each old index.
-            If Array.IndexOf(MyServices.GetForms().Form1.arr_dila.ToArray(), name) > -1 Then
-                For index As Short = 0 To MyServices.GetForms().Form1.arr_dila.Count - 1
-                    If MyServices.GetForms().Form1.arr_dila(index) = name Then
-                        MyServices.GetForms().Form1.dila(index)(7) &= IIf(MyServices.GetForms().Form1.dila(index)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+            If Array.IndexOf(My.Forms.Form1.arr_dila.ToArray(), name) > -1 Then
+                For index As Short = 0 To My.Forms.Form1.arr_dila.Count - 1
+                    If My.Forms.Form1.arr_dila(index) = name Then
+                        My.Forms.Form1.dila(index)(7) &= IIf(My.Forms.Form1.dila(index)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
                         related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & index
                     End If
                 Next
@@ -23,10 +23,10 @@ Partial Public NotInheritable Class AuthorRegistry
             ' The not-drawn count rises only for new works. A repeated call for an existing work
             ' leaves it unchanged.
             If Not drawn Then
-                MyServices.GetForms().Form1.pocet_netazanych_del += 1
+                My.Forms.Form1.pocet_netazanych_del += 1
             End If
-            MyServices.GetForms().Form1.arr_aut_dila.Add((SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & name.ToString)
-            MyServices.GetForms().Form1.arr_dila.Add(name)
+            My.Forms.Form1.arr_aut_dila.Add((SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & name.ToString)
+            My.Forms.Form1.arr_dila.Add(name)
             Select Case align
                 Case Alignment.None
                 ' Links to the last row added, whose index is ListIndex - 1 here because ListIndex
@@ -34,17 +34,17 @@ Partial Public NotInheritable Class AuthorRegistry
                 ' column 10 also gets the new index.
                 Case Alignment.PreviousWork
                     related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
-                    MyServices.GetForms().Form1.dila(ListIndex - 1)(7) &= IIf(MyServices.GetForms().Form1.dila(ListIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
-                    If SelectedIndex - 1 <> MyServices.GetForms().Form1.dila(ListIndex - 1)(6) Then
-                        MyServices.GetForms().Form1.autori(MyServices.GetForms().Form1.dila(ListIndex - 1)(6))(10) &= IIf(MyServices.GetForms().Form1.autori(MyServices.GetForms().Form1.dila(ListIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    My.Forms.Form1.dila(ListIndex - 1)(7) &= IIf(My.Forms.Form1.dila(ListIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    If SelectedIndex - 1 <> My.Forms.Form1.dila(ListIndex - 1)(6) Then
+                        My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
                     End If
                 ' Same linking as PreviousWork, but the target row comes from ListCount, which
                 ' callers set.
                 Case Alignment.ListedWork
                     related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListCount - 1).ToString
-                    MyServices.GetForms().Form1.dila(ListCount - 1)(7) &= IIf(MyServices.GetForms().Form1.dila(ListCount - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
-                    If SelectedIndex - 1 <> MyServices.GetForms().Form1.dila(ListCount - 1)(6) Then
-                        MyServices.GetForms().Form1.autori(MyServices.GetForms().Form1.dila(ListCount - 1)(6))(10) &= IIf(MyServices.GetForms().Form1.autori(MyServices.GetForms().Form1.dila(ListCount - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    My.Forms.Form1.dila(ListCount - 1)(7) &= IIf(My.Forms.Form1.dila(ListCount - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    If SelectedIndex - 1 <> My.Forms.Form1.dila(ListCount - 1)(6) Then
+                        My.Forms.Form1.autori(My.Forms.Form1.dila(ListCount - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(ListCount - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
                     End If
                 Case Alignment.Custom
                     If references <> Nothing Then
@@ -57,15 +57,15 @@ Partial Public NotInheritable Class AuthorRegistry
                             If parts(partIndex) <> String.Empty Then
                                 Dim pair() As String = parts(partIndex).ToString.Split("_"c)
                                 If pair(0) = String.Empty Then
-                                    For workIndex As Short = 0 To MyServices.GetForms().Form1.arr_dila.Count - 1
-                                        If MyServices.GetForms().Form1.arr_dila(workIndex) = pair(1) Then
+                                    For workIndex As Short = 0 To My.Forms.Form1.arr_dila.Count - 1
+                                        If My.Forms.Form1.arr_dila(workIndex) = pair(1) Then
                                             related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & workIndex.ToString
                                         End If
                                     Next
                                 ElseIf pair(1) = String.Empty Then
-                                    Dim authorIndex As Short = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_autori.ToArray(), pair(0)))
+                                    Dim authorIndex As Short = CShort(Array.IndexOf(My.Forms.Form1.arr_autori.ToArray(), pair(0)))
                                     If authorIndex > -1 Then
-                                        Dim works() As String = Split(MyServices.GetForms().Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
+                                        Dim works() As String = Split(My.Forms.Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
                                         For workIndex As Short = 0 To works.Length - 1
                                             If works(workIndex) <> String.Empty Then
                                                 related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workIndex)
@@ -73,9 +73,9 @@ Partial Public NotInheritable Class AuthorRegistry
                                         Next
                                     End If
                                 Else
-                                    Dim authorPosition As Short = CShort(Array.IndexOf(MyServices.GetForms().Form1.arr_autori.ToArray(), pair(0)))
+                                    Dim authorPosition As Short = CShort(Array.IndexOf(My.Forms.Form1.arr_autori.ToArray(), pair(0)))
                                     If authorPosition > -1 Then
-                                        related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & Array.IndexOf(MyServices.GetForms().Form1.arr_aut_dila.ToArray(), authorPosition & StringDecoder.DecodeString(-1785297612) & pair(1))
+                                        related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & Array.IndexOf(My.Forms.Form1.arr_aut_dila.ToArray(), authorPosition & StringDecoder.DecodeString(-1785297612) & pair(1))
                                     End If
                                 End If
                             End If
@@ -84,16 +84,16 @@ Partial Public NotInheritable Class AuthorRegistry
             End Select
             ' Row layout: 0 label, 1 name, 2 kind, 3 flag, 4 drawn, 5 level, 6 author row, 7
             ' related indices, 8 empty, 9 note.
-            MyServices.GetForms().Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Level), CStr(SelectedIndex - 1), related, String.Empty, note})
+            My.Forms.Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Level), CStr(SelectedIndex - 1), related, String.Empty, note})
             ' After the add, ListIndex = dila.Count, so ListIndex - 1 is the new row. AddQuestion
             ' and AddText rely on this.
-            ListIndex = CShort(MyServices.GetForms().Form1.dila.Count)
-            MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(1) = CInt(MyServices.GetForms().Form1.pocet_vseho_dobe(Level)(1)) + 1
+            ListIndex = CShort(My.Forms.Form1.dila.Count)
+            My.Forms.Form1.pocet_vseho_dobe(Level)(1) = CInt(My.Forms.Form1.pocet_vseho_dobe(Level)(1)) + 1
             If SelectedIndex > 0 Then
                 ' Column 8 is the author's work count and column 9 lists their work indices.
-                MyServices.GetForms().Form1.autori(SelectedIndex - 1)(8) = CStr(CInt(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(8)) + 1)
-                MyServices.GetForms().Form1.autori(SelectedIndex - 1)(9) &= IIf(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(9) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
-                MyServices.GetForms().Form1.autori(SelectedIndex - 1)(10) &= IIf(MyServices.GetForms().Form1.autori(SelectedIndex - 1)(10) <> String.Empty And related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & related
+                My.Forms.Form1.autori(SelectedIndex - 1)(8) = CStr(CInt(My.Forms.Form1.autori(SelectedIndex - 1)(8)) + 1)
+                My.Forms.Form1.autori(SelectedIndex - 1)(9) &= IIf(My.Forms.Form1.autori(SelectedIndex - 1)(9) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
+                My.Forms.Form1.autori(SelectedIndex - 1)(10) &= IIf(My.Forms.Form1.autori(SelectedIndex - 1)(10) <> String.Empty And related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & related
             End If
         Else
             ' The work is already stored for this author, so no row is added. ListIndex is set one
@@ -155,8 +155,8 @@ Partial Public NotInheritable Class AuthorRegistry
                     For answerIndex As Short = 0 To answers.Length - 1
                         ' Each answer name is replaced by every author row that matches it. A name
                         ' with no match adds nothing, so the result can be empty.
-                        For authorIndex As Short = 0 To MyServices.GetForms().Form1.autori.Count - 1
-                            If MyServices.GetForms().Form1.autori(authorIndex)(1) = answers(answerIndex).ToString Then
+                        For authorIndex As Short = 0 To My.Forms.Form1.autori.Count - 1
+                            If My.Forms.Form1.autori(authorIndex)(1) = answers(answerIndex).ToString Then
                                 authorMatches.Add(authorIndex.ToString)
                             End If
                         Next
@@ -166,10 +166,10 @@ Partial Public NotInheritable Class AuthorRegistry
                     category = StringDecoder.DecodeString(-1785297130)
                     Dim workMatches As New ArrayList
                     For answerIndex As Short = 0 To answers.Length - 1
-                        For workIndex As Short = 0 To MyServices.GetForms().Form1.dila.Count - 1
+                        For workIndex As Short = 0 To My.Forms.Form1.dila.Count - 1
                             ' Only works with the current label or no label count as matches, so a
                             ' title used under another label is not picked.
-                            If (MyServices.GetForms().Form1.dila(workIndex)(0) = CurrentLabel Or MyServices.GetForms().Form1.dila(workIndex)(0) = String.Empty) And MyServices.GetForms().Form1.dila(workIndex)(1) = answers(answerIndex).ToString Then
+                            If (My.Forms.Form1.dila(workIndex)(0) = CurrentLabel Or My.Forms.Form1.dila(workIndex)(0) = String.Empty) And My.Forms.Form1.dila(workIndex)(1) = answers(answerIndex).ToString Then
                                 workMatches.Add(workIndex.ToString)
                             End If
                         Next
@@ -188,14 +188,14 @@ Partial Public NotInheritable Class AuthorRegistry
         found = False
         ' Questions are unique by text in column 2. A later duplicate is dropped, and the first
         ' one keeps its answers.
-        For questionIndex As Short = 0 To MyServices.GetForms().Form1.Questions.Count - 1
-            If MyServices.GetForms().Form1.Questions(questionIndex)(2) = text Then
+        For questionIndex As Short = 0 To My.Forms.Form1.Questions.Count - 1
+            If My.Forms.Form1.Questions(questionIndex)(2) = text Then
                 found = True
                 Exit For
             End If
         Next
         If Not found Then
-            MyServices.GetForms().Form1.Questions.Add(New String() {StringDecoder.DecodeString(-1785283142), category, text, answerIndexes, CStr(Level), CStr(IIf(flag, StringDecoder.DecodeString(-1785295198), StringDecoder.DecodeString(-1785295118)))})
+            My.Forms.Form1.Questions.Add(New String() {StringDecoder.DecodeString(-1785283142), category, text, answerIndexes, CStr(Level), CStr(IIf(flag, StringDecoder.DecodeString(-1785295198), StringDecoder.DecodeString(-1785295118)))})
         End If
     End Sub
 
@@ -217,41 +217,41 @@ Partial Public NotInheritable Class AuthorRegistry
             allItems.Add(Pivot)
             ' Items are appended and Pivot advances even when the selection name is a duplicate.
             ' This keeps Pivot equal to each item's position in the list.
-            MyServices.GetForms().Form1.polozky_vyberu.Add(itemTexts(itemIndex))
+            My.Forms.Form1.polozky_vyberu.Add(itemTexts(itemIndex))
             Pivot += 1
         Next
         found = False
-        For selectionIndex = 0 To MyServices.GetForms().Form1.vyber.Count - 1
-            If MyServices.GetForms().Form1.vyber(selectionIndex)(1) = name Then
+        For selectionIndex = 0 To My.Forms.Form1.vyber.Count - 1
+            If My.Forms.Form1.vyber(selectionIndex)(1) = name Then
                 found = True
                 Exit For
             End If
         Next
         If Not found Then
-            MyServices.GetForms().Form1.vyber.Add(New String() {StringDecoder.DecodeString(-1785282652), name, CStr(Level), Join(allItems.ToArray(), StringDecoder.DecodeString(-1785283527)), Join(correctItems.ToArray(), StringDecoder.DecodeString(-1785283527))})
+            My.Forms.Form1.vyber.Add(New String() {StringDecoder.DecodeString(-1785282652), name, CStr(Level), Join(allItems.ToArray(), StringDecoder.DecodeString(-1785283527)), Join(correctItems.ToArray(), StringDecoder.DecodeString(-1785283527))})
         End If
     End Sub
 
     Public Sub AddText(ByVal title As String, ByVal content As String)
         ' A text is tied to the current author row and the current work row.
-        MyServices.GetForms().Form1.texty.Add(New String() {CStr(SelectedIndex - 1), CStr(ListIndex - 1), title, CStr(Level), content})
+        My.Forms.Form1.texty.Add(New String() {CStr(SelectedIndex - 1), CStr(ListIndex - 1), title, CStr(Level), content})
     End Sub
 
     Public Sub AddCentury(ByVal century As String, ByVal assigned As Boolean)
-        MyServices.GetForms().Form1.stoleti.Add(New String() {century, CStr(assigned), CStr(Level)})
+        My.Forms.Form1.stoleti.Add(New String() {century, CStr(assigned), CStr(Level)})
         ' CenturyCount and DateCount are the one-past-last indices that AddQuestion uses for
         ' Century and Dating answers. They must rise once per row added.
         CenturyCount += 1
         If Not assigned Then
-            MyServices.GetForms().Form1.pocet_netazanych_stoleti += 1
+            My.Forms.Form1.pocet_netazanych_stoleti += 1
         End If
     End Sub
 
     Public Sub AddDate(ByVal dateText As String, ByVal assigned As Boolean)
-        MyServices.GetForms().Form1.datumy.Add(New String() {dateText, CStr(assigned), CStr(Level)})
+        My.Forms.Form1.datumy.Add(New String() {dateText, CStr(assigned), CStr(Level)})
         DateCount += 1
         If Not assigned Then
-            MyServices.GetForms().Form1.pocet_netazanych_datumu += 1
+            My.Forms.Form1.pocet_netazanych_datumu += 1
         End If
     End Sub
 End Class

@@ -64,7 +64,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785275978), ChoiceKind.Multiple, False, New String() {StringDecoder.DecodeString(-1785276009), StringDecoder.DecodeString(-1785275996)}, True)
         ' The difficulty is read again from Form1 at every check in this method, not once. All
         ' branches agree only while SET_OBTIZNOST stays unchanged during the call.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' This advanced-only work comes after the question above and before the three works
             ' that follow. Its key is not in the option array of the next question.
             AddWork(StringDecoder.DecodeString(-1785276117), ControlKind.CheckBox, True, False, Alignment.Left, Nothing, String.Empty)
@@ -121,14 +121,14 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785278275), StringDecoder.DecodeString(-1785278387), FieldKind.Person, Gender.Male, StringDecoder.DecodeString(-1785278374), True)
         AddWork(StringDecoder.DecodeString(-1785278351), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785278450), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785278424), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         AddQuestion(StringDecoder.DecodeString(-1785278401), ChoiceKind.Exclusive, True, Nothing, False)
         AddQuestion(StringDecoder.DecodeString(-1785277518), ChoiceKind.Exclusive, True, Nothing, False)
         RegisterAuthor(StringDecoder.DecodeString(-1785277637), StringDecoder.DecodeString(-1785277749), FieldKind.Person, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785277736), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785277737), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277724), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -139,25 +139,25 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785277766), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         ' The extra work and the question share one guarded block, so basic mode gets neither of
         ' them.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785277876), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddQuestion(StringDecoder.DecodeString(-1785277841), ChoiceKind.Exclusive, True, Nothing, False)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' An advanced-only author registered with False and no work of its own.
             RegisterAuthor(StringDecoder.DecodeString(-1785277936), StringDecoder.DecodeString(-1785277919), FieldKind.Person, Gender.Male, String.Empty, False)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785277889), StringDecoder.DecodeString(-1785276991), FieldKind.Person, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785276976), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276959), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785276931), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277052), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277038), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785277019), StringDecoder.DecodeString(-1785277001), FieldKind.Person, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785277114), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785277100), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' Registered with False and followed directly by a question, with no work in between.
@@ -165,7 +165,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785277152), ChoiceKind.Exclusive, True, Nothing, False)
         RegisterAuthor(StringDecoder.DecodeString(-1785277193), StringDecoder.DecodeString(-1785277294), FieldKind.Period, Gender.Male, StringDecoder.DecodeString(-1785277249), True)
         AddWork(StringDecoder.DecodeString(-1785277346), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785277331), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785277440), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785276536), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276501), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276494), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785276594), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         RegisterAuthor(StringDecoder.DecodeString(-1785276587), StringDecoder.DecodeString(-1785276545), FieldKind.Period, Gender.Male, StringDecoder.DecodeString(-1785276647), True)
@@ -184,7 +184,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785276737), StringDecoder.DecodeString(-1785276837), FieldKind.Period, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785276830), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276903), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The only work in this method passing False as the third argument, and it exists only
             ' in advanced mode.
             AddWork(StringDecoder.DecodeString(-1785276881), ControlKind.ComboBox, False, True, Alignment.Left, Nothing, String.Empty)
@@ -192,7 +192,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Both branches register the same author with the same two ids. Advanced mode passes False
         ' and adds no work. Basic mode passes True and adds one ComboBox work. If either id
         ' changes, it has to change in both calls.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785271848), StringDecoder.DecodeString(-1785271849), FieldKind.Period, Gender.Male, String.Empty, False)
         Else
             RegisterAuthor(StringDecoder.DecodeString(-1785271848), StringDecoder.DecodeString(-1785271849), FieldKind.Period, Gender.Male, String.Empty, True)
@@ -202,11 +202,11 @@ Partial Public NotInheritable Class AuthorRegistry
         ' author.
         RegisterAuthor(StringDecoder.DecodeString(-1785271824), StringDecoder.DecodeString(-1785271908), FieldKind.Period, Gender.Male, String.Empty, False)
         AddQuestion(StringDecoder.DecodeString(-1785271877), ChoiceKind.Exclusive, True, Nothing, False)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785272168), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' The last author of this set exists only in advanced mode, together with its two works.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785272245), StringDecoder.DecodeString(-1785272216), FieldKind.Period, Gender.Male, StringDecoder.DecodeString(-1785272204), True)
             AddWork(StringDecoder.DecodeString(-1785272299), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785272288), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -226,7 +226,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' In advanced mode this RadioButton work comes first. In basic mode the set starts with
         ' the unguarded RadioButton work below.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785272262), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
         End If
         AddWork(StringDecoder.DecodeString(-1785271352), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785271563), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785271654), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
         AddQuestion(StringDecoder.DecodeString(-1785271735), ChoiceKind.Multiple, True, Nothing, False)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddHero(StringDecoder.DecodeString(-1785270898), StringDecoder.DecodeString(-1785270882), True, True)
         End If
         AddWork(StringDecoder.DecodeString(-1785270879), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
@@ -244,7 +244,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785271140), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
         AddHero(StringDecoder.DecodeString(-1785271217), StringDecoder.DecodeString(-1785271194), True, True)
         AddQuestion(StringDecoder.DecodeString(-1785271275), ChoiceKind.Multiple, True, Nothing, False)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785270420), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
         End If
         AddWork(StringDecoder.DecodeString(-1785270407), ControlKind.RadioButton, True, False, Alignment.Left, Nothing, String.Empty)
@@ -252,12 +252,12 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785270558), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785270625), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785270606), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785270695), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         End If
         AddWork(StringDecoder.DecodeString(-1785270697), ControlKind.ListBox, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785270669), ControlKind.ListBox, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddQuestion(StringDecoder.DecodeString(-1785270755), ChoiceKind.Multiple, True, Nothing, False)
         End If
         ' Authors in this method pass FieldKind.General. The only exception is the advanced-only
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Reset pass True as the fourth argument. The ones after Reset, up to the next author,
         ' pass False.
         Reset()
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785274197), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785274191), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         End If
@@ -279,7 +279,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785273678), ChoiceKind.Multiple, True, Nothing, False)
         AddWork(StringDecoder.DecodeString(-1785273833), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785272888), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785272877), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785272835), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785272944), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
@@ -297,20 +297,20 @@ Partial Public NotInheritable Class AuthorRegistry
         Reset()
         AddWork(StringDecoder.DecodeString(-1785272372), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785272347), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785272422), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddQuestion(StringDecoder.DecodeString(-1785272509), ChoiceKind.Multiple, True, Nothing, False)
         End If
         AddWork(StringDecoder.DecodeString(-1785272698), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785272757), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785272708), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             ' The option order differs from the add order. The advanced-only work just above is
             ' listed first, ahead of the two unguarded works before it. The work and the question
             ' share this guarded block because basic mode never adds that key.
             AddQuestion(StringDecoder.DecodeString(-1785272777), ChoiceKind.Multiple, False, New String() {StringDecoder.DecodeString(-1785272708), StringDecoder.DecodeString(-1785272698), StringDecoder.DecodeString(-1785272757)}, True)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785267810), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785267893), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785267866), ControlKind.Label, True, False, Alignment.Left, Nothing, String.Empty)
@@ -326,7 +326,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Reset follows this author's single Label work. The Button work after it passes False.
         Reset()
         AddWork(StringDecoder.DecodeString(-1785267272), ControlKind.Button, True, False, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddQuestion(StringDecoder.DecodeString(-1785267390), ChoiceKind.Multiple, True, Nothing, False)
             ' The only FieldKind.Place author in either set. Its Reset sits inside the same block,
             ' so basic mode skips both.
@@ -339,7 +339,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Reset follows this author's single NumericBox work. The advanced block below repeats the
         ' author, work and Reset pattern before the ComboBox works, which pass False.
         Reset()
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785267711), StringDecoder.DecodeString(-1785267654), FieldKind.General, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785266729), ControlKind.DateBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785266796), ControlKind.NumericBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -353,16 +353,16 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785267157), StringDecoder.DecodeString(-1785266224), FieldKind.General, Gender.Male, StringDecoder.DecodeString(-1785266273), True)
         AddWork(StringDecoder.DecodeString(-1785266257), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785266418), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785266385), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785266478), StringDecoder.DecodeString(-1785266555), FieldKind.General, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785266616), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' Both branches register the same author with the same two ids. Only advanced mode passes
         ' True and adds a Label work.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785266577), StringDecoder.DecodeString(-1785266688), FieldKind.General, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785266649), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         Else
@@ -373,14 +373,14 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785269877), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785269828), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785269931), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785269917), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785269890), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' The work id is the same in both branches. Advanced mode registers another author first
         ' and adds the work with True as the fourth argument. Basic mode registers no author here
         ' and adds it with False.
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785269963), StringDecoder.DecodeString(-1785270052), FieldKind.General, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785270023), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785270100), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785268798), StringDecoder.DecodeString(-1785268761), FieldKind.General, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785268834), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785268827), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
-        If MyServices.GetForms().Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
+        If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785268902), ControlKind.Label, True, True, Alignment.Left, Nothing, String.Empty)
         End If
     End Sub

@@ -10,9 +10,9 @@ Public Class __about
         Me.Text = System.Windows.Forms.Application.ProductName
 
         ' Take the icon from rp so both windows show the same one.
-        Me.Icon = CType(MyServices.GetForms().Form1.Icon, System.Drawing.Icon)
+        Me.Icon = CType(My.Forms.Form1.Icon, System.Drawing.Icon)
 
-        Dim imgmask As New System.Drawing.Bitmap(MyServices.GetForms().Form1.BackgroundImage)
+        Dim imgmask As New System.Drawing.Bitmap(My.Forms.Form1.BackgroundImage)
 
         Dim img As New System.Drawing.Bitmap(Me.Width, Me.Height)
         Dim gr As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CType(img, System.Drawing.Image))
@@ -20,7 +20,7 @@ Public Class __about
         ' Copy the middle of rp's background, sized to this client area, so the box shows what
         ' lies under it. With rp's client at 800x600 and this one at 433x264, the source corner is
         ' (184, 168).
-        gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(MyServices.GetForms().Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(MyServices.GetForms().Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
+        gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(My.Forms.Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(My.Forms.Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
 
         ' Alpha 150 of 255 dims the copied image so the light text stays readable.
         gr.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(150, Color.Black)), 0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
@@ -44,8 +44,8 @@ Public Class __about
         gr.Dispose()
 
         ' Centre the box over rp, then move it 13 pixels lower.
-        Me.Top = CInt(MyServices.GetForms().Form1.Top + MyServices.GetForms().Form1.Height / 2 - Me.Height / 2 + 13)
-        Me.Left = CInt(MyServices.GetForms().Form1.Left + MyServices.GetForms().Form1.Width / 2 - Me.Width / 2)
+        Me.Top = CInt(My.Forms.Form1.Top + My.Forms.Form1.Height / 2 - Me.Height / 2 + 13)
+        Me.Left = CInt(My.Forms.Form1.Left + My.Forms.Form1.Width / 2 - Me.Width / 2)
 
         Me.BackgroundImage = CType(img, System.Drawing.Image)
         ' With the activation link hidden, the two remaining links sit 80 pixels from opposite

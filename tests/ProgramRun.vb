@@ -44,7 +44,7 @@ Friend Class ProgramRun
         AddHandler odpovidac.Tick, AddressOf AnswerDialogs
         AddHandler Application.ThreadException, chyba
         Try
-            Dim hlavni As Form1 = MyServices.GetForms().Form1
+            Dim hlavni As Form1 = Global.Gilgameš.My.MyProject.Forms.Form1
             AddHandler hlavni.Shown, Sub()
                                          Try
                                              If drive IsNot Nothing Then drive(hlavni)
