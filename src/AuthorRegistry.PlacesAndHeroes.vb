@@ -19,7 +19,7 @@ Partial Public NotInheritable Class AuthorRegistry
             My.Forms.Form1.arr_mistacz.Add(p_Value)
 
             'místo se doplní do arraylistu mistaCZ
-            My.Forms.Form1.mistaCZ.Add({p_Value, p_bool.ToString, Level.ToString})
+            My.Forms.Form1.mistaCZ.Add({p_Value, p_bool.ToString, Topic.ToString})
 
             'získání indexu nového místa
             CzechPlaceIndex = CShort(My.Forms.Form1.mistaCZ.Count)
@@ -51,7 +51,7 @@ Partial Public NotInheritable Class AuthorRegistry
             My.Forms.Form1.arr_mista.Add(p_Value)
 
             'místo se doplní do arraylistu mista
-            My.Forms.Form1.mista.Add({p_Value, p_bool.ToString, Level.ToString})
+            My.Forms.Form1.mista.Add({p_Value, p_bool.ToString, Topic.ToString})
 
             'získání indexu nového místa
             Group = CShort(My.Forms.Form1.mista.Count)
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
             'parametry hrdiny se doplní do arraylistu hrdinů
             My.Forms.Form1.hrdinove.Add({n_jmeno, n_autor1, (SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString, _
-                                  n_stav.ToString, Level.ToString, CStr(IIf(SelectedIndex - 1 > -1, (SelectedIndex - 1).ToString, String.Empty)), _
+                                  n_stav.ToString, Topic.ToString, CStr(IIf(SelectedIndex - 1 > -1, (SelectedIndex - 1).ToString, String.Empty)), _
                                   CStr(IIf(ListIndex - 1 > -1, (ListIndex - 1).ToString, String.Empty)), n_postava.ToString})
             'jméno do arraylistu hrdinů
             My.Forms.Form1.arr_hrdinove.Add(n_jmeno)
@@ -182,7 +182,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddArt(ByVal n_jmeno As String)
 
         'umělecké dílo se doplní do arraylistu umeni
-        My.Forms.Form1.umeni.Add({n_jmeno, Level.ToString})
+        My.Forms.Form1.umeni.Add({n_jmeno, Topic.ToString})
 
         'počet uměleckých děl
         ArtCount = CShort(ArtCount + 1)
@@ -221,7 +221,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddRiddle(ByVal p_hadanka As String)
 
         'hádanky se zapisují do samostatného arraylistu
-        My.Forms.Form1.hadanky.Add({p_hadanka, CStr(SelectedIndex - 1), Level.ToString})
+        My.Forms.Form1.hadanky.Add({p_hadanka, CStr(SelectedIndex - 1), Topic.ToString})
 
     End Sub
 

@@ -1,14 +1,14 @@
 Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
-    ''' Registers the whole author list for one level. Order matters: each RegisterAuthor sets
+    ''' Registers the whole author list for one topic. Order matters: each RegisterAuthor sets
     ''' CurrentLabel and SelectedIndex, and every call after it runs with that author current until
     ''' the next RegisterAuthor. Moving a line across a RegisterAuthor changes which author is
     ''' current when it runs.
     ''' </summary>
-    Public Sub BuildEntries(ByVal levelNumber As Integer)
-        ' CShort throws OverflowException for a level outside the Short range.
-        Level = CShort(levelNumber)
+    Public Sub LoadTopic26(ByVal topicIndex As Integer)
+        ' CShort throws OverflowException for a topicIndex outside the Short range.
+        Topic = CShort(topicIndex)
         ' Resetting the current author keeps the previous build's author from leaking into calls
         ' made before the first RegisterAuthor.
         CurrentLabel = String.Empty
@@ -235,8 +235,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' This builds the short list: it calls no RegisterAuthor, so every AddArt and the closing
     ''' question run with CurrentLabel empty and SelectedIndex -1.
     ''' </summary>
-    Public Sub BuildShortEntries(ByVal levelNumber As Integer)
-        Level = CShort(levelNumber)
+    Public Sub LoadTopic26Short(ByVal topicIndex As Integer)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
         AddArt(StringDecoder.DecodeString(-1785207204))
@@ -275,7 +275,7 @@ Partial Public NotInheritable Class AuthorRegistry
         If existingIndex = -1 Then
             My.Forms.Form1.autori.Add( _
                 New String() {ControlHelper.MakeLabel(name), name, description, kind, authorGender, extra, asked, _
-                    Level, 0, "", "", ""})
+                    Topic, 0, "", "", ""})
             ' Only a new author registered with asked = False raises the not-yet-asked count.
             ' Every call in this file passes True, so these lists leave that count unchanged.
             If Not asked Then _
@@ -284,10 +284,10 @@ Partial Public NotInheritable Class AuthorRegistry
             ' CShort throws OverflowException once autori holds more than 32767 rows.
             SelectedIndex = CShort(My.Forms.Form1.autori.Count)
             My.Forms.Form1.arr_autori.Add(name)
-            ' The per-level author total is indexed by Level, so pocet_vseho_dobe must have an
-            ' entry for each level passed to the builders. Authors registered only at pokrocila
+            ' The per-topic author total is indexed by Topic, so pocet_vseho_dobe must have an
+            ' entry for each topic passed to the builders. Authors registered only at pokrocila
             ' make this total depend on the difficulty chosen.
-            My.Forms.Form1.pocet_vseho_dobe(Level)(0) = CInt(My.Forms.Form1.pocet_vseho_dobe(Level)(0)) + 1
+            My.Forms.Form1.pocet_vseho_dobe(Topic)(0) = CInt(My.Forms.Form1.pocet_vseho_dobe(Topic)(0)) + 1
         Else
             CurrentLabel = ControlHelper.MakeLabel(name)
             ' This is the 1-based position, matching the value set for a newly added author.

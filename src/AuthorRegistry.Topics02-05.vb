@@ -1,12 +1,10 @@
 Partial Public NotInheritable Class AuthorRegistry
     '                      INTRO _______________________________
-    Public Sub AddChoice(ByVal e As Object)
-        ' Loads the intro level, scenes 1 to 5, in call order. e is Object, so this assignment
-        ' converts at run time: Nothing becomes 0, a number outside -32768..32767 throws
-        ' OverflowException, and a value that cannot be read as a number throws
-        ' InvalidCastException.
-        Level = e
-        ' Cleared before any content is added, so no label from the previously loaded level
+    Public Sub LoadTopic3(ByVal topicIndex As Integer)
+        ' Loads the intro topic, scenes 1 to 5, in call order. topicIndex is an Integer narrowed
+        ' into the Short field Topic, so a value outside -32768..32767 throws OverflowException.
+        Topic = topicIndex
+        ' Cleared before any content is added, so no label from the previously loaded topic
         ' carries into this one.
         CurrentLabel = String.Empty
         SelectedIndex = -1
@@ -79,7 +77,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785317962), StringDecoder.DecodeString(-1785318031), FieldKind.Standard, Gender.Male, String.Empty, True)
-            ' This work id is also used by a work in ApplyTierTwo, so the same text appears in
+            ' This work id is also used by a work in LoadTopic4, so the same text appears in
             ' both levels.
             AddWork(StringDecoder.DecodeString(-1785330849), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785318082), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)
@@ -108,11 +106,11 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
     End Sub
     '                     BLOK 1
-    Public Sub ApplyTierOne(ByVal e As Integer)
-        ' Loads block 1 for level e. e is an Integer narrowed into the Short field Level, so with
+    Public Sub LoadTopic2(ByVal topicIndex As Integer)
+        ' Loads block 1 for topicIndex. topicIndex is an Integer narrowed into the Short field Topic, so with
         ' the default integer overflow checks any value outside -32768..32767 throws
         ' OverflowException here, before any content is added.
-        Level = e
+        Topic = topicIndex
         CurrentLabel = String.Empty
         SelectedIndex = -1
 
@@ -209,11 +207,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Loads tier two for level e. It has the same state reset and the same Short narrowing rule as
+    ''' Loads tier two for topicIndex. It has the same state reset and the same Short narrowing rule as
     ''' the other loaders: a value outside -32768..32767 throws before anything is added.
     ''' </summary>
-    Public Sub ApplyTierTwo(ByVal e As Integer)
-        Level = e
+    Public Sub LoadTopic4(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = String.Empty
         SelectedIndex = -1
         '////////////////////////////////////LOOOOOOOOOOOOOODKA OBLAST
@@ -313,11 +311,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Loads tier three for level e, with the same reset and Short narrowing as the other loaders.
+    ''' Loads tier three for topicIndex, with the same reset and Short narrowing as the other loaders.
     ''' Unlike the other tiers, nearly every author here gets a non-empty fifth argument.
     ''' </summary>
-    Public Sub ApplyTierThree(ByVal e As Integer)
-        Level = e
+    Public Sub LoadTopic5(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = String.Empty
         SelectedIndex = -1
 

@@ -1,18 +1,18 @@
 Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
-    ''' Builds the full list. Compare it with BuildSimpleOptions before editing, because some blocks
+    ''' Builds the full list. Compare it with LoadTopic6 before editing, because some blocks
     ''' appear in both with the same keys. A change made in one list does not carry over to the
     ''' other.
     ''' </summary>
-    Sub BuildOptions(ByVal e As Integer)
-        ' This narrows an Integer to a Short. Any e outside -32768 to 32767 raises
+    Sub LoadTopic25(ByVal topicIndex As Integer)
+        ' This narrows an Integer to a Short. Any topicIndex outside -32768 to 32767 raises
         ' OverflowException here, before any entry is added, unless the project turns off integer
-        ' overflow checks. For example, e = 40000 stops the build at this line.
-        Level = e
+        ' overflow checks. For example, topicIndex = 40000 stops the build at this line.
+        Topic = topicIndex
         CurrentLabel = String.Empty
         ' The value -1 is set before the first entry is added, so a selection from an earlier
-        ' build never carries over into this one. Level and CurrentLabel are also reset first, so
+        ' build never carries over into this one. Topic and CurrentLabel are also reset first, so
         ' every call below sees the new values.
         SelectedIndex = -1
 
@@ -71,8 +71,8 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785276830), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785276903), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
-            ' The third argument is False here. In BuildOptions, this is the only AddWork call
-            ' that passes False there; BuildSimpleOptions uses False in several places.
+            ' The third argument is False here. In LoadTopic25, this is the only AddWork call
+            ' that passes False there; LoadTopic6 uses False in several places.
             AddWork(StringDecoder.DecodeString(-1785276881), ControlKind.Standard, False, True, Alignment.None, Nothing, String.Empty)
         End If
 
@@ -195,20 +195,20 @@ Partial Public NotInheritable Class AuthorRegistry
         AddQuestion(StringDecoder.DecodeString(-1785326438), ChoiceKind.Single, True, Nothing, False)
 
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
-            ' The same keys are used in BuildSimpleOptions, where the block is also advanced-only.
+            ' The same keys are used in LoadTopic6, where the block is also advanced-only.
             ' Edit both places together. This author's fifth argument key also appears in
-            ' BuildSimpleOptions on a different author.
+            ' LoadTopic6 on a different author.
             RegisterAuthor(StringDecoder.DecodeString(-1785326573), StringDecoder.DecodeString(-1785325632), FieldKind.neurcity, Gender.Male, StringDecoder.DecodeString(-1785330952), True)
             AddWork(StringDecoder.DecodeString(-1785325579), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785325640), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785325735), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         End If
 
-        ' This author and its works use the same keys in BuildSimpleOptions, including the same
+        ' This author and its works use the same keys in LoadTopic6, including the same
         ' advanced-only pair. A change here is not reflected there.
         RegisterAuthor(StringDecoder.DecodeString(-1785325722), StringDecoder.DecodeString(-1785325816), FieldKind.neurcity, Gender.Male, String.Empty, True)
         ' This is the first of the ControlKind.Combined works. The others are the three works near
-        ' the end of this method and the matching work in BuildSimpleOptions.
+        ' the end of this method and the matching work in LoadTopic6.
         AddWork(StringDecoder.DecodeString(-1785325796), ControlKind.Combined, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785325877), ControlKind.Standard, True, True, Alignment.None, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
@@ -303,11 +303,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Builds the shorter list. It starts with the same three assignments as BuildOptions, so the
-    ''' same Short range and overflow rule applies to e.
+    ''' Builds the shorter list. It starts with the same three assignments as LoadTopic25, so the
+    ''' same Short range and overflow rule applies to topicIndex.
     ''' </summary>
-    Sub BuildSimpleOptions(ByVal e As Integer)
-        Level = e
+    Sub LoadTopic6(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = String.Empty
         SelectedIndex = -1
 
@@ -324,7 +324,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785322018), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785322089), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         ' From here on, several works pass False as the third argument. Keep that value when
-        ' copying entries from BuildOptions, where it is almost always True.
+        ' copying entries from LoadTopic25, where it is almost always True.
         AddWork(StringDecoder.DecodeString(-1785322170), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785322211), ControlKind.Plain, False, True, Alignment.None, Nothing, String.Empty)
         AddQuestion(StringDecoder.DecodeString(-1785322282), ChoiceKind.Single, True, Nothing, False)
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785317239), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)
         End If
 
-        ' This block copies the keys from BuildOptions, including the Combined work and the
+        ' This block copies the keys from LoadTopic25, including the Combined work and the
         ' advanced-only pair.
         RegisterAuthor(StringDecoder.DecodeString(-1785325722), StringDecoder.DecodeString(-1785325816), FieldKind.neurcity, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785325796), ControlKind.Combined, True, True, Alignment.None, Nothing, String.Empty)
@@ -388,7 +388,7 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
 
         ' At the advanced level this adds two whole authors. The second one matches the
-        ' advanced-only block in BuildOptions key for key.
+        ' advanced-only block in LoadTopic25 key for key.
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785316555), StringDecoder.DecodeString(-1785316638), FieldKind.neurcity, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785316695), ControlKind.Plain, True, True, Alignment.None, Nothing, String.Empty)

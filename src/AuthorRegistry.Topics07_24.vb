@@ -1,18 +1,18 @@
 Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
-    ''' Adds the authors, works, heroes and questions for level e. When Form1.SET_OBTIZNOST equals
+    ''' Adds the authors, works, heroes and questions for topicIndex. When Form1.SET_OBTIZNOST equals
     ''' Difficulty.pokrocila, extra entries are added. The setting is read again on each check, so
     ''' its value at call time decides every extra entry. Calls run top to bottom, and each AddWork
     ''' and AddHero comes after a RegisterAuthor, so moving a call changes which entry it follows.
     ''' </summary>
-    Public Sub BuildLevelOptions(ByVal e As Integer)
+    Public Sub LoadTopic7(ByVal topicIndex As Integer)
 
 
-        ' Level is a Short while e is an Integer, so values outside -32768 to 32767 throw an
+        ' Topic is a Short while topicIndex is an Integer, so values outside -32768 to 32767 throw an
         ' OverflowException here. The label and index are reset before any entry is added, so
         ' nothing left from an earlier call carries over.
-        Level = e : CurrentLabel = String.Empty : SelectedIndex = -1
+        Topic = topicIndex : CurrentLabel = String.Empty : SelectedIndex = -1
 
         Me.RegisterAuthor(StringDecoder.DecodeString(-1785268893), StringDecoder.DecodeString(-1785268875), 5, Gender.Male, String.Empty, True) : Me.AddWork(StringDecoder.DecodeString(-1785268986), 0, True, True, 0, Nothing, String.Empty) : Me.AddHero(StringDecoder.DecodeString(-1785269055), StringDecoder.DecodeString(-1785269039), True, True) : Me.AddHero(StringDecoder.DecodeString(-1785269023), StringDecoder.DecodeString(-1785268996), True, True)
         ' In a single-line If, every statement after Then on the same line depends on the
@@ -74,10 +74,10 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Unlike BuildLevelOptions, this does not reset Level, CurrentLabel or SelectedIndex. Those
+    ''' Unlike LoadTopic7, this does not reset Topic, CurrentLabel or SelectedIndex. Those
     ''' keep whatever values they had before the call.
     ''' </summary>
-    Public Sub BuildResultPanel(ByVal e As Integer)
+    Public Sub LoadTopic24(ByVal topicIndex As Integer)
 
 
         Me.RegisterAuthor(StringDecoder.DecodeString(-1785330848), StringDecoder.DecodeString(-1785330909), 0, Gender.Male, StringDecoder.DecodeString(-1785330952), True)

@@ -5,22 +5,22 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' gives 9 authors, 2 questions and 41 works at the basic level. At the advanced level 27 works
     ''' are added to existing authors, for 68 works in all, and no author is added.
     ''' </summary>
-    Public Sub BuildFirstSection(ByVal levelValue As Integer)
-        ' CShort throws an OverflowException for a levelValue outside -32,768 to 32,767, unless
+    Public Sub LoadTopic9(ByVal topicIndex As Integer)
+        ' CShort throws an OverflowException for a topicIndex outside -32,768 to 32,767, unless
         ' integer overflow checks are turned off. The label and index below are then not reset and
         ' no entries are added.
-        Level = CShort(levelValue)
+        Topic = CShort(topicIndex)
         ' All three builders begin by writing the same three fields. Calling one after another
         ' never carries over the label or index left by the previous build, whatever order they
         ' run in.
         CurrentLabel = String.Empty
         SelectedIndex = -1
         ' This first author gets a question and no works. Apart from one author in
-        ' BuildSecondSection, it is the only one with an empty fifth argument and False as the
+        ' LoadTopic10, it is the only one with an empty fifth argument and False as the
         ' last argument.
         RegisterAuthor(StringDecoder.DecodeString(-1785219031), StringDecoder.DecodeString(-1785219013), FieldKind.Literature, Gender.Male, String.Empty, False)
         ' Here the question follows its author directly, before any works, and the author at the
-        ' end of this method uses the same order. In BuildThirdSection the two questions come
+        ' end of this method uses the same order. In LoadTopic8 the two questions come
         ' after the first author's works instead.
         AddQuestion(StringDecoder.DecodeString(-1785218097), ChoiceKind.Single, True, Nothing, False)
         RegisterAuthor(StringDecoder.DecodeString(-1785320340), StringDecoder.DecodeString(-1785320321), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785320447), True)
@@ -42,7 +42,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785218473), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785319653), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         ' Only the difficulty setting on Form1 decides whether the extra entries are added.
-        ' levelValue and Level play no part in it, and the setting is read again at every check
+        ' topicIndex and Topic play no part in it, and the setting is read again at every check
         ' rather than once per build. This author gets 7 works at the basic level and 7 + 9 = 16
         ' at the advanced level.
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785217723), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785217683), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' A female author. BuildSecondSection reuses the same author and work identifiers with a
+        ' A female author. LoadTopic10 reuses the same author and work identifiers with a
         ' smaller set of works: 5 works plus 3 advanced ones here, against 3 plus 1 there.
         RegisterAuthor(StringDecoder.DecodeString(-1785217780), StringDecoder.DecodeString(-1785217757), FieldKind.Literature, Gender.zena, StringDecoder.DecodeString(-1785217850), True)
         AddWork(StringDecoder.DecodeString(-1785217834), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785217926), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785218029), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' BuildSecondSection registers this author again. It drops the first work, keeps the next
+        ' LoadTopic10 registers this author again. It drops the first work, keeps the next
         ' four, and adds one more advanced work.
         RegisterAuthor(StringDecoder.DecodeString(-1785217074), StringDecoder.DecodeString(-1785217072), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785217052), True)
         AddWork(StringDecoder.DecodeString(-1785217036), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -115,7 +115,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785220956), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785221035), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         ' The question comes before this author's works. The fifth argument uses the same
-        ' identifier as a female author in BuildSecondSection.
+        ' identifier as a female author in LoadTopic10.
         RegisterAuthor(StringDecoder.DecodeString(-1785319687), StringDecoder.DecodeString(-1785319808), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785319764), True)
         AddQuestion(StringDecoder.DecodeString(-1785319748), ChoiceKind.Single, True, Nothing, False)
         AddWork(StringDecoder.DecodeString(-1785221096), ControlKind.ComboBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -134,11 +134,11 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Fills the second section, again with FieldKind.Literature only. Counting the calls gives 17
     ''' authors and 41 works at the basic level. The advanced level gives 19 authors and 75 works,
     ''' with one question that exists only there. Several authors and works reuse identifiers from
-    ''' BuildFirstSection, so the same author can appear in both sections with a different set of
+    ''' LoadTopic9, so the same author can appear in both sections with a different set of
     ''' works.
     ''' </summary>
-    Public Sub BuildSecondSection(ByVal levelValue As Integer)
-        Level = CShort(levelValue)
+    Public Sub LoadTopic10(ByVal topicIndex As Integer)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
         ' This author has the largest set in this section: 9 works at every level and 7 more at
@@ -184,7 +184,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785219878), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785219857), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' Apart from the first author in BuildFirstSection, this is the only author with False as
+        ' Apart from the first author in LoadTopic9, this is the only author with False as
         ' the last argument. It keeps a single work at every level.
         RegisterAuthor(StringDecoder.DecodeString(-1785320319), StringDecoder.DecodeString(-1785320282), FieldKind.Literature, Gender.Male, String.Empty, False)
         AddWork(StringDecoder.DecodeString(-1785219962), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -224,14 +224,14 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785214632), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785214610), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' Same identifiers as the third author in BuildFirstSection, and its two works are also
+        ' Same identifiers as the third author in LoadTopic9, and its two works are also
         ' taken from that entry. Unlike there, the fifth argument is empty.
         RegisterAuthor(StringDecoder.DecodeString(-1785319489), StringDecoder.DecodeString(-1785319598), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785218426), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             AddWork(StringDecoder.DecodeString(-1785218393), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' Same author identifiers as the female author in BuildFirstSection, including the fifth
+        ' Same author identifiers as the female author in LoadTopic9, including the fifth
         ' argument. All four works reuse identifiers from that entry.
         RegisterAuthor(StringDecoder.DecodeString(-1785217780), StringDecoder.DecodeString(-1785217757), FieldKind.Literature, Gender.zena, StringDecoder.DecodeString(-1785217850), True)
         AddWork(StringDecoder.DecodeString(-1785217834), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -244,7 +244,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785214669), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785327959), StringDecoder.DecodeString(-1785327951), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785331369), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        ' Same identifiers as the second author in BuildFirstSection, with the fifth argument left
+        ' Same identifiers as the second author in LoadTopic9, with the fifth argument left
         ' empty. Its one work is one of that entry's TextBox works.
         RegisterAuthor(StringDecoder.DecodeString(-1785320340), StringDecoder.DecodeString(-1785320321), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785218178), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -280,7 +280,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' This call sits outside the If, so the author registered above always has at least one
         ' work.
         AddWork(StringDecoder.DecodeString(-1785214373), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
-        ' Same identifiers as the fifth author in BuildFirstSection with an empty fifth argument.
+        ' Same identifiers as the fifth author in LoadTopic9 with an empty fifth argument.
         ' Its first work there is left out and one more advanced work is added at the end.
         RegisterAuthor(StringDecoder.DecodeString(-1785217074), StringDecoder.DecodeString(-1785217072), FieldKind.Literature, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785217107), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -298,8 +298,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Drama, History, Philosophy, Religion, Art, Music and Science. Counting the calls gives 11
     ''' authors and 24 works at the basic level, and 15 authors and 53 works at the advanced level.
     ''' </summary>
-    Public Sub BuildThirdSection(ByVal levelValue As Integer)
-        Level = CShort(levelValue)
+    Public Sub LoadTopic8(ByVal topicIndex As Integer)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
         ' In this section questions follow the first author's works rather than coming straight
@@ -317,7 +317,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785213653), ControlKind.TextBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' The first of two questions for this author, with the same arguments as the questions in
-        ' BuildFirstSection.
+        ' LoadTopic9.
         AddQuestion(StringDecoder.DecodeString(-1785213640), ChoiceKind.Single, True, Nothing, False)
         ' The three option strings use the same identifiers as the three works added above at
         ' every difficulty, so each option names a work that exists even at the basic level. If

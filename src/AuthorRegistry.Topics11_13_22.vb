@@ -1,13 +1,13 @@
 Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
-    ''' Fills the basic page. The parameter is only stored in Level. Which entries are added depends
+    ''' Fills the basic page. The parameter is only stored in Topic. Which entries are added depends
     ''' on the difficulty setting alone, never on the parameter.
     ''' </summary>
-    Sub BuildBasicPage(ByVal e As Integer)
+    Sub LoadTopic13(ByVal topicIndex As Integer)
         ' Narrowing Integer to Short: with the default overflow checks, a value outside -32768 to
         ' 32767 throws OverflowException before any entry is added.
-        Level = e
+        Topic = topicIndex
         ' Every page build starts from the same state that ResetState leaves: an empty label and
         ' SelectedIndex of -1.
         CurrentLabel = ""
@@ -94,8 +94,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Builds the extended page, which mixes works, questions, a text and heroes. Several entries
     ''' are gated on the advanced level, so the number of entries differs between levels.
     ''' </summary>
-    Sub BuildExtendedPage(ByVal e As Integer)
-        Level = e
+    Sub LoadTopic11(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = ""
         SelectedIndex = -1
 
@@ -244,8 +244,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' <summary>
     ''' Sets the same three fields each page build sets first, without adding any entry.
     ''' </summary>
-    Sub ResetState(ByVal e As Integer)
-        Level = e
+    Sub ResetState(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = ""
         SelectedIndex = -1
     End Sub
@@ -254,8 +254,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Builds the summary page. No entry here is gated on the difficulty setting, so the page holds
     ''' the same entries at every level.
     ''' </summary>
-    Sub BuildSummaryPage(ByVal e As Integer)
-        Level = e
+    Sub LoadTopic22(ByVal topicIndex As Integer)
+        Topic = topicIndex
         CurrentLabel = ""
         SelectedIndex = -1
 

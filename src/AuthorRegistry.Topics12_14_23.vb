@@ -5,11 +5,11 @@ Partial Public NotInheritable Class AuthorRegistry
 	''' adds further works or whole speakers, but only for pokrocila. The level and selection are
 	''' set before anything is added.
 	''' </summary>
-	Public Sub BuildIntroPage(ByVal primitivka As Integer)
-		' Under default overflow checking, CShort throws OverflowException for a primitivka
-		' outside the Short range, e.g. 40000. It throws before Level, CurrentLabel or
+	Public Sub LoadTopic12(ByVal topicIndex As Integer)
+		' Under default overflow checking, CShort throws OverflowException for a topicIndex
+		' outside the Short range, e.g. 40000. It throws before Topic, CurrentLabel or
 		' SelectedIndex change, so a failed call leaves all three as they were.
-		Level = CShort(primitivka)
+		Topic = CShort(topicIndex)
 		CurrentLabel = ""
 		SelectedIndex = -1
 		' The question further down offers this speaker's first id as a choice, so change both
@@ -114,8 +114,8 @@ Partial Public NotInheritable Class AuthorRegistry
 	''' Fills the class set. It starts like the other Build methods, and the same pokrocila checks
 	''' decide which extra works and speakers are added. Nearly every work here uses ControlKind 0.
 	''' </summary>
-	Public Sub BuildClassPage(ByVal primitivka As Integer)
-		Level = CShort(primitivka)
+	Public Sub LoadTopic14(ByVal topicIndex As Integer)
+		Topic = CShort(topicIndex)
 		CurrentLabel = ""
 		SelectedIndex = -1
 		' Its first id is also the first choice of the question further down.
@@ -241,8 +241,8 @@ Partial Public NotInheritable Class AuthorRegistry
 	''' Fills the skill set. It starts like the other Build methods. Besides speakers and works it
 	''' adds heroes and plain texts, and many works use ControlKind 10.
 	''' </summary>
-	Public Sub BuildSkillPage(ByVal primitivka As Integer)
-		Level = CShort(primitivka)
+	Public Sub LoadTopic23(ByVal topicIndex As Integer)
+		Topic = CShort(topicIndex)
 		CurrentLabel = ""
 		SelectedIndex = -1
 		' This speaker's works, apart from the first, supply the choices of the question that

@@ -1,17 +1,17 @@
 Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
-    ''' Loads one author set for level e. Calls outside the difficulty checks always run. Calls
+    ''' Loads one author set for topicIndex. Calls outside the difficulty checks always run. Calls
     ''' inside them run only when Form1.SET_OBTIZNOST equals Difficulty.pokrocila. Because every
     ''' call here only adds, the advanced set for a level always contains the whole base set for
     ''' that level.
     ''' </summary>
-    Public Sub BuildCoreOptions(ByVal e As Integer)
+    Public Sub LoadTopic18(ByVal topicIndex As Integer)
 
-        ' CShort throws OverflowException for any e outside -32768..32767, for example 40000. The
-        ' throw comes before any field is assigned, so a failed call leaves Level, CurrentLabel
-        ' and SelectedIndex as the previous build set them. For e = 3, Level becomes 3.
-        Level = CShort(e)
+        ' CShort throws OverflowException for any topicIndex outside -32768..32767, for example 40000. The
+        ' throw comes before any field is assigned, so a failed call leaves Topic, CurrentLabel
+        ' and SelectedIndex as the previous build set them. For topicIndex = 3, Topic becomes 3.
+        Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
         ' Reset on every build so an index from a previous build is not carried into this one.
@@ -130,11 +130,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Same structure as BuildCoreOptions. Every work in this method uses ControlKind.v_objimat.
+    ''' Same structure as LoadTopic18. Every work in this method uses ControlKind.v_objimat.
     ''' </summary>
-    Public Sub BuildAdvancedOptions(ByVal e As Integer)
+    Public Sub LoadTopic17(ByVal topicIndex As Integer)
 
-        Level = CShort(e)
+        Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
         SelectedIndex = -1
@@ -187,8 +187,8 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785320357), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785309914), StringDecoder.DecodeString(-1785310009), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785223017), True)
         AddWork(StringDecoder.DecodeString(-1785223001), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
-        ' The first two arguments match authors in BuildCoreOptions and BuildAudioOptions. The
-        ' fifth argument matches the one passed in BuildAudioOptions, while BuildCoreOptions
+        ' The first two arguments match authors in LoadTopic18 and LoadTopic16. The
+        ' fifth argument matches the one passed in LoadTopic16, while LoadTopic18
         ' passes String.Empty for the same author.
         RegisterAuthor(StringDecoder.DecodeString(-1785228785), StringDecoder.DecodeString(-1785228764), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785223078), True)
 
@@ -196,7 +196,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785223062), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        ' The same DecodeString argument is used for a work in BuildCoreOptions, but there it is
+        ' The same DecodeString argument is used for a work in LoadTopic18, but there it is
         ' added with ControlKind.v_pohladitit.
         AddWork(StringDecoder.DecodeString(-1785307154), ControlKind.v_objimat, True, True, Alignment.Left, Nothing, String.Empty)
 
@@ -263,11 +263,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Same structure as BuildCoreOptions. Every work in this method uses ControlKind.v_pohladitit.
+    ''' Same structure as LoadTopic18. Every work in this method uses ControlKind.v_pohladitit.
     ''' </summary>
-    Public Sub BuildDisplayOptions(ByVal e As Integer)
+    Public Sub LoadTopic15(ByVal topicIndex As Integer)
 
-        Level = CShort(e)
+        Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
         SelectedIndex = -1
@@ -297,7 +297,7 @@ Partial Public NotInheritable Class AuthorRegistry
         RegisterAuthor(StringDecoder.DecodeString(-1785307113), StringDecoder.DecodeString(-1785307086), FieldKind.hrdina, Gender.Male, String.Empty, True)
 
         ' The question is added before any of this author's works and, unlike the one in
-        ' BuildCoreOptions, on both difficulties.
+        ' LoadTopic18, on both difficulties.
         AddQuestion(StringDecoder.DecodeString(-1785221967), ChoiceKind.v_namitka, True, Nothing, False)
 
         AddWork(StringDecoder.DecodeString(-1785222094), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -374,7 +374,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785225129), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        ' The first two arguments match an author in BuildCoreOptions. The work added after the
+        ' The first two arguments match an author in LoadTopic18. The work added after the
         ' hero below also repeats a work from that method.
         RegisterAuthor(StringDecoder.DecodeString(-1785306881), StringDecoder.DecodeString(-1785306986), FieldKind.hrdina, Gender.Male, String.Empty, True)
 
@@ -393,13 +393,13 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224242), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        ' The first two arguments match an author in BuildCoreOptions.
+        ' The first two arguments match an author in LoadTopic18.
         RegisterAuthor(StringDecoder.DecodeString(-1785228179), StringDecoder.DecodeString(-1785228284), FieldKind.hrdina, Gender.Male, String.Empty, True)
 
         AddWork(StringDecoder.DecodeString(-1785224215), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
-            ' In BuildCoreOptions this same argument is a base-difficulty work. Here it is added
+            ' In LoadTopic18 this same argument is a base-difficulty work. Here it is added
             ' only on advanced difficulty.
             AddWork(StringDecoder.DecodeString(-1785228239), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
@@ -419,7 +419,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224378), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        ' The first two arguments and Gender.zena match an author in BuildCoreOptions, with a
+        ' The first two arguments and Gender.zena match an author in LoadTopic18, with a
         ' different work.
         RegisterAuthor(StringDecoder.DecodeString(-1785228138), StringDecoder.DecodeString(-1785228100), FieldKind.hrdina, Gender.zena, String.Empty, True)
 
@@ -428,11 +428,11 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Same structure as BuildCoreOptions. Every work in this method uses ControlKind.v_rozzlobit.
+    ''' Same structure as LoadTopic18. Every work in this method uses ControlKind.v_rozzlobit.
     ''' </summary>
-    Public Sub BuildAudioOptions(ByVal e As Integer)
+    Public Sub LoadTopic16(ByVal topicIndex As Integer)
 
-        Level = CShort(e)
+        Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
         SelectedIndex = -1
@@ -466,8 +466,8 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785223843), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        ' The first two arguments match authors in BuildCoreOptions and BuildAdvancedOptions. The
-        ' fifth argument is the same one passed for that author in BuildAdvancedOptions.
+        ' The first two arguments match authors in LoadTopic18 and LoadTopic17. The
+        ' fifth argument is the same one passed for that author in LoadTopic17.
         RegisterAuthor(StringDecoder.DecodeString(-1785228785), StringDecoder.DecodeString(-1785228764), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785223078), True)
 
         AddWork(StringDecoder.DecodeString(-1785223839), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -480,7 +480,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
         AddWork(StringDecoder.DecodeString(-1785224049), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
-        ' This work's argument also appears under the matching author in BuildCoreOptions, there
+        ' This work's argument also appears under the matching author in LoadTopic18, there
         ' with ControlKind.v_pohladitit.
         AddWork(StringDecoder.DecodeString(-1785227823), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
 
@@ -488,8 +488,8 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785224020), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785224123), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
-        ' The first two arguments match an author in BuildCoreOptions. Here the fifth argument is
-        ' non-empty, while BuildCoreOptions passes String.Empty.
+        ' The first two arguments match an author in LoadTopic18. Here the fifth argument is
+        ' non-empty, while LoadTopic18 passes String.Empty.
         RegisterAuthor(StringDecoder.DecodeString(-1785228579), StringDecoder.DecodeString(-1785228574), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785224070), True)
 
         AddWork(StringDecoder.DecodeString(-1785224182), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -508,7 +508,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785223340), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)
         End If
 
-        ' The first two arguments match the first author in BuildCoreOptions, with a non-empty
+        ' The first two arguments match the first author in LoadTopic18, with a non-empty
         ' fifth argument here.
         RegisterAuthor(StringDecoder.DecodeString(-1785228361), StringDecoder.DecodeString(-1785228438), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785223301), True)
 
@@ -538,8 +538,8 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
 
         ' The only author in the file with FieldKind.vedec, and it is added only on advanced
-        ' difficulty. Its question comes after its work, unlike the ones in BuildCoreOptions and
-        ' BuildDisplayOptions.
+        ' difficulty. Its question comes after its work, unlike the ones in LoadTopic18 and
+        ' LoadTopic15.
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             RegisterAuthor(StringDecoder.DecodeString(-1785218579), StringDecoder.DecodeString(-1785218571), FieldKind.vedec, Gender.Male, String.Empty, True)
             AddWork(StringDecoder.DecodeString(-1785218657), ControlKind.v_rozzlobit, True, True, Alignment.Left, Nothing, String.Empty)

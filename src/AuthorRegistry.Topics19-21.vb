@@ -6,11 +6,11 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' RegisterAuthor changes which registration it follows. Entries inside the pokrocila tests are
     ''' added only when that difficulty is set.
     ''' </summary>
-    Public Sub BuildNewGameOptions(e As Integer)
+    Public Sub LoadTopic21(ByVal topicIndex As Integer)
         ' CShort narrows the level before anything else is reset. With the default integer checks,
         ' a value outside the Short range, such as 40000, raises OverflowException. In that case
-        ' Level, CurrentLabel and SelectedIndex all keep their earlier values.
-        Level = CShort(e)
+        ' Topic, CurrentLabel and SelectedIndex all keep their earlier values.
+        Topic = CShort(topicIndex)
         ' Both fields are cleared on every build, so a label or selection left over from a
         ' previous level does not remain.
         CurrentLabel = String.Empty
@@ -202,8 +202,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Same prologue as the other builds. Here whole authors, not only works, sit inside the
     ''' pokrocila tests, so fewer authors are registered on other difficulties.
     ''' </summary>
-    Public Sub BuildCombatOptions(e As Integer)
-        Level = CShort(e)
+    Public Sub LoadTopic20(ByVal topicIndex As Integer)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785230278), StringDecoder.DecodeString(-1785229349), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785229320), True)
@@ -318,8 +318,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Unlike the two builds above, this one registers authors under several FieldKind values:
     ''' Philosophy, History, Science, Music, Religion, Drama, Painting and Poetry.
     ''' </summary>
-    Public Sub BuildEquipmentOptions(e As Integer)
-        Level = CShort(e)
+    Public Sub LoadTopic19(ByVal topicIndex As Integer)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785227049), StringDecoder.DecodeString(-1785227014), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785227133), True)
@@ -352,7 +352,7 @@ Partial Public NotInheritable Class AuthorRegistry
             AddWork(StringDecoder.DecodeString(-1785226653), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If
         ' The fifth argument reuses the DecodeString argument of a registration in
-        ' BuildNewGameOptions.
+        ' LoadTopic21.
         RegisterAuthor(StringDecoder.DecodeString(-1785226748), StringDecoder.DecodeString(-1785226730), FieldKind.Music, Gender.Male, StringDecoder.DecodeString(-1785302851), True)
         AddWork(StringDecoder.DecodeString(-1785226696), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
@@ -393,7 +393,7 @@ Partial Public NotInheritable Class AuthorRegistry
         End If
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' The fifth argument reuses the DecodeString argument of a registration in
-            ' BuildNewGameOptions.
+            ' LoadTopic21.
             RegisterAuthor(StringDecoder.DecodeString(-1785225240), StringDecoder.DecodeString(-1785225232), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785299567), True)
             AddWork(StringDecoder.DecodeString(-1785225318), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
             AddWork(StringDecoder.DecodeString(-1785225299), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class AuthorRegistry
         AddWork(StringDecoder.DecodeString(-1785225589), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
             ' Painting author added only on pokrocila. Its fifth argument matches the Poetry
-            ' author's that follows and a registration in BuildNewGameOptions.
+            ' author's that follows and a registration in LoadTopic21.
             RegisterAuthor(StringDecoder.DecodeString(-1785225578), StringDecoder.DecodeString(-1785225547), FieldKind.Painting, Gender.Male, StringDecoder.DecodeString(-1785301423), True)
             AddWork(StringDecoder.DecodeString(-1785225646), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         End If

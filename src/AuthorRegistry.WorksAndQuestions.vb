@@ -84,11 +84,11 @@ Partial Public NotInheritable Class AuthorRegistry
             End Select
             ' Row layout: 0 label, 1 name, 2 kind, 3 flag, 4 drawn, 5 level, 6 author row, 7
             ' related indices, 8 empty, 9 note.
-            My.Forms.Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Level), CStr(SelectedIndex - 1), related, String.Empty, note})
+            My.Forms.Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Topic), CStr(SelectedIndex - 1), related, String.Empty, note})
             ' After the add, ListIndex = dila.Count, so ListIndex - 1 is the new row. AddQuestion
             ' and AddText rely on this.
             ListIndex = CShort(My.Forms.Form1.dila.Count)
-            My.Forms.Form1.pocet_vseho_dobe(Level)(1) = CInt(My.Forms.Form1.pocet_vseho_dobe(Level)(1)) + 1
+            My.Forms.Form1.pocet_vseho_dobe(Topic)(1) = CInt(My.Forms.Form1.pocet_vseho_dobe(Topic)(1)) + 1
             If SelectedIndex > 0 Then
                 ' Column 8 is the author's work count and column 9 lists their work indices.
                 My.Forms.Form1.autori(SelectedIndex - 1)(8) = CStr(CInt(My.Forms.Form1.autori(SelectedIndex - 1)(8)) + 1)
@@ -195,7 +195,7 @@ Partial Public NotInheritable Class AuthorRegistry
             End If
         Next
         If Not found Then
-            My.Forms.Form1.Questions.Add(New String() {StringDecoder.DecodeString(-1785283142), category, text, answerIndexes, CStr(Level), CStr(IIf(flag, StringDecoder.DecodeString(-1785295198), StringDecoder.DecodeString(-1785295118)))})
+            My.Forms.Form1.Questions.Add(New String() {StringDecoder.DecodeString(-1785283142), category, text, answerIndexes, CStr(Topic), CStr(IIf(flag, StringDecoder.DecodeString(-1785295198), StringDecoder.DecodeString(-1785295118)))})
         End If
     End Sub
 
@@ -228,17 +228,17 @@ Partial Public NotInheritable Class AuthorRegistry
             End If
         Next
         If Not found Then
-            My.Forms.Form1.vyber.Add(New String() {StringDecoder.DecodeString(-1785282652), name, CStr(Level), Join(allItems.ToArray(), StringDecoder.DecodeString(-1785283527)), Join(correctItems.ToArray(), StringDecoder.DecodeString(-1785283527))})
+            My.Forms.Form1.vyber.Add(New String() {StringDecoder.DecodeString(-1785282652), name, CStr(Topic), Join(allItems.ToArray(), StringDecoder.DecodeString(-1785283527)), Join(correctItems.ToArray(), StringDecoder.DecodeString(-1785283527))})
         End If
     End Sub
 
     Public Sub AddText(ByVal title As String, ByVal content As String)
         ' A text is tied to the current author row and the current work row.
-        My.Forms.Form1.texty.Add(New String() {CStr(SelectedIndex - 1), CStr(ListIndex - 1), title, CStr(Level), content})
+        My.Forms.Form1.texty.Add(New String() {CStr(SelectedIndex - 1), CStr(ListIndex - 1), title, CStr(Topic), content})
     End Sub
 
     Public Sub AddCentury(ByVal century As String, ByVal assigned As Boolean)
-        My.Forms.Form1.stoleti.Add(New String() {century, CStr(assigned), CStr(Level)})
+        My.Forms.Form1.stoleti.Add(New String() {century, CStr(assigned), CStr(Topic)})
         ' CenturyCount and DateCount are the one-past-last indices that AddQuestion uses for
         ' Century and Dating answers. They must rise once per row added.
         CenturyCount += 1
@@ -248,7 +248,7 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     Public Sub AddDate(ByVal dateText As String, ByVal assigned As Boolean)
-        My.Forms.Form1.datumy.Add(New String() {dateText, CStr(assigned), CStr(Level)})
+        My.Forms.Form1.datumy.Add(New String() {dateText, CStr(assigned), CStr(Topic)})
         DateCount += 1
         If Not assigned Then
             My.Forms.Form1.pocet_netazanych_datumu += 1

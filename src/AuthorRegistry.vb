@@ -1,6 +1,6 @@
 Partial Public NotInheritable Class AuthorRegistry
     ''' <summary>
-    ''' Holds the quiz items built for one level. Populate and PopulateExtended call the Add and
+    ''' Holds the quiz items built for one level. LoadTopic0 and LoadTopic1 call the Add and
     ''' Register helpers in a fixed order, so the sequence of calls below is the order in which
     ''' those helpers receive the items.
     ''' </summary>
@@ -14,7 +14,7 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' <summary>
     ''' Assigned only through CShort in the populate methods, so it always holds a Short value.
     ''' </summary>
-    Public Level As Short
+    Public Topic As Short
     Public DateCount As Short = 0
     Public CenturyCount As Short = 0
     Public Group As Short = 0
@@ -35,10 +35,10 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Each guarded block adds extra items only in advanced mode. Two blocks instead choose between
     ''' two versions of the same author.
     ''' </summary>
-    Public Sub Populate(ByVal levelNumber As Integer)
+    Public Sub LoadTopic0(ByVal topicIndex As Integer)
         ' CShort throws OverflowException outside -32768..32767. For example, 40000 fails here
         ' before any field is set or any item is added.
-        Level = CShort(levelNumber)
+        Topic = CShort(topicIndex)
         ' These three fields are the only ones this method resets. It does not clear Entries or
         ' PendingEntries itself.
         CurrentLabel = String.Empty
@@ -214,13 +214,13 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Builds the second question set. It resets the same three fields as Populate and uses the
+    ''' Builds the second question set. It resets the same three fields as LoadTopic0 and uses the
     ''' same difficulty checks. It also calls Reset after several author groups.
     ''' </summary>
-    Public Sub PopulateExtended(ByVal levelNumber As Integer)
-        ' Same range rule as in Populate: levelNumber must fit in a Short, or CShort throws before
+    Public Sub LoadTopic1(ByVal topicIndex As Integer)
+        ' Same range rule as in LoadTopic0: topicIndex must fit in a Short, or CShort throws before
         ' anything is added.
-        Level = CShort(levelNumber)
+        Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
         SelectedIndex = -1
 

@@ -37,8 +37,8 @@ Partial Public Class Form1
             _labels(c) = String.Empty
             AnswerCounters(c) = CShort(0)
         Next
-        Progress.SelectedIndex = 0
-        Progress.ListIndex = 0
+        Registry.SelectedIndex = 0
+        Registry.ListIndex = 0
         BtnBadAnswer.Visible = False
         MenuOpen = False
         CurrentRound = 0

@@ -29,7 +29,7 @@ Partial Public Class Form1
         hrdinove = New ArrayList : hadanky = New ArrayList : umeni = New ArrayList
         umelci = New ArrayList : dila_autori = New ArrayList : pocet_vseho_dobe = New ArrayList
         ActiveItems = New ArrayList : ToggledControlNames = New ArrayList
-        Progress = New AuthorRegistry
+        Registry = New AuthorRegistry
         vysledky_pole = New String(0)() {}
         Drag.AnimStep = -1
 

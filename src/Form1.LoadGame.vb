@@ -6,7 +6,7 @@ Partial Public Class Form1
             DrawBackdrop(False, False)
 
             If _isLoaded Then
-                With Progress
+                With Registry
                     .SelectedIndex = 0
                     .ListIndex = 0
                     .HeroCount = 0

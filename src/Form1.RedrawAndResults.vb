@@ -420,8 +420,8 @@ Partial Public Class Form1
             Me.AnswerCounters(i) = 0
         Next
 
-        Me.Progress.SelectedIndex = 0
-        Me.Progress.ListIndex = 0
+        Me.Registry.SelectedIndex = 0
+        Me.Registry.ListIndex = 0
         Me.BtnBadAnswer.Visible = False
         Me.AnimationTimer.Interval = 1000
         Me.MenuOpen = False

@@ -426,7 +426,7 @@ Partial Public Class Form1
     Private _labels() As String
     Private AnswerCounters() As Short
     Private IsLocked As Boolean
-    Private Progress As AuthorRegistry
+    Private Registry As AuthorRegistry
     Private _isLoaded As Boolean
     Private _lines()() As String
     Private _currentText As String
