@@ -22,7 +22,7 @@ Public Module AppRegistry
         Vytvorit
     End Enum
 
-    Public Enum RegistryRoot2 As Integer
+    Public Enum RegistryRoot As Integer
         CurrentUser
     End Enum
 
@@ -43,7 +43,7 @@ Public Module AppRegistry
     ''' Opens the program's key under HKEY_CURRENT_USER\Software (creating it when asked) and hands
     ''' it back through reg. Only a key that already holds values counts as saved settings.
     ''' </summary>
-    Public Function nastaveni_nacteno(ByVal okno As Form, ByRef reg As RegistryKey, ByVal koren As RegistryRoot2, ByVal zapisovatelny As Boolean, ByVal rezim As RegistryHandler) As RegistryResult
+    Public Function nastaveni_nacteno(ByVal okno As Form, ByRef reg As RegistryKey, ByVal koren As RegistryRoot, ByVal zapisovatelny As Boolean, ByVal rezim As RegistryHandler) As RegistryResult
         Dim cesta As String = "Software\" & okno.ProductName
         reg = Registry.CurrentUser.OpenSubKey(cesta, zapisovatelny)
         If reg Is Nothing Then
@@ -179,7 +179,7 @@ Public Module AppRegistry
     End Sub
 
     ''' <summary>Places the text box right after its label, mezera pixels from it.</summary>
-    Public Sub bl(ByVal pole As TextBox, ByVal popisek As Label, ByVal mezera As Integer)
+    Public Sub PlaceAfterLabel(ByVal pole As TextBox, ByVal popisek As Label, ByVal mezera As Integer)
         pole.Left = popisek.Left + popisek.Width + mezera
     End Sub
 

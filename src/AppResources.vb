@@ -4,26 +4,26 @@
 ''' </summary>
 Public Module AppResources
 
-    Private _secondary As Bitmap
-    Private _tertiary As Bitmap
-    Private _quaternary As Bitmap
+    Private _menuButton As Bitmap
+    Private _day As Bitmap
+    Private _night As Bitmap
 
     ''' <summary>The background of the main menu's buttons.</summary>
-    Public Function GetSecondaryBitmap() As Bitmap
-        If _secondary Is Nothing Then _secondary = New Bitmap(300, 40)
-        Return _secondary
+    Public Function GetMenuButtonBitmap() As Bitmap
+        If _menuButton Is Nothing Then _menuButton = New Bitmap(300, 40)
+        Return _menuButton
     End Function
 
     ''' <summary>The day background of the main window.</summary>
-    Public Function GetTertiaryBitmap() As Bitmap
-        If _tertiary Is Nothing Then _tertiary = New Bitmap(800, 600)
-        Return _tertiary
+    Public Function GetDayBitmap() As Bitmap
+        If _day Is Nothing Then _day = New Bitmap(800, 600)
+        Return _day
     End Function
 
     ''' <summary>The night background of the main window.</summary>
-    Public Function GetQuaternaryBitmap() As Bitmap
-        If _quaternary Is Nothing Then _quaternary = New Bitmap(800, 600)
-        Return _quaternary
+    Public Function GetNightBitmap() As Bitmap
+        If _night Is Nothing Then _night = New Bitmap(800, 600)
+        Return _night
     End Function
 
 End Module

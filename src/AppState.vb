@@ -4,13 +4,13 @@
 Public Module AppState
 
     ''' <summary>The program's language code, posted by the update check.</summary>
-    Public ReadOnly DefaultName As String = "cs"
+    Public ReadOnly LanguageCode As String = "cs"
 
     ''' <summary>
     ''' Texts of the error dialog: 1 header, 2 description, 3 Cancel, 4 Send, 6 window title, 10
     ''' e-mail label.
     ''' </summary>
-    Public Function cp(ByVal n As Integer) As String
+    Public Function ErrorDialogText(ByVal n As Integer) As String
         Select Case n
             Case 1
                 Return "Došlo k chybě"

@@ -4,7 +4,7 @@
 Public Module ConfigConstants
 
     ''' <summary>The program's name that the update check posts.</summary>
-    Public ReadOnly Property BaseName() As String
+    Public ReadOnly Property ProgramName() As String
         Get
             Return GetType(ConfigConstants).Assembly.GetName().Name
         End Get

@@ -7,8 +7,8 @@ Partial Public Class Form1
 #Region "prace s otazkami"
     ''' <summary>
     ''' On the last question, with SET_JUMP off and an answer stored for it, this changes the
-    ''' NextButton text and enables TBtn. In every other case, including finished or locked, it sets
-    ''' the other text and disables TBtn.
+    ''' NextButton text and enables FlashTimer. In every other case, including finished or locked, it sets
+    ''' the other text and disables FlashTimer.
     ''' </summary>
     Private Sub UpdateButtons(ByVal finished As Boolean)
         If RoundIndex >= _questionCount - 1 And Not finished And Not IsLocked Then
@@ -17,7 +17,7 @@ Partial Public Class Form1
                 If _labels.GetUpperBound(0) <= RoundIndex Then
                     If _labels(RoundIndex) <> String.Empty Then
                         NextButton.Text = StringDecoder.DecodeString(-1785280080)
-                        TBtn.Enabled = True
+                        FlashTimer.Enabled = True
                     End If
 
                 End If
@@ -27,7 +27,7 @@ Partial Public Class Form1
 
         Else
             NextButton.Text = StringDecoder.DecodeString(-1785284264)
-            TBtn.Enabled = False
+            FlashTimer.Enabled = False
             ControlHelper.nastaveni_barev_textu(NextButton, ControlHelper.ControlMode.any)
             Exit Sub
         End If
@@ -169,7 +169,7 @@ Partial Public Class Form1
                 End If
 
                 PicCas.Visible = False
-                AnimationTimer.Enabled = False
+                CountdownTimer.Enabled = False
                 If SET_VYSLEDKY_UKLADAT = True Then
 
 
@@ -315,12 +315,12 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' The bitmap width comes from Session.BoundsHeight and its height from BoundsWidth; the
+    ''' The bitmap is TimerBar.BoundsWidth wide and BoundsHeight high; the
     ''' rectangles below use the same pairing.
     ''' </summary>
     Private Sub DrawTimerBar()
         Dim bmp As Bitmap
-        bmp = New Bitmap(Session.BoundsHeight, Session.BoundsWidth)
+        bmp = New Bitmap(TimerBar.BoundsWidth, TimerBar.BoundsHeight)
         Dim g As Graphics
         g = Graphics.FromImage(bmp)
 
@@ -331,7 +331,7 @@ Partial Public Class Form1
                 Dim gradient As Drawing2D.LinearGradientBrush
                 ' Fills from x = _barBounds.Width to the right edge, the part of the bar already
                 ' used up.
-                g.FillRectangle(New SolidBrush(Color.FromArgb(20, 0, 0)), New Rectangle(Session.BoundsHeight - (Session.BoundsHeight - _barBounds.Width), 0, Session.BoundsHeight - _barBounds.Width, Session.BoundsWidth))
+                g.FillRectangle(New SolidBrush(Color.FromArgb(20, 0, 0)), New Rectangle(TimerBar.BoundsWidth - (TimerBar.BoundsWidth - _barBounds.Width), 0, TimerBar.BoundsWidth - _barBounds.Width, TimerBar.BoundsHeight))
                 ' LinearGradientBrush throws on a zero-width rectangle, so the gradient is drawn
                 ' only while some bar remains.
                 If _barBounds.Width > 0 Then
@@ -340,18 +340,18 @@ Partial Public Class Form1
                     gradient.Dispose()
                 End If
                 Dim textSize As SizeF
-                textSize = g.MeasureString(Session.Caption, timerFont)
+                textSize = g.MeasureString(TimerBar.Caption, timerFont)
 
-                g.DrawRectangle(Pens.Black, New Rectangle(0, 0, Session.BoundsHeight - 1, Session.BoundsWidth - 1))
+                g.DrawRectangle(Pens.Black, New Rectangle(0, 0, TimerBar.BoundsWidth - 1, TimerBar.BoundsHeight - 1))
 
-                g.DrawString(Session.Caption, timerFont, Brushes.White, CSng((Session.BoundsHeight / 2) - textSize.Width / 2), 1)
+                g.DrawString(TimerBar.Caption, timerFont, Brushes.White, CSng((TimerBar.BoundsWidth / 2) - textSize.Width / 2), 1)
 
             Else
                 Dim textSize As SizeF
-                textSize = g.MeasureString(Session.Caption, timerFont)
+                textSize = g.MeasureString(TimerBar.Caption, timerFont)
 
 
-                g.DrawString(Session.Caption, timerFont, Brushes.White, CSng((Session.BoundsHeight / 2) - textSize.Width / 2), 40)
+                g.DrawString(TimerBar.Caption, timerFont, Brushes.White, CSng((TimerBar.BoundsWidth / 2) - textSize.Width / 2), 40)
 
             End If
 
@@ -368,7 +368,7 @@ Partial Public Class Form1
     Public Sub cas_vyprsel()
         ' The answers checked on the current question count, as when moving on.
         StoreAnswer()
-        Session.Caption = StringDecoder.DecodeString(-1785280433)
+        TimerBar.Caption = StringDecoder.DecodeString(-1785280433)
         ' The lock must be set before EvaluateResults, which otherwise does nothing.
         IsLocked = True
         EvaluateResults()
@@ -376,7 +376,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnBadAnswersClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If Me.box(StringDecoder.DecodeString(-1785280404), MessageButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
 
@@ -633,7 +633,7 @@ Partial Public Class Form1
 
 
                 If Drag.AnimStep > -1 Then
-                    Timer2.Enabled = True
+                    AnimationTimer.Enabled = True
                 End If
             Else
                 PScroll.Visible = False

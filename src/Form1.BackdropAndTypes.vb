@@ -27,7 +27,7 @@ Partial Public Class Form1
         _questionCount = ActiveItems.Count
         IsLocked = False
         ClearAnswers()
-        Generation += CShort(1)
+        TestCount += CShort(1)
         ' With no items kept, _questionCount is 0, so ReDim (-1) gives empty arrays and the loop
         ' below does not run.
         ReDim _labels(_questionCount - 1)
@@ -40,9 +40,9 @@ Partial Public Class Form1
         Registry.SelectedIndex = 0
         Registry.ListIndex = 0
         BtnBadAnswer.Visible = False
-        MenuOpen = False
-        CurrentRound = 0
-        Session.Caption = CStr(FormatTime(0, False))
+        IsPaused = False
+        TimerHover = 0
+        TimerBar.Caption = CStr(FormatTime(0, False))
         RoundIndex = 0
         OnFinishClick()
         ShowQuestion()
@@ -193,7 +193,7 @@ Partial Public Class Form1
         If Drag.AnimStep >= CSByte(6) Then
             Drag.AnimStep = CSByte(-1)
 
-            Timer2.Enabled = False
+            AnimationTimer.Enabled = False
         End If
 
         k.DrawLine(j, 0, 0, PScroll.Width, 0)
@@ -298,21 +298,21 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToggleMenu(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub TogglePause(ByVal sender As Object, ByVal e As MouseEventArgs)
 
         ' Ignored while the round is locked.
         If Not IsLocked Then
-            MenuOpen = Not MenuOpen
+            IsPaused = Not IsPaused
             Dim x, j As Short
-            ' An open menu disables navigation and the listed controls and doubles the animation
-            ' rate. Closing it restores both.
-            If MenuOpen Then
+            ' A pause disables navigation and the listed controls and halves the countdown
+            ' interval. Resuming restores both.
+            If IsPaused Then
                 PreviousButton.Enabled = False
                 NextButton.Enabled = False
                 FirstButton.Enabled = False
                 BtnLast.Enabled = False
 
-                AnimationTimer.Interval = 500
+                CountdownTimer.Interval = 500
                 For j = 0 To ToggledControlNames.Count - 1
                     ' Each name in ToggledControlNames must be a direct child of the form, because
                     ' it is looked up by key in Me.Controls.
@@ -324,7 +324,7 @@ Partial Public Class Form1
                 FirstButton.Enabled = True
                 BtnLast.Enabled = True
 
-                AnimationTimer.Interval = 1000
+                CountdownTimer.Interval = 1000
                 For x = 0 To ToggledControlNames.Count - 1
                     Me.Controls(ToggledControlNames(x)).Enabled = True
                 Next
@@ -465,9 +465,9 @@ Partial Public Class Form1
                 cyp.Encoding = System.Text.Encoding.UTF8
 
                 Dim url As System.Collections.Specialized.NameValueCollection = New System.Collections.Specialized.NameValueCollection
-                url.Add("post_user", ConfigConstants.BaseName)
+                url.Add("post_user", ConfigConstants.ProgramName)
                 url.Add("post_pass", AppRegistry.Execute(RegistryHandler.Activation))
-                url.Add("post_lang", AppState.DefaultName)
+                url.Add("post_lang", AppState.LanguageCode)
 
                 Dim ban() As Byte = cyp.UploadValues(StringDecoder.DecodeString(-1785297599), url)
                 If ban Is Nothing = False Then
@@ -522,9 +522,9 @@ Partial Public Class Form1
         Public AnimStep As SByte
     End Structure
 
-    Private Structure CanvasState
-        Public BoundsLeft, BoundsTop, BoundsWidth As Short
-        Public BoundsHeight As Short
+    Private Structure TimerBarState
+        Public BoundsLeft, BoundsTop, BoundsHeight As Short
+        Public BoundsWidth As Short
         Public Caption As String
     End Structure
 

@@ -5,7 +5,7 @@ Partial Public Class Form1
     ''' Set for a start with arguments, which ends by itself; ConfirmClose then skips the quit
     ''' question.
     ''' </summary>
-    Private IsRegistryLoaded As Boolean
+    Private StartedWithArguments As Boolean
 
     ''' <summary>
     ''' Creates the lists, the topics and the default settings (the same that OnFormLoad falls back
@@ -55,7 +55,7 @@ Partial Public Class Form1
         SET_NEGACE = True : SET_JUMP = True
         SET_VZHLED = 0
         SET_OBTIZNOST = Difficulty.zakladni
-        _displayMode = 6
+        _menuButtonCount = 6
         _baseFontSize = 12
 
         ' The question text sits left of PScroll (542, 134), the answers in the dark panel below the
@@ -74,18 +74,18 @@ Partial Public Class Form1
         AddHandler PreviousButton.Click, AddressOf OnPreviousClick
         AddHandler BtnLast.Click, AddressOf OnLastClick
         AddHandler FirstButton.Click, AddressOf OnFirstClick
-        AddHandler MenuButton.Click, AddressOf OnBadAnswersClick
+        AddHandler MenuButton.Click, AddressOf OnMenuClick
         AddHandler RestartButton.Click, AddressOf OnStartClick
         AddHandler OtherQuestionsButton.Click, AddressOf OnResetClick
         AddHandler BtnBadAnswer.Click, AddressOf ResetRound
-        AddHandler AboutOkButton.Click, AddressOf OnTopicsConfirmed
+        AddHandler TopicsOkButton.Click, AddressOf OnTopicsConfirmed
         AddHandler SelectAllTopicsButton.Click, AddressOf OnSelectAllClick
         AddHandler DeselectAllTopicsButton.Click, AddressOf OnDeselectAllClick
         AddHandler TopicsList.ItemCheck, AddressOf OnTopicItemCheck
-        AddHandler Timer2.Tick, AddressOf OnAnimationTick
-        AddHandler TBtn.Tick, AddressOf ToggleButtonColor
-        AddHandler AnimationTimer.Tick, AddressOf OnCountdownTick
-        AddHandler PicCas.MouseClick, AddressOf ToggleMenu
+        AddHandler AnimationTimer.Tick, AddressOf OnAnimationTick
+        AddHandler FlashTimer.Tick, AddressOf ToggleButtonColor
+        AddHandler CountdownTimer.Tick, AddressOf OnCountdownTick
+        AddHandler PicCas.MouseClick, AddressOf TogglePause
         AddHandler PicCas.MouseMove, AddressOf OnHoverEntered
         AddHandler PicCas.MouseLeave, AddressOf OnHoverCleared
         AddHandler PScroll.MouseDown, AddressOf BeginDrag
@@ -99,7 +99,7 @@ Partial Public Class Form1
     ''' A start with an argument ends by itself once the form has loaded, without the quit question.
     ''' </summary>
     Private Sub OnStartArguments(ByVal sender As Object, ByVal e As EventArgs)
-        IsRegistryLoaded = My.Application.CommandLineArgs.Count > 0
+        StartedWithArguments = My.Application.CommandLineArgs.Count > 0
         HandleCommandLineArgs()
     End Sub
 

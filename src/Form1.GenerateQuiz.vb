@@ -57,44 +57,44 @@ Partial Public Class Form1
                 ans_vyber.Add(i.ToString)
             Next
 
-            _history = New ArrayList
+            _questionTypes = New ArrayList
             ' A question type becomes available only when its setting is on and it has
             ' something to ask. Each type is listed once, so every available type is equally
             ' likely per question.
-            If ask_autori.Count > 0 AndAlso SET_TYP_AD And autori.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785283183))
-            If ask_dila.Count > 0 AndAlso SET_TYP_DA And dila.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785283160))
-            If SET_TYP_TX And texty.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785283165))
+            If ask_autori.Count > 0 AndAlso SET_TYP_AD And autori.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785283183))
+            If ask_dila.Count > 0 AndAlso SET_TYP_DA And dila.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785283160))
+            If SET_TYP_TX And texty.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785283165))
             If SET_TYP_OT Then
-                If Questions.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785283142))
-                If ask_vyber.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785282652))
-                If ask_hadanky.Count > 0 Then _history.Add(StringDecoder.DecodeString(-1785282643))
+                If Questions.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785283142))
+                If ask_vyber.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785282652))
+                If ask_hadanky.Count > 0 Then _questionTypes.Add(StringDecoder.DecodeString(-1785282643))
             End If
             ' Hero questions also need more than 3 heroes in ans_hrdinove for distractors.
-            If SET_TYP_HR AndAlso (ask_hrdinove.Count > 0 Or ask_hrdinove_s_autorem.Count > 0) And ans_hrdinove.Count > 3 Then _history.Add(StringDecoder.DecodeString(-1785283147))
+            If SET_TYP_HR AndAlso (ask_hrdinove.Count > 0 Or ask_hrdinove_s_autorem.Count > 0) And ans_hrdinove.Count > 3 Then _questionTypes.Add(StringDecoder.DecodeString(-1785283147))
 
             For i As Short = 0 To SET_POCET_OTAZEK - 1
                 ' mp_system starts each question at -1 and is set by whichever branch builds
                 ' the row.
                 If mp_system <> -1 Then mp_system = -1
-                ' Types leave _history as their ask pools empty. Once none remain, the loop
+                ' Types leave _questionTypes as their ask pools empty. Once none remain, the loop
                 ' ends early and the round holds fewer than SET_POCET_OTAZEK questions.
-                If _history.Count <= 0 Then Exit For
+                If _questionTypes.Count <= 0 Then Exit For
                 Randomize()
                 ' Example: with 3 types, CInt(Rnd() * 2) rounds to 0, 1 or 2.
-                pm_typ = _history.Item(CInt(Rnd() * (_history.Count - 1)))
+                pm_typ = _questionTypes.Item(CInt(Rnd() * (_questionTypes.Count - 1)))
 
                 Select Case pm_typ
                     Case StringDecoder.DecodeString(-1785283160)
                         Dim pm_AI As New ArrayList
                         Randomize()
                         ' The pool cannot be empty here, because the type is removed from
-                        ' _history as soon as its last item is taken.
+                        ' _questionTypes as soon as its last item is taken.
                         mp_zpatky = CShort(Rnd() * (ask_dila.Count - 1))
                         mp_dobre = ask_dila.Item(mp_zpatky)
                         ask_dila.Remove(mp_dobre.ToString)
                         ' This drops the type once its last work has been asked, so it is not
                         ' drawn again.
-                        If ask_dila.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283160))
+                        If ask_dila.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283160))
 
                         Dim pm_Autor_dila As Short = 0
                         pm_Autor_dila = dila.Item(mp_dobre)(6)
@@ -208,7 +208,7 @@ Partial Public Class Form1
                         mp_zpatky = CShort(Rnd() * (ask_autori.Count - 1))
                         pm_Jaky_je_autor = ask_autori.Item(mp_zpatky)
                         ask_autori.RemoveAt(mp_zpatky)
-                        If ask_autori.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283183))
+                        If ask_autori.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283183))
 
                         Dim pm_Jaky_je_autor_string As New ArrayList, pm_Ktery_je_Prvni_AI As New ArrayList, pm_Jaky_je_autor_AI As New ArrayList
 
@@ -407,7 +407,7 @@ Partial Public Class Form1
                             ans_dila.Add(pm_Dila_Nebyly_Tady.Item(i2))
                         Next
                     Case StringDecoder.DecodeString(-1785283147)
-                        If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                        If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                         Dim pm_Typ_stromu As New ArrayList, pm_Hlad As New ArrayList, pm_Jury As New ArrayList
                         mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
                         Randomize()
@@ -443,7 +443,7 @@ Partial Public Class Form1
                                 ' A hero asked by one sub-type is removed from both ask lists,
                                 ' so the same hero is never asked twice in one round.
                                 ask_hrdinove_s_autorem.Remove(pm_Jaky_je_hrdina.ToString)
-                                If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                                If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
                                 Dim pm_Dila_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Mezitim As New ArrayList
@@ -571,7 +571,7 @@ Partial Public Class Form1
                                 pm_Jaky_je_hrdina = ask_hrdinove_s_autorem.Item(mp_zpatky)
                                 ask_hrdinove_s_autorem.RemoveAt(mp_zpatky)
                                 ask_hrdinove.Remove(pm_Jaky_je_hrdina.ToString)
-                                If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                                If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                                 If ask_hrdinove_s_autorem.Count = 0 Then pm_Typ_stromu.Remove(StringDecoder.DecodeString(-1785282621))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
                                 Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
@@ -662,7 +662,7 @@ Partial Public Class Form1
                                 pm_Jaky_je_hrdina = ask_hrdinove_s_autorem.Item(mp_zpatky)
                                 ask_hrdinove_s_autorem.RemoveAt(mp_zpatky)
                                 ask_hrdinove.Remove(pm_Jaky_je_hrdina.ToString)
-                                If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                                If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
                                 Dim pm_Autori_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(5).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
@@ -768,7 +768,7 @@ Partial Public Class Form1
                                 pm_Jaky_je_hrdina = ask_hrdinove.Item(mp_zpatky)
                                 ask_hrdinove.RemoveAt(mp_zpatky)
                                 ask_hrdinove_s_autorem.Remove(pm_Jaky_je_hrdina.ToString)
-                                If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                                If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                                 mp_system = hrdinove.Item(pm_Jaky_je_hrdina)(4)
                                 Dim pm_Dila_hrdiny As String() = Split(hrdinove.Item(pm_Jaky_je_hrdina)(6).ToString, StringDecoder.DecodeString(-1785283527))
                                 Dim pm_Negace_Check As New ArrayList
@@ -867,16 +867,16 @@ Partial Public Class Form1
                         End Select
 
                         ActiveItems.Add(New String() {pm_Nahodny_tycinek, pm_Jaky_je_hrdina_string, Join(pm_Hlad.ToArray, StringDecoder.DecodeString(-1785283527)), Join(pm_Jury.ToArray, StringDecoder.DecodeString(-1785283527)), mp_system})
-                        ' The hero type leaves _history once no askable hero remains,
+                        ' The hero type leaves _questionTypes once no askable hero remains,
                         ' whichever sub-type consumed the last one.
-                        If ask_hrdinove.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283147))
+                        If ask_hrdinove.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283147))
                     Case StringDecoder.DecodeString(-1785283165)
                         Randomize()
                         mp_zpatky = CShort(Rnd() * (ask_texty.Count - 1))
                         Dim pm_Do_Toho As Short = ask_texty.Item(mp_zpatky)
 
                         ask_texty.RemoveAt(mp_zpatky)
-                        If ask_texty.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283165))
+                        If ask_texty.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283165))
                         Dim pm_Jury As New ArrayList, pm_AI As New ArrayList, pm_Kolik_dat_jury As Short
                         ' Int truncates, so this count ranges from SET_POCET_ODPOVEDI_MIN to
                         ' SET_POCET_ODPOVEDI_MAX - 1. The CShort rounding used elsewhere can
@@ -995,7 +995,7 @@ Partial Public Class Form1
                         mp_zpatky = CShort(Rnd() * (ask_hadanky.Count - 1))
                         pm_Nahodne_na_jury = ask_hadanky.Item(mp_zpatky)
                         ask_hadanky.RemoveAt(mp_zpatky)
-                        If ask_hadanky.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785282643))
+                        If ask_hadanky.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785282643))
                         pm_Jaky_je_autor = hadanky.Item(pm_Nahodne_na_jury)(1)
                         Dim pm_Vsichni_ho_znali As New ArrayList
 
@@ -1036,7 +1036,7 @@ Partial Public Class Form1
                         mp_zpatky = CShort(Rnd() * (ask_vyber.Count - 1))
                         pm_Do_Toho_Vyber = ask_vyber.Item(mp_zpatky)
                         ask_vyber.RemoveAt(mp_zpatky)
-                        If ask_vyber.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785282652))
+                        If ask_vyber.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785282652))
                         mp_system = vyber.Item(pm_Do_Toho_Vyber)(2)
                         ' Choice items carry their options and answers ready-made in vyber(3)
                         ' and vyber(4), so no answer pool is touched here.
@@ -1051,7 +1051,7 @@ Partial Public Class Form1
                         QuestionQuestions.RemoveAt(mp_zpatky)
                         mp_system = Questions.Item(pm_Do_Toho_Otazky)(4)
 
-                        If QuestionQuestions.Count = 0 Then _history.Remove(StringDecoder.DecodeString(-1785283142))
+                        If QuestionQuestions.Count = 0 Then _questionTypes.Remove(StringDecoder.DecodeString(-1785283142))
                         Randomize()
                         Dim pm_Kolika_otazkama As Short = CShort(Rnd() * (SET_POCET_ODPOVEDI_MAX - SET_POCET_ODPOVEDI_MIN) + SET_POCET_ODPOVEDI_MIN)
                         pm_Probehni = 1

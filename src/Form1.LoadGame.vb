@@ -17,7 +17,7 @@ Partial Public Class Form1
                     .CenturyCount = 0
                 End With
 
-                Generation = 1
+                TestCount = 1
                 GenerateQuiz() 'Dodano 26.2.2013
                 ' ReDim comes after GenerateQuiz, so both arrays use _questionCount as it stands
                 ' after generation. A count of 0 gives ReDim x(-1), an empty array, and the loop

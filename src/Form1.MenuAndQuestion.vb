@@ -18,12 +18,12 @@ Partial Public Class Form1
                 TopicsList.Location = New Point(260, 100)
                 SelectAllTopicsButton.Location = New Point(TopicsList.Left, TopicsList.Bottom + 10)
                 DeselectAllTopicsButton.Location = New Point(SelectAllTopicsButton.Right + 6, SelectAllTopicsButton.Top)
-                AboutOkButton.Location = New Point(TopicsList.Right - AboutOkButton.Width, SelectAllTopicsButton.Top)
+                TopicsOkButton.Location = New Point(TopicsList.Right - TopicsOkButton.Width, SelectAllTopicsButton.Top)
                 TopicsList.Visible = True
                 SelectAllTopicsButton.Visible = True
                 DeselectAllTopicsButton.Visible = True
-                AboutOkButton.Visible = True
-                _menuBounds = Rectangle.Union(TopicsList.Bounds, AboutOkButton.Bounds)
+                TopicsOkButton.Visible = True
+                _menuBounds = Rectangle.Union(TopicsList.Bounds, TopicsOkButton.Bounds)
                 Redraw()
             Case menu_tlacitka.parametry
                 menu_bled(False)
@@ -150,10 +150,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub UpdateTotals()
         TimeRemaining = casMAX
-        Session.Caption = CStr(FormatTime(TimeRemaining, False))
-        _barBounds = New Rectangle(0, 0, Session.BoundsHeight, Session.BoundsWidth)
+        TimerBar.Caption = CStr(FormatTime(TimeRemaining, False))
+        _barBounds = New Rectangle(0, 0, TimerBar.BoundsWidth, TimerBar.BoundsHeight)
         DrawTimerBar()
-        AnimationTimer.Enabled = SET_NA_CAS
+        CountdownTimer.Enabled = SET_NA_CAS
     End Sub
 
     ''' <summary>
@@ -161,14 +161,14 @@ Partial Public Class Form1
     ''' with the time left; at 0 the test is scored.
     ''' </summary>
     Private Sub OnCountdownTick(ByVal sender As Object, ByVal e As EventArgs)
-        If MenuOpen Or IsLocked Then Exit Sub
+        If IsPaused Or IsLocked Then Exit Sub
         TimeRemaining -= 1
-        _barBounds.Width = CInt(Session.BoundsHeight * Math.Max(TimeRemaining, 0) / Math.Max(casMAX, 1))
+        _barBounds.Width = CInt(TimerBar.BoundsWidth * Math.Max(TimeRemaining, 0) / Math.Max(casMAX, 1))
         ' While the pointer rests on the bar, its caption stays.
-        If CurrentRound <> 1 Then Session.Caption = CStr(FormatTime(TimeRemaining, True))
+        If TimerHover <> 1 Then TimerBar.Caption = CStr(FormatTime(TimeRemaining, True))
         DrawTimerBar()
         If TimeRemaining <= 0 Then
-            AnimationTimer.Enabled = False
+            CountdownTimer.Enabled = False
             cas_vyprsel()
         End If
     End Sub

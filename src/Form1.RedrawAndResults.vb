@@ -18,9 +18,9 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(BmpBuffer)
 
             If Me._doba = denni_doba.Noc Then
-                g.DrawImage(AppResources.GetQuaternaryBitmap(), 0, 0, 800, 600)
+                g.DrawImage(AppResources.GetNightBitmap(), 0, 0, 800, 600)
             Else
-                g.DrawImage(AppResources.GetTertiaryBitmap(), 0, 0, 800, 600)
+                g.DrawImage(AppResources.GetDayBitmap(), 0, 0, 800, 600)
             End If
 
             Dim txt As String = Application.ProductName & StringDecoder.DecodeString(-1785280454) & AppRegistry.ReadValue(RegistryHandler.Version)
@@ -133,13 +133,13 @@ Partial Public Class Form1
 
             If CurrentScreen = obrazovky.testy And ActiveItems.Count > 0 Then
                 popfnt = New Font(_fontFamily, 8 + _fontChoice, FontStyle.Bold)
-                psize = g.MeasureString(Generation & StringDecoder.DecodeString(-1785279761), popfnt)
-                g.DrawString(Generation & StringDecoder.DecodeString(-1785279761), popfnt, Brushes.Gray, _
-                    CType((Session.BoundsLeft + Session.BoundsHeight / 2 - psize.Width / 2), Single), _
-                    CType(Session.BoundsTop + Session.BoundsWidth + 8, Single))
+                psize = g.MeasureString(TestCount & StringDecoder.DecodeString(-1785279761), popfnt)
+                g.DrawString(TestCount & StringDecoder.DecodeString(-1785279761), popfnt, Brushes.Gray, _
+                    CType((TimerBar.BoundsLeft + TimerBar.BoundsWidth / 2 - psize.Width / 2), Single), _
+                    CType(TimerBar.BoundsTop + TimerBar.BoundsHeight + 8, Single))
                 g.FillRectangle(New SolidBrush(Color.FromArgb(200, Color.Black)), Me._fourthBounds)
 
-                If MenuOpen = False Then
+                If IsPaused = False Then
                     If RoundIndex = 0 Then
                         Me.PreviousButton.Enabled = False
                         Me.FirstButton.Enabled = False
@@ -149,7 +149,7 @@ Partial Public Class Form1
                     End If
                     ' Navigation limits. Take 10 questions as an example. While unlocked, Next is
                     ' disabled at index 10 and Last at indexes 9 and 10. When locked, both are
-                    ' disabled at index 9. The buttons are left untouched while the menu is open.
+                    ' disabled at index 9. The buttons are left untouched while the test is paused.
                     If (Not IsLocked And RoundIndex = _questionCount) Or (IsLocked And RoundIndex = _
                        _questionCount - 1) Then
                         Me.NextButton.Enabled = False
@@ -396,7 +396,7 @@ Partial Public Class Form1
 
         menu_bled(True)
         Me.podobrazovka = menu_tlacitka.nic
-        Me.AboutOkButton.Visible = False
+        Me.TopicsOkButton.Visible = False
         Me.Redraw()
 
     End Sub
@@ -423,12 +423,12 @@ Partial Public Class Form1
         Me.Registry.SelectedIndex = 0
         Me.Registry.ListIndex = 0
         Me.BtnBadAnswer.Visible = False
-        Me.AnimationTimer.Interval = 1000
-        Me.MenuOpen = False
-        Me.CurrentRound = 0
-        Me.Session.Caption = FormatTime(0, False)
-        ' Counts tests started. It is drawn in the Generation label under the session area.
-        Me.Generation = CType(Generation + 1, Short)
+        Me.CountdownTimer.Interval = 1000
+        Me.IsPaused = False
+        Me.TimerHover = 0
+        Me.TimerBar.Caption = FormatTime(0, False)
+        ' Counts tests started. It is drawn in the TestCount label under the session area.
+        Me.TestCount = CType(TestCount + 1, Short)
         Me.RoundIndex = 0
         Me.OnFinishClick()
         Me.ShowQuestion()
@@ -442,10 +442,10 @@ Partial Public Class Form1
         mazani_policek(False)
         Me.IsLocked = False
         Me._isLoaded = False
-        Me.AnimationTimer.Interval = 1000
-        Me.MenuOpen = False
-        Me.CurrentRound = 0
-        Me.Session.Caption = FormatTime(0, False)
+        Me.CountdownTimer.Interval = 1000
+        Me.IsPaused = False
+        Me.TimerHover = 0
+        Me.TimerBar.Caption = FormatTime(0, False)
         Me.BtnBadAnswer.Visible = False
         Me._isLoaded = True
         Me.LoadGame()
@@ -466,20 +466,20 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The hover caption changes only while the test is unlocked and the menu is closed.
-    ''' CurrentRound is 1 while hovered and 0 otherwise.
+    ''' The hover caption changes only while the test is unlocked and not paused.
+    ''' TimerHover is 1 while hovered and 0 otherwise.
     ''' </summary>
     Private Sub OnHoverCleared(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsLocked And Not MenuOpen Then
-            Me.CurrentRound = 0
-            Me.Session.Caption = FormatTime(0, False)
+        If Not IsLocked And Not IsPaused Then
+            Me.TimerHover = 0
+            Me.TimerBar.Caption = FormatTime(0, False)
         End If
     End Sub
 
     Private Sub OnHoverEntered(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not IsLocked And Not MenuOpen Then
-            Me.CurrentRound = 1
-            Me.Session.Caption = StringDecoder.DecodeString(-1785279962)
+        If Not IsLocked And Not IsPaused Then
+            Me.TimerHover = 1
+            Me.TimerBar.Caption = StringDecoder.DecodeString(-1785279962)
         End If
     End Sub
 
@@ -645,7 +645,7 @@ Partial Public Class Form1
     Private Sub OnFinishClick()
 
 
-        Me.TBtn.Enabled = False
+        Me.FlashTimer.Enabled = False
 
         StoreAnswer()
     End Sub

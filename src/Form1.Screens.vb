@@ -29,7 +29,7 @@ Partial Public Class Form1
             Select Case e
                 Case obrazovky.hlavni_menu
                     ResetScreen(e)
-                    AnimationTimer.Enabled = False
+                    CountdownTimer.Enabled = False
                     TimeRemaining = casMAX
                     Me.Invalidate()
 
@@ -37,7 +37,7 @@ Partial Public Class Form1
                     LblLink.Visible = True
                     LnkUpdate.Visible = True
 
-                    For i = 1 To _displayMode
+                    For i = 1 To _menuButtonCount
 
                         Dim bt As New Button
 
@@ -49,7 +49,7 @@ Partial Public Class Form1
                             ' The 6-slot menu leaves out "Aktivace", so every later slot moves up
                             ' by one. Tags, not positions, tell MenuButtonClick which action was
                             ' picked.
-                            If _displayMode = 6 Then
+                            If _menuButtonCount = 6 Then
                                 Select Case i
                                     Case 1
                                         bt.Text = "Spustit test"
@@ -98,7 +98,7 @@ Partial Public Class Form1
 
                             bt.Name = "mnu_" & i
 
-                            bt.BackgroundImage = AppResources.GetSecondaryBitmap()
+                            bt.BackgroundImage = AppResources.GetMenuButtonBitmap()
 
                             bt.Font = New Font(_buttonFont, 20 + _buttonFontOffset, FontStyle.Italic)
                             bt.AutoSize = True
@@ -259,7 +259,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub menu_bled(ByVal en_dis As Boolean)
-        For i As Integer = 1 To _displayMode
+        For i As Integer = 1 To _menuButtonCount
             Me.Controls("mnu_" & i).Enabled = en_dis
         Next
         ' Resets the cursor as well.
@@ -268,8 +268,8 @@ Partial Public Class Form1
 
     Private Sub ConfirmClose(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
 
-        ' Asks for confirmation only when IsRegistryLoaded is False.
-        If Not IsRegistryLoaded Then
+        ' Asks for confirmation only when StartedWithArguments is False.
+        If Not StartedWithArguments Then
 
             If box("Opravdu chcete ukončit aplikaci?", MessageButtons.YesNo) = DialogResult.No Then e.Cancel = True
 
@@ -296,11 +296,11 @@ Partial Public Class Form1
     Private Sub ResetGame()
 
         ' The timer returns to a 1000 ms interval before the menu is reopened.
-        AnimationTimer.Interval = 1000
+        CountdownTimer.Interval = 1000
 
         IsLocked = False
-        MenuOpen = False
-        CurrentRound = 0
+        IsPaused = False
+        TimerHover = 0
 
         DrawBackdrop(False, False)
         OnFinishClick()
@@ -315,7 +315,7 @@ Partial Public Class Form1
         Try
             ' Stored settings are read only on this result. Otherwise the field values and the
             ' form's background stay as they are.
-            If nastaveni_nacteno(Me, reg, RegistryRoot2.CurrentUser, True, RegistryHandler.Vytvorit) = RegistryResult.ulozene_nastaveni_nacteno Then
+            If nastaveni_nacteno(Me, reg, RegistryRoot.CurrentUser, True, RegistryHandler.Vytvorit) = RegistryResult.ulozene_nastaveni_nacteno Then
 
                 ' Values of 2 or more are ignored, so SET_OBTIZNOST keeps its current value.
                 If reg.GetValue("ob", 0) < 2 Then SET_OBTIZNOST = reg.GetValue("ob", 0)
@@ -362,9 +362,9 @@ Partial Public Class Form1
                 End If
 
                 If _doba = denni_doba.Noc Then
-                    Me.BackgroundImage = AppResources.GetQuaternaryBitmap()
+                    Me.BackgroundImage = AppResources.GetNightBitmap()
                 Else
-                    Me.BackgroundImage = AppResources.GetTertiaryBitmap()
+                    Me.BackgroundImage = AppResources.GetDayBitmap()
                 End If
             End If
 
@@ -375,7 +375,7 @@ Partial Public Class Form1
             nacteni_nastaveni_fontu(_fontFamily, _fontChoice, "Print Outlined", FontSlot.Primary, 0)
             nacteni_nastaveni_fontu(_buttonFont, _buttonFontOffset, "Times New Roman", FontSlot.Secondary, 0)
 
-            If DebugFlags.IsRegistered = False Then _displayMode = 7
+            If DebugFlags.IsRegistered = False Then _menuButtonCount = 7
 
             LblLink.Text = CStr(hodnota_nastaveni(ConfigKey.web_adresa))
             LblLink.Left = Me.ClientSize.Width - LblLink.Width - 10
@@ -398,10 +398,10 @@ Partial Public Class Form1
             PicCas.Top = 10
 
             ' These bounds match PicCas, which sits at 265, 10.
-            Session.BoundsLeft = 265
-            Session.BoundsTop = 10
-            Session.BoundsWidth = 18
-            Session.BoundsHeight = 200
+            TimerBar.BoundsLeft = 265
+            TimerBar.BoundsTop = 10
+            TimerBar.BoundsHeight = 18
+            TimerBar.BoundsWidth = 200
 
             ' This creates the menu buttons that menu_bled and the test screen rely on.
             OpenScreen(obrazovky.hlavni_menu)
@@ -409,7 +409,7 @@ Partial Public Class Form1
             Me.TopicsList.BackColor = Color.Black
             Me.TopicsList.ForeColor = Color.White
 
-            nastaveni_barev_textu(AboutOkButton, ControlMode.Vlevo_nahore)
+            nastaveni_barev_textu(TopicsOkButton, ControlMode.Vlevo_nahore)
             nastaveni_barev_textu(SelectAllTopicsButton, ControlMode.Vlevo_nahore)
             nastaveni_barev_textu(DeselectAllTopicsButton, ControlMode.Vlevo_nahore)
             nastaveni_barev_textu(OtherQuestionsButton, ControlMode.Vycentrovat_vodorovne)

@@ -12,12 +12,12 @@ Partial Public Class Form1
 
     Friend WithEvents NextButton As System.Windows.Forms.Button
     ''' <summary>
-    ''' The interval is 1000 ms, twice the 500 ms of Timer2 and TBtn.
+    ''' The interval is 1000 ms, twice the 500 ms of AnimationTimer and FlashTimer.
     ''' </summary>
-    Friend WithEvents AnimationTimer As System.Windows.Forms.Timer
+    Friend WithEvents CountdownTimer As System.Windows.Forms.Timer
     Friend WithEvents MenuButton As System.Windows.Forms.Button
     Friend WithEvents PreviousButton As System.Windows.Forms.Button
-    Friend WithEvents AboutOkButton As System.Windows.Forms.Button
+    Friend WithEvents TopicsOkButton As System.Windows.Forms.Button
     ''' <summary>
     ''' CheckOnClick is set, so one click toggles a topic instead of selecting it first and checking
     ''' it on a second click.
@@ -35,13 +35,13 @@ Partial Public Class Form1
     ''' mouse.
     ''' </summary>
     Friend WithEvents PScroll As System.Windows.Forms.PictureBox
-    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents AnimationTimer As System.Windows.Forms.Timer
     ''' <summary>
     ''' TabStop is off and the cursor is a hand, so this 200 by 17 pixel picture responds to the
     ''' mouse only.
     ''' </summary>
     Friend WithEvents PicCas As System.Windows.Forms.PictureBox
-    Friend WithEvents TBtn As System.Windows.Forms.Timer
+    Friend WithEvents FlashTimer As System.Windows.Forms.Timer
     ''' <summary>
     ''' Name and Text are set from the same decoded string, so changing that entry changes both.
     ''' </summary>
@@ -72,21 +72,21 @@ Partial Public Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.NextButton = New System.Windows.Forms.Button()
         Me.PreviousButton = New System.Windows.Forms.Button()
-        Me.AnimationTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.CountdownTimer = New System.Windows.Forms.Timer(Me._components)
         Me.MenuButton = New System.Windows.Forms.Button()
         Me.DeselectAllTopicsButton = New System.Windows.Forms.Button()
         Me.SelectAllTopicsButton = New System.Windows.Forms.Button()
         Me.TopicsList = New System.Windows.Forms.CheckedListBox()
-        Me.AboutOkButton = New System.Windows.Forms.Button()
+        Me.TopicsOkButton = New System.Windows.Forms.Button()
         Me.RestartButton = New System.Windows.Forms.Button()
         Me.OtherQuestionsButton = New System.Windows.Forms.Button()
         Me.FirstButton = New System.Windows.Forms.Button()
         Me.BtnLast = New System.Windows.Forms.Button()
         Me.BtnBadAnswer = New System.Windows.Forms.Button()
-        Me.Timer2 = New System.Windows.Forms.Timer(Me._components)
+        Me.AnimationTimer = New System.Windows.Forms.Timer(Me._components)
         Me.PScroll = New System.Windows.Forms.PictureBox()
         Me.PicCas = New System.Windows.Forms.PictureBox()
-        Me.TBtn = New System.Windows.Forms.Timer(Me._components)
+        Me.FlashTimer = New System.Windows.Forms.Timer(Me._components)
         Me.LblLink = New System.Windows.Forms.LinkLabel()
         Me.LnkUpdate = New System.Windows.Forms.LinkLabel()
         CType(Me.PScroll, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -109,7 +109,7 @@ Partial Public Class Form1
         Me.PreviousButton.TabIndex = 1
         Me.PreviousButton.Text = StringDecoder.DecodeString(-1785284240)
         Me.PreviousButton.UseVisualStyleBackColor = True
-        Me.AnimationTimer.Interval = 1000
+        Me.CountdownTimer.Interval = 1000
         Me.MenuButton.AutoSize = True
         Me.MenuButton.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.MenuButton.BackColor = System.Drawing.Color.Peru
@@ -148,14 +148,14 @@ Partial Public Class Form1
         Me.TopicsList.Name = StringDecoder.DecodeString(-1785284432)
         Me.TopicsList.Size = New System.Drawing.Size(331, 315)
         Me.TopicsList.TabIndex = 2
-        Me.AboutOkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.AboutOkButton.Font = New System.Drawing.Font(StringDecoder.DecodeString(-1785296467), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.AboutOkButton.Location = New System.Drawing.Point(968, 52)
-        Me.AboutOkButton.Name = StringDecoder.DecodeString(-1785296458)
-        Me.AboutOkButton.Size = New System.Drawing.Size(75, 21)
-        Me.AboutOkButton.TabIndex = 2
-        Me.AboutOkButton.Text = StringDecoder.DecodeString(-1785296551)
-        Me.AboutOkButton.UseVisualStyleBackColor = True
+        Me.TopicsOkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TopicsOkButton.Font = New System.Drawing.Font(StringDecoder.DecodeString(-1785296467), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.TopicsOkButton.Location = New System.Drawing.Point(968, 52)
+        Me.TopicsOkButton.Name = StringDecoder.DecodeString(-1785296458)
+        Me.TopicsOkButton.Size = New System.Drawing.Size(75, 21)
+        Me.TopicsOkButton.TabIndex = 2
+        Me.TopicsOkButton.Text = StringDecoder.DecodeString(-1785296551)
+        Me.TopicsOkButton.UseVisualStyleBackColor = True
         Me.RestartButton.AutoSize = True
         Me.RestartButton.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.RestartButton.BackColor = System.Drawing.Color.Peru
@@ -214,7 +214,7 @@ Partial Public Class Form1
         Me.BtnBadAnswer.TabIndex = 4
         Me.BtnBadAnswer.Text = StringDecoder.DecodeString(-1785283589)
         Me.BtnBadAnswer.UseVisualStyleBackColor = False
-        Me.Timer2.Interval = 500
+        Me.AnimationTimer.Interval = 500
         Me.PScroll.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PScroll.Location = New System.Drawing.Point(542, 134)
         Me.PScroll.Name = StringDecoder.DecodeString(-1785283656)
@@ -228,7 +228,7 @@ Partial Public Class Form1
         Me.PicCas.Size = New System.Drawing.Size(200, 17)
         Me.PicCas.TabIndex = 35
         Me.PicCas.TabStop = False
-        Me.TBtn.Interval = 500
+        Me.FlashTimer.Interval = 500
         Me.LblLink.AutoSize = True
         Me.LblLink.LinkColor = System.Drawing.Color.Yellow
         Me.LblLink.Location = New System.Drawing.Point(12, 40)
@@ -260,7 +260,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.FirstButton)
         Me.Controls.Add(Me.DeselectAllTopicsButton)
         Me.Controls.Add(Me.SelectAllTopicsButton)
-        Me.Controls.Add(Me.AboutOkButton)
+        Me.Controls.Add(Me.TopicsOkButton)
         Me.Controls.Add(Me.TopicsList)
         Me.Controls.Add(Me.OtherQuestionsButton)
         Me.Controls.Add(Me.RestartButton)
@@ -297,7 +297,7 @@ Partial Public Class Form1
     Private _fontChoice As Short
     Private _buttonFont As System.Drawing.FontFamily
     Private _buttonFontOffset As Short
-    Private _displayMode As Byte
+    Private _menuButtonCount As Byte
 
     'Registry
     Public reg As Microsoft.Win32.RegistryKey
@@ -390,9 +390,9 @@ Partial Public Class Form1
     'Proměnné časovače
     Public casMAX As Integer
     Public TimeRemaining As Integer
-    Private MenuOpen As Boolean
-    Private CurrentRound As Short
-    Private Session As CanvasState
+    Private IsPaused As Boolean
+    Private TimerHover As Short
+    Private TimerBar As TimerBarState
     Private _barBounds As System.Drawing.Rectangle
     Private _pieBounds As System.Drawing.Rectangle
     Private _scaledBounds As System.Drawing.RectangleF
@@ -402,7 +402,7 @@ Partial Public Class Form1
     Private _baseFontSize As Byte
     Private ScrollOffset As Short
     Private _isBusy As Boolean
-    Private _history As ArrayList
+    Private _questionTypes As ArrayList
     Private ButtonHighlighted As Boolean
     Private _questionCount As Short
     Public pocet_netazanych_autoru As Short
@@ -438,7 +438,7 @@ Partial Public Class Form1
     Public vysledky_pole_num As Short
 
     Private _results As ResultInfo
-    Private Generation As Short
+    Private TestCount As Short
     Private Drag As DragState
     Private _statusText As String
     Public _doba As denni_doba

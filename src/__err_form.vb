@@ -5,17 +5,17 @@ Public Class __err_form
 
     Private Sub err_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These texts replace the designer captions each time the form loads.
-        Me.HeaderLabel.Text = AppState.cp(1)
-        Me.ErrorLabel.Text = AppState.cp(2).Replace(StringDecoder.DecodeString(-1785296224), StringDecoder.DecodeString(-1785296197))
+        Me.HeaderLabel.Text = AppState.ErrorDialogText(1)
+        Me.ErrorLabel.Text = AppState.ErrorDialogText(2).Replace(StringDecoder.DecodeString(-1785296224), StringDecoder.DecodeString(-1785296197))
         Me.TitleLabel.Text = System.Windows.Forms.Application.ProductName & StringDecoder.DecodeString(-1785296206) & AppRegistry.ReadValue(AppRegistry.RegistryHandler.Version)
 
 
-        Me.CancelButton.Text = AppState.cp(3)
-        Me.SendButton.Text = AppState.cp(4)
-        Me.Text = AppState.cp(6)
+        Me.CancelButton.Text = AppState.ErrorDialogText(3)
+        Me.SendButton.Text = AppState.ErrorDialogText(4)
+        Me.Text = AppState.ErrorDialogText(6)
 
-        Me.EmailLabel.Text = AppState.cp(10) & StringDecoder.DecodeString(-1785296308)
-        Call AppRegistry.bl(Me.EmailTextBox, Me.EmailLabel, 0)
+        Me.EmailLabel.Text = AppState.ErrorDialogText(10) & StringDecoder.DecodeString(-1785296308)
+        Call AppRegistry.PlaceAfterLabel(Me.EmailTextBox, Me.EmailLabel, 0)
 
 
     End Sub

@@ -27,12 +27,12 @@ Public Class MenuTests
         Dim temata(,) As String = Nothing
         beh.Run(Sub(hlavni)
                     ProgramRun.MenuButton(hlavni, "Témata").PerformClick()
-                    otevreno = hlavni.TopicsList.Visible AndAlso hlavni.ClientRectangle.Contains(hlavni.AboutOkButton.Bounds) AndAlso Not ProgramRun.MenuButton(hlavni, "Konec").Enabled
+                    otevreno = hlavni.TopicsList.Visible AndAlso hlavni.ClientRectangle.Contains(hlavni.TopicsOkButton.Bounds) AndAlso Not ProgramRun.MenuButton(hlavni, "Konec").Enabled
                     ' A third topic is refused to this copy; the first one is unchecked.
                     hlavni.TopicsList.SetItemChecked(2, True)
                     zamitnuto = Not hlavni.TopicsList.GetItemChecked(2)
                     hlavni.TopicsList.SetItemChecked(0, False)
-                    hlavni.AboutOkButton.PerformClick()
+                    hlavni.TopicsOkButton.PerformClick()
                     menuPovoleno = Not hlavni.TopicsList.Visible AndAlso ProgramRun.MenuButton(hlavni, "Konec").Enabled
                     temata = hlavni.arr_temata.Clone()
                     hlavni.SET_VYSLEDKY_UKLADAT = False

@@ -99,7 +99,7 @@ Public Class TestScreenTests
                     ProgramRun.Wait(8000, Function() ProgramRun.Field(hlavni, "IsLocked"))
                     naKonci = hlavni.TimeRemaining
                     zamceno = ProgramRun.Field(hlavni, "IsLocked")
-                    bezi = hlavni.AnimationTimer.Enabled
+                    bezi = hlavni.CountdownTimer.Enabled
                 End Sub)
         Assert.Equal(3, naZacatku)
         Assert.Equal(3, poPauze)
@@ -170,7 +170,7 @@ Public Class TestScreenTests
                     hlavni.NextButton.PerformClick()
                     Dim otazky As ArrayList = ProgramRun.Field(hlavni, "ActiveItems")
                     pocet = otazky.Count : prvni = otazky(0)(1)
-                    testyPred = ProgramRun.Field(hlavni, "Generation")
+                    testyPred = ProgramRun.Field(hlavni, "TestCount")
                     hlavni.RestartButton.PerformClick()
                     otazky = ProgramRun.Field(hlavni, "ActiveItems")
                     znovu = otazky.Count : prvniZnovu = otazky(0)(1)
@@ -178,15 +178,15 @@ Public Class TestScreenTests
                     volby = Answers(hlavni).Length
                     zamceno = ProgramRun.Field(hlavni, "IsLocked")
                     casPo = hlavni.TimeRemaining
-                    bezi = hlavni.AnimationTimer.Enabled
+                    bezi = hlavni.CountdownTimer.Enabled
                     pruh = hlavni.PicCas.Visible
-                    testyPo = ProgramRun.Field(hlavni, "Generation")
+                    testyPo = ProgramRun.Field(hlavni, "TestCount")
                     ProgramRun.Wait(1500)
                     casPozdeji = hlavni.TimeRemaining
                     hlavni.BtnLast.PerformClick()
                     hlavni.NextButton.PerformClick()
                     hlavni.OtherQuestionsButton.PerformClick()
-                    novyTest = ProgramRun.Field(hlavni, "Generation")
+                    novyTest = ProgramRun.Field(hlavni, "TestCount")
                     noveOdpovedi = ProgramRun.Field(hlavni, "_labels")
                     noveZamceno = ProgramRun.Field(hlavni, "IsLocked")
                     hlavni.MenuButton.PerformClick()
