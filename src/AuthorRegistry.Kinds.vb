@@ -113,7 +113,7 @@ Partial Public NotInheritable Class AuthorRegistry
     End Enum
 
     ''' <summary>
-    ''' Where SelectTarget takes ListCount from; the builders pass Work as the number 0.
+    ''' Where SelectTarget takes TargetIndex from; the builders pass Work as the number 0.
     ''' </summary>
     Public Enum SelectionSource As Integer
         Work = 0

@@ -38,7 +38,7 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Same rules as AddCzechPlace, but the one-based index goes into Group.
+    ''' Same rules as AddCzechPlace, but the one-based index goes into PlaceIndex.
     ''' </summary>
     Public Sub AddPlace(ByVal p_Value As String, ByVal p_bool As Boolean) 'funkce přidá nové místo do arraylistu mista a vypočte jeho index
 
@@ -54,7 +54,7 @@ Partial Public NotInheritable Class AuthorRegistry
             My.Forms.Form1.mista.Add({p_Value, p_bool.ToString, Topic.ToString})
 
             'získání indexu nového místa
-            Group = CShort(My.Forms.Form1.mista.Count)
+            PlaceIndex = CShort(My.Forms.Form1.mista.Count)
 
             'zvýšení počtu netažených míst pro nastavení podmínek pro konec hry
             If p_bool = False Then My.Forms.Form1.pocet_netazanych_mist += CShort(1)
@@ -63,7 +63,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Else
 
             'získání indexu existujícího místa
-            Group = CShort(t_id + 1)
+            PlaceIndex = CShort(t_id + 1)
 
         End If
 
@@ -88,30 +88,30 @@ Partial Public NotInheritable Class AuthorRegistry
             'jméno do arraylistu hrdinů
             My.Forms.Form1.arr_hrdinove.Add(n_jmeno)
             'index hrdiny
-            HeroCount = CShort(My.Forms.Form1.hrdinove.Count - 1)
+            HeroIndex = CShort(My.Forms.Form1.hrdinove.Count - 1)
 
             'zvýšení počtu netažených hrdinů
             If Not n_stav Then My.Forms.Form1.pocet_netazanych_hrdinu += CShort(1)
 
             'pokud není hrdina zapsán u odpovídajícího autora, tak je doplněn
-            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
+            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
 
                 ' The author's hero list is split on "|", so the index is appended only when
                 ' missing, and the separator only after existing entries.
-                My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
+                My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
 
             End If
 
             'pokud není hrdina zapsán u odpovídajícího díla, tak je doplněn
-            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroCount.ToString) = -1 Then
+            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
 
-                My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroCount.ToString
+                My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
 
             End If
 
             ' The links above store the zero-based index, so this increment must come after them;
             ' callers then see the one-based value that the existing-hero branch also sets.
-            HeroCount = CShort(HeroCount + 1)
+            HeroIndex = CShort(HeroIndex + 1)
 
         Else
 
@@ -170,7 +170,7 @@ Partial Public NotInheritable Class AuthorRegistry
             End If
 
             'index hrdiny
-            HeroCount = CShort(t_index + 1)
+            HeroIndex = CShort(t_index + 1)
 
         End If
 
@@ -226,16 +226,16 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' ListCount receives the one-based index; any other source leaves it unchanged.
+    ''' TargetIndex receives the one-based index; any other source leaves it unchanged.
     ''' </summary>
     Public Sub SelectTarget(ByVal t_typo As SelectionSource)
 
         'dle zdroje se nastaví index seznamu
         Select Case t_typo
             Case SelectionSource.Author
-                ListCount = SelectedIndex
+                TargetIndex = SelectedIndex
             Case SelectionSource.Work
-                ListCount = ListIndex
+                TargetIndex = ListIndex
         End Select
 
     End Sub

@@ -38,13 +38,13 @@ Partial Public NotInheritable Class AuthorRegistry
                     If SelectedIndex - 1 <> My.Forms.Form1.dila(ListIndex - 1)(6) Then
                         My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
                     End If
-                ' Same linking as PreviousWork, but the target row comes from ListCount, which
+                ' Same linking as PreviousWork, but the target row comes from TargetIndex, which
                 ' callers set.
                 Case Alignment.ListedWork
-                    related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListCount - 1).ToString
-                    My.Forms.Form1.dila(ListCount - 1)(7) &= IIf(My.Forms.Form1.dila(ListCount - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
-                    If SelectedIndex - 1 <> My.Forms.Form1.dila(ListCount - 1)(6) Then
-                        My.Forms.Form1.autori(My.Forms.Form1.dila(ListCount - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(ListCount - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (TargetIndex - 1).ToString
+                    My.Forms.Form1.dila(TargetIndex - 1)(7) &= IIf(My.Forms.Form1.dila(TargetIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    If SelectedIndex - 1 <> My.Forms.Form1.dila(TargetIndex - 1)(6) Then
+                        My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
                     End If
                 Case Alignment.Custom
                     If references <> Nothing Then
@@ -124,7 +124,7 @@ Partial Public NotInheritable Class AuthorRegistry
                     answerIndexes = CStr(CenturyCount - 1)
                     category = StringDecoder.DecodeString(-1785297342)
                 Case ChoiceKind.Group
-                    answerIndexes = CStr(Group - 1)
+                    answerIndexes = CStr(PlaceIndex - 1)
                     category = StringDecoder.DecodeString(-1785297272)
                 Case ChoiceKind.CzechPlace
                     answerIndexes = CStr(CzechPlaceIndex - 1)
@@ -133,7 +133,7 @@ Partial Public NotInheritable Class AuthorRegistry
                     answerIndexes = (ListIndex - 1).ToString
                     category = StringDecoder.DecodeString(-1785297160)
                 Case ChoiceKind.Hero
-                    answerIndexes = CStr(HeroCount - 1)
+                    answerIndexes = CStr(HeroIndex - 1)
                     category = StringDecoder.DecodeString(-1785297192)
                 Case ChoiceKind.AuthorPlace
                     answerIndexes = CStr(SelectedIndex - 1)
@@ -207,18 +207,18 @@ Partial Public NotInheritable Class AuthorRegistry
         itemTexts = items.Split("|"c)
         allItems = New ArrayList
         correctItems = New ArrayList
-        ' Pivot is a running index into polozky_vyberu and goes up once per item appended. The
+        ' SelectionItemCount is a running index into polozky_vyberu and goes up once per item appended. The
         ' first correctCount items are marked correct; with a correctCount of 2 and items "a|b|c",
         ' the first two are correct. An empty items string still adds one empty item.
         For itemIndex = 0 To itemTexts.Length - 1
             If itemIndex < correctCount Then
-                correctItems.Add(Pivot)
+                correctItems.Add(SelectionItemCount)
             End If
-            allItems.Add(Pivot)
-            ' Items are appended and Pivot advances even when the selection name is a duplicate.
-            ' This keeps Pivot equal to each item's position in the list.
+            allItems.Add(SelectionItemCount)
+            ' Items are appended and SelectionItemCount advances even when the selection name is a duplicate.
+            ' This keeps SelectionItemCount equal to each item's position in the list.
             My.Forms.Form1.polozky_vyberu.Add(itemTexts(itemIndex))
-            Pivot += 1
+            SelectionItemCount += 1
         Next
         found = False
         For selectionIndex = 0 To My.Forms.Form1.vyber.Count - 1

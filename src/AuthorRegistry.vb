@@ -17,13 +17,13 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Topic As Short
     Public DateCount As Short = 0
     Public CenturyCount As Short = 0
-    Public Group As Short = 0
+    Public PlaceIndex As Short = 0
     Public CzechPlaceIndex As Short = 0
-    Public HeroCount As Short = 0
+    Public HeroIndex As Short = 0
     Public ArtCount As Short = 0
     Public Enabled As Boolean
-    Public Pivot As Short = 0
-    Public ListCount As Short = 0
+    Public SelectionItemCount As Short = 0
+    Public TargetIndex As Short = 0
 
     Public Entries As New System.Collections.ArrayList
     Public PendingEntries As New System.Collections.ArrayList

@@ -325,7 +325,7 @@ Partial Public Class Form1
         g = Graphics.FromImage(bmp)
 
         If SET_NA_CAS Then
-            Dim timerFont As Font = New Font(_fontFamily, 9 + _fontChoice, FontStyle.Bold)
+            Dim timerFont As Font = New Font(_fontFamily, 9 + _fontOffset, FontStyle.Bold)
 
             If Not (IsLocked) Then
                 Dim gradient As Drawing2D.LinearGradientBrush
@@ -437,7 +437,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Splits source on single spaces and lays out each word into _lines, wrapping at
-    ''' _scaledBounds.Width and centering each line. The block is then centered vertically, or
+    ''' _textBounds.Width and centering each line. The block is then centered vertically, or
     ''' scrolling is enabled when it is too tall. An empty or all-space source leaves _lines(0)
     ''' unset, so the code after the loop throws and the catch ends the layout.
     ''' </summary>
@@ -459,7 +459,7 @@ Partial Public Class Form1
 
         Try
 
-            m_font = New Font(_fontFamily, (_baseFontSize + _fontChoice), FontStyle.Bold)
+            m_font = New Font(_fontFamily, (_baseFontSize + _fontOffset), FontStyle.Bold)
 
             lineTop = 0
             lineWidth = 0
@@ -539,7 +539,7 @@ Partial Public Class Form1
 
                     If count > 0 Then
 
-                        If lineWidth + itemSize.Width < _scaledBounds.Width And forceBreak = False Then
+                        If lineWidth + itemSize.Width < _textBounds.Width And forceBreak = False Then
 
                             ' A word starts at the previous word's x plus its width minus 5, and
                             ' lineWidth keeps the same 5 px deduction; previous x 0 and width 40
@@ -556,7 +556,7 @@ Partial Public Class Form1
 
                                 ' With area width 300 and lineWidth 200, every word of the line
                                 ' shifts right by 50.
-                                offset = (_scaledBounds.Width - lineWidth) / 2
+                                offset = (_textBounds.Width - lineWidth) / 2
                                 For k = lineStart To count Step 1
                                     _lines(k)(2) = _lines(k)(2) + offset
                                 Next
@@ -580,7 +580,7 @@ Partial Public Class Form1
                                 _lines(count)(2) = 0
                                 _lines(count)(3) = lineTop
                             End If
-                            offset = (_scaledBounds.Width - lineWidth) / 2
+                            offset = (_textBounds.Width - lineWidth) / 2
                             ' Centers the finished line, words lineStart to count - 1, before
                             ' lineStart moves on.
                             For k = lineStart To count - 1 Step 1
@@ -612,7 +612,7 @@ Partial Public Class Form1
 
                 If lastLineStart = count - 1 Then
 
-                    offset = (_scaledBounds.Width / 2) - (_lines(lastLineStart)(4) / 2)
+                    offset = (_textBounds.Width / 2) - (_lines(lastLineStart)(4) / 2)
                     _lines(lastLineStart)(2) = _lines(lastLineStart)(2) + offset
 
 
@@ -625,8 +625,8 @@ Partial Public Class Form1
             textHeight = CSng(_lines(count - 1)(3)) + CSng(_lines(count - 1)(5) - CSng(_lines(0)(3)))
 
 
-            If textHeight > _scaledBounds.Height Then
-                Drag.MaxScroll = CShort(textHeight - _scaledBounds.Height + CSng(_lines(count - 1)(5)))
+            If textHeight > _textBounds.Height Then
+                Drag.MaxScroll = CShort(textHeight - _textBounds.Height + CSng(_lines(count - 1)(5)))
 
                 DrawBackdrop(True, False)
                 PScroll.Visible = True
@@ -641,7 +641,7 @@ Partial Public Class Form1
 
                 Dim centerOffset As Single
                 ' With area height 200 and textHeight 80, every word shifts down by 60.
-                centerOffset = (_scaledBounds.Height / 2) - (textHeight / 2)
+                centerOffset = (_textBounds.Height / 2) - (textHeight / 2)
 
                 For n = 0 To _lines.GetUpperBound(0)
                     _lines(n)(3) = _lines(n)(3) + centerOffset
@@ -672,7 +672,7 @@ Partial Public Class Form1
 
             startY = 0
             startX = 0
-            canvas = New Bitmap(CInt(_scaledBounds.Width) + 20, CInt(_scaledBounds.Height))
+            canvas = New Bitmap(CInt(_textBounds.Width) + 20, CInt(_textBounds.Height))
             canvasGraphics = Graphics.FromImage(canvas)
 
             For i = 0 To _lines.GetUpperBound(0)
@@ -710,7 +710,7 @@ Partial Public Class Form1
                     Case StringDecoder.DecodeString(-1785296979)
                         style = style Or FontStyle.Underline
                 End Select
-                Dim wordFont As New Font(_fontFamily, (_baseFontSize + _fontChoice), style)
+                Dim wordFont As New Font(_fontFamily, (_baseFontSize + _fontOffset), style)
                 canvasGraphics.DrawString(_lines(i)(0), wordFont, Brushes.Black, CSng(_lines(i)(2) - 1), CSng(_lines(i)(3) + ScrollOffset - 1))
                 canvasGraphics.DrawString(_lines(i)(0), wordFont, Brushes.Black, CSng(_lines(i)(2) + 1), CSng(_lines(i)(3) + ScrollOffset + 1))
                 canvasGraphics.DrawString(_lines(i)(0), wordFont, brush, _lines(i)(2), CSng(_lines(i)(3) + ScrollOffset))
@@ -719,7 +719,7 @@ Partial Public Class Form1
             Next
 
 
-            g.DrawImage(canvas, _scaledBounds)
+            g.DrawImage(canvas, _textBounds)
 
             canvasGraphics.Dispose()
             canvas.Dispose()

@@ -60,8 +60,8 @@ Partial Public Class Form1
 
         ' The question text sits left of PScroll (542, 134), the answers in the dark panel below the
         ' navigation row (y 316), the progress pie to the right; the timer bar is full.
-        _scaledBounds = New RectangleF(25, 134, 510, 150)
-        _fourthBounds = New Rectangle(25, 350, 530, 185)
+        _textBounds = New RectangleF(25, 134, 510, 150)
+        _answersBounds = New Rectangle(25, 350, 530, 185)
         _pieBounds = New Rectangle(620, 140, 120, 120)
         _barBounds = New Rectangle(0, 0, 200, 18)
         _menuBounds = Rectangle.Empty

@@ -9,11 +9,11 @@ Partial Public Class Form1
                 With Registry
                     .SelectedIndex = 0
                     .ListIndex = 0
-                    .HeroCount = 0
-                    .Group = 0
+                    .HeroIndex = 0
+                    .PlaceIndex = 0
                     .CzechPlaceIndex = 0
                     .ArtCount = 0
-                    .Pivot = 0
+                    .SelectionItemCount = 0
                     .CenturyCount = 0
                 End With
 

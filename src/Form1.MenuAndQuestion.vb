@@ -100,7 +100,7 @@ Partial Public Class Form1
             ovladac.Text = TruncateText(OptionText(radek(0), CInt(moznosti(i))))
             ovladac.ForeColor = Color.WhiteSmoke
             ovladac.BackColor = IIf(zvoleno, Color.Blue, Color.FromArgb(50, 50, 50))
-            ovladac.SetBounds(_fourthBounds.Left + 10, _fourthBounds.Top + 8 + poradi * 25, _fourthBounds.Width - 20, 22)
+            ovladac.SetBounds(_answersBounds.Left + 10, _answersBounds.Top + 8 + poradi * 25, _answersBounds.Width - 20, 22)
             If IsLocked Then
                 Dim spravna As Boolean = inArray(moznosti(i), spravne)
                 If zvoleno And spravna Then

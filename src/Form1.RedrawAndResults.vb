@@ -48,7 +48,7 @@ Partial Public Class Form1
                    Me.ClientSize.Width / 2 - psize.Width / 2, 100)
             End If
 
-            popfnt = New Font(_fontFamily, 12 + _fontChoice, FontStyle.Regular)
+            popfnt = New Font(_fontFamily, 12 + _fontOffset, FontStyle.Regular)
 
             If PRACUJE_SE Then
                 g.DrawString(StringDecoder.DecodeString(-1785279616), popfnt, Brushes.White, 300, Me.ClientSize.Height - 50)
@@ -132,12 +132,12 @@ Partial Public Class Form1
             End If
 
             If CurrentScreen = obrazovky.testy And ActiveItems.Count > 0 Then
-                popfnt = New Font(_fontFamily, 8 + _fontChoice, FontStyle.Bold)
+                popfnt = New Font(_fontFamily, 8 + _fontOffset, FontStyle.Bold)
                 psize = g.MeasureString(TestCount & StringDecoder.DecodeString(-1785279761), popfnt)
                 g.DrawString(TestCount & StringDecoder.DecodeString(-1785279761), popfnt, Brushes.Gray, _
                     CType((TimerBar.BoundsLeft + TimerBar.BoundsWidth / 2 - psize.Width / 2), Single), _
                     CType(TimerBar.BoundsTop + TimerBar.BoundsHeight + 8, Single))
-                g.FillRectangle(New SolidBrush(Color.FromArgb(200, Color.Black)), Me._fourthBounds)
+                g.FillRectangle(New SolidBrush(Color.FromArgb(200, Color.Black)), Me._answersBounds)
 
                 If IsPaused = False Then
                     If RoundIndex = 0 Then
@@ -168,26 +168,26 @@ Partial Public Class Form1
                 ' 15 px after it, and the next swatch starts 20 px after the measured text. The
                 ' third label is not measured because nothing follows it.
                 If IsLocked Then
-                    popfnt = New Font(_fontFamily, 10 + _fontChoice, FontStyle.Bold)
+                    popfnt = New Font(_fontFamily, 10 + _fontOffset, FontStyle.Bold)
                     Dim p1 As New SolidBrush(Color.FromArgb(200, Color.PaleGreen))
-                    Dim iLeft As Short = CType(Me._fourthBounds.Left + 10, Short)
-                    g.FillRectangle(p1, iLeft, Me._fourthBounds.Top + Me._fourthBounds.Height + 10, 10, 10)
+                    Dim iLeft As Short = CType(Me._answersBounds.Left + 10, Short)
+                    g.FillRectangle(p1, iLeft, Me._answersBounds.Top + Me._answersBounds.Height + 10, 10, 10)
                     iLeft = CType(iLeft + 15, Short)
-                    g.DrawString(StringDecoder.DecodeString(-1785279750), popfnt, p1, CType(iLeft, Single), CType(Me._fourthBounds.Top + Me._fourthBounds.Height + 8, Single))
+                    g.DrawString(StringDecoder.DecodeString(-1785279750), popfnt, p1, CType(iLeft, Single), CType(Me._answersBounds.Top + Me._answersBounds.Height + 8, Single))
                     psize = g.MeasureString(StringDecoder.DecodeString(-1785279750), popfnt)
                     iLeft = CType(iLeft + (psize.Width + 20), Short)
 
                     p1 = New SolidBrush(Color.FromArgb(200, Color.Crimson))
-                    g.FillRectangle(p1, iLeft, Me._fourthBounds.Top + Me._fourthBounds.Height + 10, 10, 10)
+                    g.FillRectangle(p1, iLeft, Me._answersBounds.Top + Me._answersBounds.Height + 10, 10, 10)
                     iLeft = CType(iLeft + 15, Short)
-                    g.DrawString(StringDecoder.DecodeString(-1785279871), popfnt, p1, CType(iLeft, Single), CType(Me._fourthBounds.Top + Me._fourthBounds.Height + 8, Single))
+                    g.DrawString(StringDecoder.DecodeString(-1785279871), popfnt, p1, CType(iLeft, Single), CType(Me._answersBounds.Top + Me._answersBounds.Height + 8, Single))
                     psize = g.MeasureString(StringDecoder.DecodeString(-1785279871), popfnt)
                     iLeft = CType(iLeft + (psize.Width + 20), Short)
 
                     p1 = New SolidBrush(Color.FromArgb(200, Color.Orange))
-                    g.FillRectangle(p1, iLeft, Me._fourthBounds.Top + Me._fourthBounds.Height + 10, 10, 10)
+                    g.FillRectangle(p1, iLeft, Me._answersBounds.Top + Me._answersBounds.Height + 10, 10, 10)
                     iLeft = CType(iLeft + 15, Short)
-                    g.DrawString(StringDecoder.DecodeString(-1785279926), popfnt, p1, CType(iLeft, Single), CType(Me._fourthBounds.Top + Me._fourthBounds.Height + 8, Single))
+                    g.DrawString(StringDecoder.DecodeString(-1785279926), popfnt, p1, CType(iLeft, Single), CType(Me._answersBounds.Top + Me._answersBounds.Height + 8, Single))
 
                     'Napsat procenta
                     popfnt = New Font(_buttonFont, 22 + _buttonFontOffset, FontStyle.Bold Or FontStyle.Italic)
@@ -256,7 +256,7 @@ Partial Public Class Form1
                 Dim poct As Single = 100 * (RoundIndex + 1) / Me._questionCount * 3.6
                 brush_writnig2 = New Drawing2D.LinearGradientBrush(_pieBounds, Color.FromArgb(fromAlpha, Color.MidnightBlue), Color.FromArgb(fromAlpha, Color.DeepSkyBlue), Drawing2D.LinearGradientMode.BackwardDiagonal)
 
-                fnt1 = New Font(_fontFamily, 12 + _fontChoice, FontStyle.Bold)
+                fnt1 = New Font(_fontFamily, 12 + _fontOffset, FontStyle.Bold)
 
                 wholetextsize = g.MeasureString(CType(RoundIndex + 1, Short) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1)
 

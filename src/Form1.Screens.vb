@@ -372,7 +372,7 @@ Partial Public Class Form1
             SetClientSizeCore(800, 600)
             Me.CenterToScreen()
 
-            nacteni_nastaveni_fontu(_fontFamily, _fontChoice, "Print Outlined", FontSlot.Primary, 0)
+            nacteni_nastaveni_fontu(_fontFamily, _fontOffset, "Print Outlined", FontSlot.Primary, 0)
             nacteni_nastaveni_fontu(_buttonFont, _buttonFontOffset, "Times New Roman", FontSlot.Secondary, 0)
 
             If DebugFlags.IsRegistered = False Then _menuButtonCount = 7

@@ -294,7 +294,7 @@ Partial Public Class Form1
     'Proměnné pro Fonty
     Private _lastPoint As System.Drawing.Point
     Private _fontFamily As System.Drawing.FontFamily
-    Private _fontChoice As Short
+    Private _fontOffset As Short
     Private _buttonFont As System.Drawing.FontFamily
     Private _buttonFontOffset As Short
     Private _menuButtonCount As Byte
@@ -395,9 +395,9 @@ Partial Public Class Form1
     Private TimerBar As TimerBarState
     Private _barBounds As System.Drawing.Rectangle
     Private _pieBounds As System.Drawing.Rectangle
-    Private _scaledBounds As System.Drawing.RectangleF
+    Private _textBounds As System.Drawing.RectangleF
     Private _thirdBounds As System.Drawing.Rectangle
-    Private _fourthBounds As System.Drawing.Rectangle
+    Private _answersBounds As System.Drawing.Rectangle
     Private ToggledControlNames As ArrayList
     Private _baseFontSize As Byte
     Private ScrollOffset As Short
