@@ -103,7 +103,7 @@ Public Module AppRegistry
     Public Sub Execute(ByVal klic As ConfigKey, Optional ByVal argument As String = "")
         Select Case klic
             Case ConfigKey.About
-                Dim okno As New __about
+                Dim okno As New AboutForm
                 okno.ShowDialog()
             Case ConfigKey.web, ConfigKey.Settings
                 OtevritAdresu(CStr(hodnota_nastaveni(ConfigKey.web_adresa)))
@@ -148,7 +148,7 @@ Public Module AppRegistry
     ''' the error-report address; Cancel sends nothing.
     ''' </summary>
     Public Sub ReportError(ByVal text As String)
-        Dim okno As New __err_form
+        Dim okno As New ErrorForm
         okno.msg = text
         If okno.ShowDialog() <> DialogResult.Yes Then Exit Sub
         Try

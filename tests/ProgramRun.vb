@@ -75,8 +75,8 @@ Friend Class ProgramRun
                 Dialogs.Add("box: " & CType(okno, MessageDialog).PromptLabel.Text)
             ElseIf TypeOf okno Is InputDialog Then
                 Dialogs.Add("input: " & CType(okno, InputDialog).PromptLabel.Text)
-            ElseIf TypeOf okno Is __err_form Then
-                Dialogs.Add("error: " & CType(okno, __err_form).msg)
+            ElseIf TypeOf okno Is ErrorForm Then
+                Dialogs.Add("error: " & CType(okno, ErrorForm).msg)
             Else
                 Dialogs.Add("form: " & okno.GetType().Name)
             End If
@@ -87,8 +87,8 @@ Friend Class ProgramRun
             ElseIf TypeOf okno Is InputDialog Then
                 CType(okno, InputDialog).InputBox.Text = InputText
                 CType(okno, InputDialog).OkButton.PerformClick()
-            ElseIf TypeOf okno Is __err_form Then
-                CType(okno, __err_form).CancelButton.PerformClick()
+            ElseIf TypeOf okno Is ErrorForm Then
+                CType(okno, ErrorForm).CancelButton.PerformClick()
             Else
                 okno.Close()
             End If

@@ -6,13 +6,13 @@ Public Class ServicesTests
         Dim beh As New ProgramRun
         Dim zavreno As DialogResult
         beh.Answer = Function(okno)
-                         If Not TypeOf okno Is __about Then Return False
-                         CType(okno, __about).OkButton.PerformClick()
+                         If Not TypeOf okno Is AboutForm Then Return False
+                         CType(okno, AboutForm).OkButton.PerformClick()
                          zavreno = okno.DialogResult
                          Return True
                      End Function
         beh.Run(Sub(hlavni) ProgramRun.MenuButton(hlavni, "O programu").PerformClick())
-        Assert.Equal(1, beh.Shown("form: __about"))
+        Assert.Equal(1, beh.Shown("form: AboutForm"))
         Assert.Equal(DialogResult.OK, zavreno)
     End Sub
 
@@ -42,9 +42,9 @@ Public Class ServicesTests
         Dim odeslat As Boolean = False
         Dim beh As New ProgramRun
         beh.Answer = Function(okno)
-                         If Not (TypeOf okno Is __err_form AndAlso odeslat) Then Return False
-                         CType(okno, __err_form).EmailTextBox.Text = "tester@example.cz"
-                         CType(okno, __err_form).SendButton.PerformClick()
+                         If Not (TypeOf okno Is ErrorForm AndAlso odeslat) Then Return False
+                         CType(okno, ErrorForm).EmailTextBox.Text = "tester@example.cz"
+                         CType(okno, ErrorForm).SendButton.PerformClick()
                          Return True
                      End Function
         Try

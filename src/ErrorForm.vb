@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-Public Class __err_form
+Public Class ErrorForm
     Public msg As String
 
     Private Sub err_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -5,20 +5,20 @@ Imports System.Windows.Forms
 Imports System
 
 
-Public Class __about
+Public Class AboutForm
     Private Sub about_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = System.Windows.Forms.Application.ProductName
 
-        ' Take the icon from rp so both windows show the same one.
-        Me.Icon = CType(My.Forms.Form1.Icon, System.Drawing.Icon)
+        ' Take the icon from Form1 so both windows show the same one.
+        Me.Icon = My.Forms.Form1.Icon
 
         Dim imgmask As New System.Drawing.Bitmap(My.Forms.Form1.BackgroundImage)
 
         Dim img As New System.Drawing.Bitmap(Me.Width, Me.Height)
-        Dim gr As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CType(img, System.Drawing.Image))
+        Dim gr As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(img)
         gr.SmoothingMode = SmoothingMode.AntiAlias
-        ' Copy the middle of rp's background, sized to this client area, so the box shows what
-        ' lies under it. With rp's client at 800x600 and this one at 433x264, the source corner is
+        ' Copy the middle of Form1's background, sized to this client area, so the box shows what
+        ' lies under it. With Form1's client at 800x600 and this one at 433x264, the source corner is
         ' (184, 168).
         gr.DrawImage(imgmask, New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height), CInt(My.Forms.Form1.ClientSize.Width / 2 - Me.ClientSize.Width / 2), CInt(My.Forms.Form1.ClientSize.Height / 2 - Me.ClientSize.Height / 2), Me.ClientSize.Width, Me.ClientSize.Height, GraphicsUnit.Pixel)
 
@@ -43,11 +43,11 @@ Public Class __about
         gr.DrawString(aboutText, f, Brushes.WhiteSmoke, rec)
         gr.Dispose()
 
-        ' Centre the box over rp, then move it 13 pixels lower.
+        ' Centre the box over Form1, then move it 13 pixels lower.
         Me.Top = CInt(My.Forms.Form1.Top + My.Forms.Form1.Height / 2 - Me.Height / 2 + 13)
         Me.Left = CInt(My.Forms.Form1.Left + My.Forms.Form1.Width / 2 - Me.Width / 2)
 
-        Me.BackgroundImage = CType(img, System.Drawing.Image)
+        Me.BackgroundImage = img
         ' With the activation link hidden, the two remaining links sit 80 pixels from opposite
         ' edges.
         If DebugFlags.IsRegistered Then
