@@ -70,7 +70,7 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' SelectedIndex and ListIndex are one-based, and any value below 1 means no author or no work
+    ''' AuthorIndex and WorkIndex are one-based, and any value below 1 means no author or no work
     ''' is given. Author and work links hold zero-based hero indices.
     ''' </summary>
     Public Sub AddHero(ByVal n_jmeno As String, ByVal n_autor1 As String, ByVal n_stav As Boolean, ByVal n_postava As Boolean)
@@ -82,9 +82,9 @@ Partial Public NotInheritable Class AuthorRegistry
         If t_index = -1 Then
 
             'parametry hrdiny se doplní do arraylistu hrdinů
-            My.Forms.Form1.hrdinove.Add({n_jmeno, n_autor1, (SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString, _
-                                  n_stav.ToString, Topic.ToString, CStr(IIf(SelectedIndex - 1 > -1, (SelectedIndex - 1).ToString, String.Empty)), _
-                                  CStr(IIf(ListIndex - 1 > -1, (ListIndex - 1).ToString, String.Empty)), n_postava.ToString})
+            My.Forms.Form1.hrdinove.Add({n_jmeno, n_autor1, (AuthorIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & (WorkIndex - 1).ToString, _
+                                  n_stav.ToString, Topic.ToString, CStr(IIf(AuthorIndex - 1 > -1, (AuthorIndex - 1).ToString, String.Empty)), _
+                                  CStr(IIf(WorkIndex - 1 > -1, (WorkIndex - 1).ToString, String.Empty)), n_postava.ToString})
             'jméno do arraylistu hrdinů
             My.Forms.Form1.arr_hrdinove.Add(n_jmeno)
             'index hrdiny
@@ -94,18 +94,18 @@ Partial Public NotInheritable Class AuthorRegistry
             If Not n_stav Then My.Forms.Form1.pocet_netazanych_hrdinu += CShort(1)
 
             'pokud není hrdina zapsán u odpovídajícího autora, tak je doplněn
-            If SelectedIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
+            If AuthorIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(AuthorIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
 
                 ' The author's hero list is split on "|", so the index is appended only when
                 ' missing, and the separator only after existing entries.
-                My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
+                My.Forms.Form1.autori(AuthorIndex - 1)(11) = My.Forms.Form1.autori(AuthorIndex - 1)(11) & IIf(My.Forms.Form1.autori(AuthorIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
 
             End If
 
             'pokud není hrdina zapsán u odpovídajícího díla, tak je doplněn
-            If ListIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
+            If WorkIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(WorkIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
 
-                My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
+                My.Forms.Form1.dila(WorkIndex - 1)(8) = My.Forms.Form1.dila(WorkIndex - 1)(8) & IIf(My.Forms.Form1.dila(WorkIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & HeroIndex.ToString
 
             End If
 
@@ -119,7 +119,7 @@ Partial Public NotInheritable Class AuthorRegistry
             Dim vkladane() As String = Split(My.Forms.Form1.hrdinove(t_index)(2).ToString, StringDecoder.DecodeString(-1785283527))
 
             'string pro vyhledání obou pozic
-            Dim T_search As String = CStr(SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & (ListIndex - 1).ToString
+            Dim T_search As String = CStr(AuthorIndex - 1) & StringDecoder.DecodeString(-1785297612) & (WorkIndex - 1).ToString
 
             'pokud hrdina není přiřazen do daných pozic, tak je přiřazen
             If Array.IndexOf(Of String)(vkladane, T_search) = -1 Then
@@ -130,38 +130,38 @@ Partial Public NotInheritable Class AuthorRegistry
                 My.Forms.Form1.hrdinove(t_index)(2) = My.Forms.Form1.hrdinove(t_index)(2) & StringDecoder.DecodeString(-1785283527) & T_search
 
                 'pokud je zadán autor, tak se hrdina přiřadí k autorovi
-                If SelectedIndex - 1 > -1 Then
+                If AuthorIndex - 1 > -1 Then
 
                     'autor se doplní do seznamu autorů hrdiny
-                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(5).ToString, StringDecoder.DecodeString(-1785283527)), (SelectedIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(5).ToString, StringDecoder.DecodeString(-1785283527)), (AuthorIndex - 1).ToString) = -1 Then
 
-                        My.Forms.Form1.hrdinove(t_index)(5) = My.Forms.Form1.hrdinove(t_index)(5) & IIf(My.Forms.Form1.hrdinove(t_index)(5) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (SelectedIndex - 1).ToString
+                        My.Forms.Form1.hrdinove(t_index)(5) = My.Forms.Form1.hrdinove(t_index)(5) & IIf(My.Forms.Form1.hrdinove(t_index)(5) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (AuthorIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k autorovi
-                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(SelectedIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(AuthorIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
-                        My.Forms.Form1.autori(SelectedIndex - 1)(11) = My.Forms.Form1.autori(SelectedIndex - 1)(11) & IIf(My.Forms.Form1.autori(SelectedIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
+                        My.Forms.Form1.autori(AuthorIndex - 1)(11) = My.Forms.Form1.autori(AuthorIndex - 1)(11) & IIf(My.Forms.Form1.autori(AuthorIndex - 1)(11) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 
                     End If
 
                 End If
 
                 'pokud je zadáno dílo, tak se hrdina přiřadí k dílu
-                If ListIndex - 1 > -1 Then
+                If WorkIndex - 1 > -1 Then
 
                     'dílo se doplní do seznamu děl hrdiny
-                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(6).ToString, StringDecoder.DecodeString(-1785283527)), (ListIndex - 1).ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.hrdinove(t_index)(6).ToString, StringDecoder.DecodeString(-1785283527)), (WorkIndex - 1).ToString) = -1 Then
 
-                        My.Forms.Form1.hrdinove(t_index)(6) = My.Forms.Form1.hrdinove(t_index)(6) & IIf(My.Forms.Form1.hrdinove(t_index)(6) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
+                        My.Forms.Form1.hrdinove(t_index)(6) = My.Forms.Form1.hrdinove(t_index)(6) & IIf(My.Forms.Form1.hrdinove(t_index)(6) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (WorkIndex - 1).ToString
 
                     End If
 
                     'hrdina se doplní k dílu
-                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(ListIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
+                    If Array.IndexOf(Of String)(Split(My.Forms.Form1.dila(WorkIndex - 1)(8).ToString, StringDecoder.DecodeString(-1785283527)), t_index.ToString) = -1 Then
 
-                        My.Forms.Form1.dila(ListIndex - 1)(8) = My.Forms.Form1.dila(ListIndex - 1)(8) & IIf(My.Forms.Form1.dila(ListIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
+                        My.Forms.Form1.dila(WorkIndex - 1)(8) = My.Forms.Form1.dila(WorkIndex - 1)(8) & IIf(My.Forms.Form1.dila(WorkIndex - 1)(8) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & t_index.ToString
 
                     End If
 
@@ -211,17 +211,17 @@ Partial Public NotInheritable Class AuthorRegistry
         'výchozí hodnoty proměnných
         CurrentLabel = String.Empty
         ' Minus one is below 1, so later calls treat it as no author selected.
-        SelectedIndex = -1
+        AuthorIndex = -1
 
     End Sub
 
     ''' <summary>
-    ''' The author column holds SelectedIndex - 1, so "-1" means no author; after Reset it is "-2".
+    ''' The author column holds AuthorIndex - 1, so "-1" means no author; after Reset it is "-2".
     ''' </summary>
     Public Sub AddRiddle(ByVal p_hadanka As String)
 
         'hádanky se zapisují do samostatného arraylistu
-        My.Forms.Form1.hadanky.Add({p_hadanka, CStr(SelectedIndex - 1), Topic.ToString})
+        My.Forms.Form1.hadanky.Add({p_hadanka, CStr(AuthorIndex - 1), Topic.ToString})
 
     End Sub
 
@@ -233,9 +233,9 @@ Partial Public NotInheritable Class AuthorRegistry
         'dle zdroje se nastaví index seznamu
         Select Case t_typo
             Case SelectionSource.Author
-                TargetIndex = SelectedIndex
+                TargetIndex = AuthorIndex
             Case SelectionSource.Work
-                TargetIndex = ListIndex
+                TargetIndex = WorkIndex
         End Select
 
     End Sub

@@ -2,7 +2,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
     ''' Registers the whole author list for one topic. Order matters: each RegisterAuthor sets
-    ''' CurrentLabel and SelectedIndex, and every call after it runs with that author current until
+    ''' CurrentLabel and AuthorIndex, and every call after it runs with that author current until
     ''' the next RegisterAuthor. Moving a line across a RegisterAuthor changes which author is
     ''' current when it runs.
     ''' </summary>
@@ -12,7 +12,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Resetting the current author keeps the previous build's author from leaking into calls
         ' made before the first RegisterAuthor.
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785206447), StringDecoder.DecodeString(-1785206410), FieldKind.muz, Gender.Male, String.Empty, True)
         AddWork(StringDecoder.DecodeString(-1785204750), ControlKind.druha, True, True, Alignment.Left, Nothing, String.Empty)
         AddWork(StringDecoder.DecodeString(-1785204827), ControlKind.druha, True, True, Alignment.Left, Nothing, String.Empty)
@@ -233,12 +233,12 @@ Partial Public NotInheritable Class AuthorRegistry
 
     ''' <summary>
     ''' This builds the short list: it calls no RegisterAuthor, so every AddArt and the closing
-    ''' question run with CurrentLabel empty and SelectedIndex -1.
+    ''' question run with CurrentLabel empty and AuthorIndex -1.
     ''' </summary>
     Public Sub LoadTopic26Short(ByVal topicIndex As Integer)
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         AddArt(StringDecoder.DecodeString(-1785207204))
         AddArt(StringDecoder.DecodeString(-1785207199))
         AddArt(StringDecoder.DecodeString(-1785207183))
@@ -266,7 +266,7 @@ Partial Public NotInheritable Class AuthorRegistry
         PendingEntries.Clear()
         ' arr_autori and autori must stay parallel: the name at position i in arr_autori belongs
         ' to the row at position i in autori. That makes existingIndex + 1 equal the Count read
-        ' right after that row was added. For example, the third new author gets SelectedIndex 3,
+        ' right after that row was added. For example, the third new author gets AuthorIndex 3,
         ' and re-registering that name later finds index 2 and also yields 3.
         Dim existingIndex As Short = CShort(FindIndex(name, My.Forms.Form1.arr_autori _
                                                 .ToArray))
@@ -282,7 +282,7 @@ Partial Public NotInheritable Class AuthorRegistry
                 My.Forms.Form1.pocet_netazanych_autoru += 1
             CurrentLabel = ControlHelper.MakeLabel(name)
             ' CShort throws OverflowException once autori holds more than 32767 rows.
-            SelectedIndex = CShort(My.Forms.Form1.autori.Count)
+            AuthorIndex = CShort(My.Forms.Form1.autori.Count)
             My.Forms.Form1.arr_autori.Add(name)
             ' The per-topic author total is indexed by Topic, so pocet_vseho_dobe must have an
             ' entry for each topic passed to the builders. Authors registered only at pokrocila
@@ -291,7 +291,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Else
             CurrentLabel = ControlHelper.MakeLabel(name)
             ' This is the 1-based position, matching the value set for a newly added author.
-            SelectedIndex = CShort((existingIndex + 1))
+            AuthorIndex = CShort((existingIndex + 1))
         End If
     End Sub
 

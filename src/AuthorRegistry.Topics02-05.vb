@@ -7,7 +7,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Cleared before any content is added, so no label from the previously loaded topic
         ' carries into this one.
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         '                                           SCENA 1'
         AddWork(StringDecoder.DecodeString(-1785315975), ControlKind.Plain, True, False, Alignment.Left, Nothing, String.Empty)
         ' The six AddCzechPlace entries sit between this Multiple question and the Final one.
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' OverflowException here, before any content is added.
         Topic = topicIndex
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         RegisterAuthor(StringDecoder.DecodeString(-1785313205), StringDecoder.DecodeString(-1785313199), FieldKind.Standard, Gender.Male, String.Empty, True)
 
@@ -213,7 +213,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic4(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         '////////////////////////////////////LOOOOOOOOOOOOOODKA OBLAST
         '---MOSTDOWN
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then RegisterAuthor(StringDecoder.DecodeString(-1785311396), StringDecoder.DecodeString(-1785311396), FieldKind.Standard, Gender.Female, String.Empty, False)
@@ -317,7 +317,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic5(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         RegisterAuthor(StringDecoder.DecodeString(-1785323744), StringDecoder.DecodeString(-1785323831), FieldKind.Ancient, Gender.Male, StringDecoder.DecodeString(-1785323810), True)
         AddWork(StringDecoder.DecodeString(-1785270974), ControlKind.Plain, True, True, Alignment.Left, Nothing, String.Empty)

@@ -14,7 +14,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' The value -1 is set before the first entry is added, so a selection from an earlier
         ' build never carries over into this one. Topic and CurrentLabel are also reset first, so
         ' every call below sees the new values.
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' Some authors get a decoded string as the fifth argument and others get String.Empty.
         ' Keep whichever form an entry already uses when editing it.
@@ -309,7 +309,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Sub LoadTopic6(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' This author is registered with False as the last argument and has only a question.
         RegisterAuthor(StringDecoder.DecodeString(-1785322619), StringDecoder.DecodeString(-1785322581), FieldKind.neurcity, Gender.Male, String.Empty, False)

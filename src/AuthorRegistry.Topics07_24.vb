@@ -12,7 +12,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' Topic is a Short while topicIndex is an Integer, so values outside -32768 to 32767 throw an
         ' OverflowException here. The label and index are reset before any entry is added, so
         ' nothing left from an earlier call carries over.
-        Topic = topicIndex : CurrentLabel = String.Empty : SelectedIndex = -1
+        Topic = topicIndex : CurrentLabel = String.Empty : AuthorIndex = -1
 
         Me.RegisterAuthor(StringDecoder.DecodeString(-1785268893), StringDecoder.DecodeString(-1785268875), 5, Gender.Male, String.Empty, True) : Me.AddWork(StringDecoder.DecodeString(-1785268986), 0, True, True, 0, Nothing, String.Empty) : Me.AddHero(StringDecoder.DecodeString(-1785269055), StringDecoder.DecodeString(-1785269039), True, True) : Me.AddHero(StringDecoder.DecodeString(-1785269023), StringDecoder.DecodeString(-1785268996), True, True)
         ' In a single-line If, every statement after Then on the same line depends on the
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class AuthorRegistry
     End Sub
 
     ''' <summary>
-    ''' Unlike LoadTopic7, this does not reset Topic, CurrentLabel or SelectedIndex. Those
+    ''' Unlike LoadTopic7, this does not reset Topic, CurrentLabel or AuthorIndex. Those
     ''' keep whatever values they had before the call.
     ''' </summary>
     Public Sub LoadTopic24(ByVal topicIndex As Integer)

@@ -14,7 +14,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' never carries over the label or index left by the previous build, whatever order they
         ' run in.
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         ' This first author gets a question and no works. Apart from one author in
         ' LoadTopic10, it is the only one with an empty fifth argument and False as the
         ' last argument.
@@ -140,7 +140,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic10(ByVal topicIndex As Integer)
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         ' This author has the largest set in this section: 9 works at every level and 7 more at
         ' the advanced level, mixing TextBox and CheckBox.
         RegisterAuthor(StringDecoder.DecodeString(-1785323068), StringDecoder.DecodeString(-1785323032), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785323009), True)
@@ -301,7 +301,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic8(ByVal topicIndex As Integer)
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         ' In this section questions follow the first author's works rather than coming straight
         ' after the author. The option list below depends on the three works added here at every
         ' level.

@@ -9,9 +9,9 @@ Partial Public NotInheritable Class AuthorRegistry
         ' 32767 throws OverflowException before any entry is added.
         Topic = topicIndex
         ' Every page build starts from the same state that ResetState leaves: an empty label and
-        ' SelectedIndex of -1.
+        ' AuthorIndex of -1.
         CurrentLabel = ""
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' Every work on this page uses ControlKind.Emphasized and passes True for both flags.
         RegisterAuthor(StringDecoder.DecodeString(-1785310776), StringDecoder.DecodeString(-1785310761), FieldKind.Standard, Gender.Male, "", True)
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Sub LoadTopic11(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = ""
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' These works and their questions come before any RegisterAuthor call in this method. They
         ' also pass False as the fourth AddWork argument, where every other work in the file
@@ -247,7 +247,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Sub ResetState(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = ""
-        SelectedIndex = -1
+        AuthorIndex = -1
     End Sub
 
     ''' <summary>
@@ -257,7 +257,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Sub LoadTopic22(ByVal topicIndex As Integer)
         Topic = topicIndex
         CurrentLabel = ""
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         RegisterAuthor(StringDecoder.DecodeString(-1785305171), StringDecoder.DecodeString(-1785305162), FieldKind.Standard, Gender.Male, "", True)
         AddWork(StringDecoder.DecodeString(-1785305239), ControlKind.Emphasized, True, True, Alignment.Normal, Nothing, "")

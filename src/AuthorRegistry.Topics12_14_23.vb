@@ -8,10 +8,10 @@ Partial Public NotInheritable Class AuthorRegistry
 	Public Sub LoadTopic12(ByVal topicIndex As Integer)
 		' Under default overflow checking, CShort throws OverflowException for a topicIndex
 		' outside the Short range, e.g. 40000. It throws before Topic, CurrentLabel or
-		' SelectedIndex change, so a failed call leaves all three as they were.
+		' AuthorIndex change, so a failed call leaves all three as they were.
 		Topic = CShort(topicIndex)
 		CurrentLabel = ""
-		SelectedIndex = -1
+		AuthorIndex = -1
 		' The question further down offers this speaker's first id as a choice, so change both
 		' together.
 		RegisterAuthor(StringDecoder.DecodeString(-1785215035), StringDecoder.DecodeString(-1785214996), CType(5, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785214986), True)
@@ -117,7 +117,7 @@ Partial Public NotInheritable Class AuthorRegistry
 	Public Sub LoadTopic14(ByVal topicIndex As Integer)
 		Topic = CShort(topicIndex)
 		CurrentLabel = ""
-		SelectedIndex = -1
+		AuthorIndex = -1
 		' Its first id is also the first choice of the question further down.
 		RegisterAuthor(StringDecoder.DecodeString(-1785209487), StringDecoder.DecodeString(-1785209570), CType(3, FieldKind), Gender.Male, "", True)
 		AddWork(StringDecoder.DecodeString(-1785209552), CType(0, ControlKind), True, True, CType(0, Alignment), Nothing, "")
@@ -244,7 +244,7 @@ Partial Public NotInheritable Class AuthorRegistry
 	Public Sub LoadTopic23(ByVal topicIndex As Integer)
 		Topic = CShort(topicIndex)
 		CurrentLabel = ""
-		SelectedIndex = -1
+		AuthorIndex = -1
 		' This speaker's works, apart from the first, supply the choices of the question that
 		' follows them.
 		RegisterAuthor(StringDecoder.DecodeString(-1785330292), StringDecoder.DecodeString(-1785330276), CType(0, FieldKind), Gender.Male, StringDecoder.DecodeString(-1785330257), True)

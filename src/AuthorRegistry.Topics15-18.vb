@@ -10,12 +10,12 @@ Partial Public NotInheritable Class AuthorRegistry
 
         ' CShort throws OverflowException for any topicIndex outside -32768..32767, for example 40000. The
         ' throw comes before any field is assigned, so a failed call leaves Topic, CurrentLabel
-        ' and SelectedIndex as the previous build set them. For topicIndex = 3, Topic becomes 3.
+        ' and AuthorIndex as the previous build set them. For topicIndex = 3, Topic becomes 3.
         Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
         ' Reset on every build so an index from a previous build is not carried into this one.
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' AddWork takes no author argument, so the author a work belongs to can only come from
         ' state left by an earlier call. Each AddWork must stay below its RegisterAuthor and above
@@ -137,7 +137,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' Unlike most authors in the other methods, this one passes a non-empty fifth argument.
         RegisterAuthor(StringDecoder.DecodeString(-1785320480), StringDecoder.DecodeString(-1785320569), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785320516), True)
@@ -270,7 +270,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785303931), StringDecoder.DecodeString(-1785303898), FieldKind.hrdina, Gender.Male, String.Empty, True)
 
         AddWork(StringDecoder.DecodeString(-1785303971), ControlKind.v_pohladitit, True, True, Alignment.Left, Nothing, String.Empty)
@@ -435,7 +435,7 @@ Partial Public NotInheritable Class AuthorRegistry
         Topic = CShort(topicIndex)
 
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' This author and the next one pass the same fifth argument.
         RegisterAuthor(StringDecoder.DecodeString(-1785224445), StringDecoder.DecodeString(-1785224402), FieldKind.hrdina, Gender.Male, StringDecoder.DecodeString(-1785224509), True)

@@ -9,12 +9,12 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic21(ByVal topicIndex As Integer)
         ' CShort narrows the level before anything else is reset. With the default integer checks,
         ' a value outside the Short range, such as 40000, raises OverflowException. In that case
-        ' Topic, CurrentLabel and SelectedIndex all keep their earlier values.
+        ' Topic, CurrentLabel and AuthorIndex all keep their earlier values.
         Topic = CShort(topicIndex)
         ' Both fields are cleared on every build, so a label or selection left over from a
         ' previous level does not remain.
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         ' This first registration and the question after it are added on every difficulty.
         RegisterAuthor(StringDecoder.DecodeString(-1785300244), StringDecoder.DecodeString(-1785300228), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785300340), True)
         ' No answer list is passed. Every AddQuestion here that passes Nothing for the answers
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic20(ByVal topicIndex As Integer)
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785230278), StringDecoder.DecodeString(-1785229349), FieldKind.Literature, Gender.Male, StringDecoder.DecodeString(-1785229320), True)
         AddWork(StringDecoder.DecodeString(-1785229432), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         If My.Forms.Form1.SET_OBTIZNOST = Gilgameš.Form1.Difficulty.pokrocila Then
@@ -321,7 +321,7 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub LoadTopic19(ByVal topicIndex As Integer)
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
         RegisterAuthor(StringDecoder.DecodeString(-1785227049), StringDecoder.DecodeString(-1785227014), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785227133), True)
         AddWork(StringDecoder.DecodeString(-1785227117), ControlKind.CheckBox, True, True, Alignment.Left, Nothing, String.Empty)
         RegisterAuthor(StringDecoder.DecodeString(-1785227098), StringDecoder.DecodeString(-1785227190), FieldKind.Philosophy, Gender.Male, StringDecoder.DecodeString(-1785227184), True)

@@ -3,19 +3,19 @@ Partial Public NotInheritable Class AuthorRegistry
     Public Sub AddWork(ByVal name As String, ByVal kind As ControlKind, ByVal flag As Boolean, ByVal drawn As Boolean, ByVal align As Alignment, ByVal references As String, ByVal note As String)
         Dim existing As Short = -1
         Dim related As String = String.Empty
-        ' SelectedIndex is one-based, so the author row is SelectedIndex - 1. A work is keyed by
+        ' AuthorIndex is one-based, so the author row is AuthorIndex - 1. A work is keyed by
         ' that row, the separator and its name, so one title can exist once per author.
-        existing = CShort(Array.IndexOf(My.Forms.Form1.arr_aut_dila.ToArray(), (SelectedIndex - 1) & StringDecoder.DecodeString(-1785297612) & name))
+        existing = CShort(Array.IndexOf(My.Forms.Form1.arr_aut_dila.ToArray(), (AuthorIndex - 1) & StringDecoder.DecodeString(-1785297612) & name))
         If existing = -1 Then
             ' Before the add, dila.Count is the index the new row will get, so other rows can
             ' already store it as a link.
-            ListIndex = CShort(My.Forms.Form1.dila.Count)
+            WorkIndex = CShort(My.Forms.Form1.dila.Count)
             ' Works with the same title, by any author, are linked both ways: each old row's
             ' column 7 gets the new index, and the new row's related list gets each old index.
             If Array.IndexOf(My.Forms.Form1.arr_dila.ToArray(), name) > -1 Then
                 For index As Short = 0 To My.Forms.Form1.arr_dila.Count - 1
                     If My.Forms.Form1.arr_dila(index) = name Then
-                        My.Forms.Form1.dila(index)(7) &= IIf(My.Forms.Form1.dila(index)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                        My.Forms.Form1.dila(index)(7) &= IIf(My.Forms.Form1.dila(index)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & WorkIndex.ToString
                         related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & index
                     End If
                 Next
@@ -25,26 +25,26 @@ Partial Public NotInheritable Class AuthorRegistry
             If Not drawn Then
                 My.Forms.Form1.pocet_netazanych_del += 1
             End If
-            My.Forms.Form1.arr_aut_dila.Add((SelectedIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & name.ToString)
+            My.Forms.Form1.arr_aut_dila.Add((AuthorIndex - 1).ToString & StringDecoder.DecodeString(-1785297612) & name.ToString)
             My.Forms.Form1.arr_dila.Add(name)
             Select Case align
                 Case Alignment.None
-                ' Links to the last row added, whose index is ListIndex - 1 here because ListIndex
+                ' Links to the last row added, whose index is WorkIndex - 1 here because WorkIndex
                 ' still equals dila.Count. If that work belongs to another author, that author's
                 ' column 10 also gets the new index.
                 Case Alignment.PreviousWork
-                    related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
-                    My.Forms.Form1.dila(ListIndex - 1)(7) &= IIf(My.Forms.Form1.dila(ListIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
-                    If SelectedIndex - 1 <> My.Forms.Form1.dila(ListIndex - 1)(6) Then
-                        My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(ListIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (WorkIndex - 1).ToString
+                    My.Forms.Form1.dila(WorkIndex - 1)(7) &= IIf(My.Forms.Form1.dila(WorkIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & WorkIndex.ToString
+                    If AuthorIndex - 1 <> My.Forms.Form1.dila(WorkIndex - 1)(6) Then
+                        My.Forms.Form1.autori(My.Forms.Form1.dila(WorkIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(WorkIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & WorkIndex.ToString
                     End If
                 ' Same linking as PreviousWork, but the target row comes from TargetIndex, which
                 ' callers set.
                 Case Alignment.ListedWork
                     related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (TargetIndex - 1).ToString
-                    My.Forms.Form1.dila(TargetIndex - 1)(7) &= IIf(My.Forms.Form1.dila(TargetIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
-                    If SelectedIndex - 1 <> My.Forms.Form1.dila(TargetIndex - 1)(6) Then
-                        My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & ListIndex.ToString
+                    My.Forms.Form1.dila(TargetIndex - 1)(7) &= IIf(My.Forms.Form1.dila(TargetIndex - 1)(7) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & WorkIndex.ToString
+                    If AuthorIndex - 1 <> My.Forms.Form1.dila(TargetIndex - 1)(6) Then
+                        My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) &= IIf(My.Forms.Form1.autori(My.Forms.Form1.dila(TargetIndex - 1)(6))(10) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & WorkIndex.ToString
                     End If
                 Case Alignment.Custom
                     If references <> Nothing Then
@@ -84,22 +84,22 @@ Partial Public NotInheritable Class AuthorRegistry
             End Select
             ' Row layout: 0 label, 1 name, 2 kind, 3 flag, 4 drawn, 5 level, 6 author row, 7
             ' related indices, 8 empty, 9 note.
-            My.Forms.Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Topic), CStr(SelectedIndex - 1), related, String.Empty, note})
-            ' After the add, ListIndex = dila.Count, so ListIndex - 1 is the new row. AddQuestion
+            My.Forms.Form1.dila.Add(New String() {CurrentLabel, name, CStr(kind), CStr(flag), CStr(drawn), CStr(Topic), CStr(AuthorIndex - 1), related, String.Empty, note})
+            ' After the add, WorkIndex = dila.Count, so WorkIndex - 1 is the new row. AddQuestion
             ' and AddText rely on this.
-            ListIndex = CShort(My.Forms.Form1.dila.Count)
+            WorkIndex = CShort(My.Forms.Form1.dila.Count)
             My.Forms.Form1.pocet_vseho_dobe(Topic)(1) = CInt(My.Forms.Form1.pocet_vseho_dobe(Topic)(1)) + 1
-            If SelectedIndex > 0 Then
+            If AuthorIndex > 0 Then
                 ' Column 8 is the author's work count and column 9 lists their work indices.
-                My.Forms.Form1.autori(SelectedIndex - 1)(8) = CStr(CInt(My.Forms.Form1.autori(SelectedIndex - 1)(8)) + 1)
-                My.Forms.Form1.autori(SelectedIndex - 1)(9) &= IIf(My.Forms.Form1.autori(SelectedIndex - 1)(9) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (ListIndex - 1).ToString
-                My.Forms.Form1.autori(SelectedIndex - 1)(10) &= IIf(My.Forms.Form1.autori(SelectedIndex - 1)(10) <> String.Empty And related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & related
+                My.Forms.Form1.autori(AuthorIndex - 1)(8) = CStr(CInt(My.Forms.Form1.autori(AuthorIndex - 1)(8)) + 1)
+                My.Forms.Form1.autori(AuthorIndex - 1)(9) &= IIf(My.Forms.Form1.autori(AuthorIndex - 1)(9) <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & (WorkIndex - 1).ToString
+                My.Forms.Form1.autori(AuthorIndex - 1)(10) &= IIf(My.Forms.Form1.autori(AuthorIndex - 1)(10) <> String.Empty And related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & related
             End If
         Else
-            ' The work is already stored for this author, so no row is added. ListIndex is set one
-            ' past its row, which keeps ListIndex - 1 pointing at the current work, as after a
+            ' The work is already stored for this author, so no row is added. WorkIndex is set one
+            ' past its row, which keeps WorkIndex - 1 pointing at the current work, as after a
             ' fresh add.
-            ListIndex = CShort(existing + 1)
+            WorkIndex = CShort(existing + 1)
         End If
     End Sub
 
@@ -112,10 +112,10 @@ Partial Public NotInheritable Class AuthorRegistry
         If fromCurrent Then
             Select Case kind
                 Case ChoiceKind.Author
-                    answerIndexes = (SelectedIndex - 1).ToString
+                    answerIndexes = (AuthorIndex - 1).ToString
                     category = StringDecoder.DecodeString(-1785297025)
                 Case ChoiceKind.Work
-                    answerIndexes = (ListIndex - 1).ToString
+                    answerIndexes = (WorkIndex - 1).ToString
                     category = StringDecoder.DecodeString(-1785297130)
                 Case ChoiceKind.Dating
                     answerIndexes = CStr(DateCount - 1)
@@ -130,16 +130,16 @@ Partial Public NotInheritable Class AuthorRegistry
                     answerIndexes = CStr(CzechPlaceIndex - 1)
                     category = StringDecoder.DecodeString(-1785297145)
                 Case ChoiceKind.WorkTitle
-                    answerIndexes = (ListIndex - 1).ToString
+                    answerIndexes = (WorkIndex - 1).ToString
                     category = StringDecoder.DecodeString(-1785297160)
                 Case ChoiceKind.Hero
                     answerIndexes = CStr(HeroIndex - 1)
                     category = StringDecoder.DecodeString(-1785297192)
                 Case ChoiceKind.AuthorPlace
-                    answerIndexes = CStr(SelectedIndex - 1)
+                    answerIndexes = CStr(AuthorIndex - 1)
                     category = StringDecoder.DecodeString(-1785297245)
                 Case ChoiceKind.AuthorPeriod
-                    answerIndexes = CStr(SelectedIndex - 1)
+                    answerIndexes = CStr(AuthorIndex - 1)
                     category = StringDecoder.DecodeString(-1785297369)
                 Case ChoiceKind.Art
                     answerIndexes = CStr(ArtCount - 1)
@@ -234,7 +234,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
     Public Sub AddText(ByVal title As String, ByVal content As String)
         ' A text is tied to the current author row and the current work row.
-        My.Forms.Form1.texty.Add(New String() {CStr(SelectedIndex - 1), CStr(ListIndex - 1), title, CStr(Topic), content})
+        My.Forms.Form1.texty.Add(New String() {CStr(AuthorIndex - 1), CStr(WorkIndex - 1), title, CStr(Topic), content})
     End Sub
 
     Public Sub AddCentury(ByVal century As String, ByVal assigned As Boolean)

@@ -9,8 +9,8 @@ Partial Public NotInheritable Class AuthorRegistry
     ''' Starts at 0, but both populate methods set it to -1 before adding anything. Code that reads
     ''' it before either call sees 0, not -1.
     ''' </summary>
-    Public SelectedIndex As Short = 0
-    Public ListIndex As Short = 0
+    Public AuthorIndex As Short = 0
+    Public WorkIndex As Short = 0
     ''' <summary>
     ''' Assigned only through CShort in the populate methods, so it always holds a Short value.
     ''' </summary>
@@ -42,7 +42,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' These three fields are the only ones this method resets. It does not clear Entries or
         ' PendingEntries itself.
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' Works added before the first RegisterAuthor call in this method pass False as the fourth
         ' argument.
@@ -222,7 +222,7 @@ Partial Public NotInheritable Class AuthorRegistry
         ' anything is added.
         Topic = CShort(topicIndex)
         CurrentLabel = String.Empty
-        SelectedIndex = -1
+        AuthorIndex = -1
 
         ' In advanced mode this RadioButton work comes first. In basic mode the set starts with
         ' the unguarded RadioButton work below.

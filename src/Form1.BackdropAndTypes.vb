@@ -37,8 +37,8 @@ Partial Public Class Form1
             _labels(c) = String.Empty
             AnswerCounters(c) = CShort(0)
         Next
-        Registry.SelectedIndex = 0
-        Registry.ListIndex = 0
+        Registry.AuthorIndex = 0
+        Registry.WorkIndex = 0
         BtnBadAnswer.Visible = False
         IsPaused = False
         TimerHover = 0

@@ -7,8 +7,8 @@ Partial Public Class Form1
 
             If _isLoaded Then
                 With Registry
-                    .SelectedIndex = 0
-                    .ListIndex = 0
+                    .AuthorIndex = 0
+                    .WorkIndex = 0
                     .HeroIndex = 0
                     .PlaceIndex = 0
                     .CzechPlaceIndex = 0

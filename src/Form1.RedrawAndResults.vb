@@ -420,8 +420,8 @@ Partial Public Class Form1
             Me.AnswerCounters(i) = 0
         Next
 
-        Me.Registry.SelectedIndex = 0
-        Me.Registry.ListIndex = 0
+        Me.Registry.AuthorIndex = 0
+        Me.Registry.WorkIndex = 0
         Me.BtnBadAnswer.Visible = False
         Me.CountdownTimer.Interval = 1000
         Me.IsPaused = False
