@@ -44,7 +44,7 @@ Partial Public Class Form1
         TimerHover = 0
         TimerBar.Caption = CStr(FormatTime(0, False))
         RoundIndex = 0
-        OnFinishClick()
+        StoreAnswerAndStopFlash()
         ShowQuestion()
         Redraw()
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class Form1
                     Me.Controls(ToggledControlNames(x)).Enabled = True
                 Next
             End If
-            RefreshMenu()
+            RedrawTimerAndForm()
         End If
 
     End Sub

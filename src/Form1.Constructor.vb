@@ -75,8 +75,8 @@ Partial Public Class Form1
         AddHandler BtnLast.Click, AddressOf OnLastClick
         AddHandler FirstButton.Click, AddressOf OnFirstClick
         AddHandler MenuButton.Click, AddressOf OnMenuClick
-        AddHandler RestartButton.Click, AddressOf OnStartClick
-        AddHandler OtherQuestionsButton.Click, AddressOf OnResetClick
+        AddHandler RestartButton.Click, AddressOf OnRestartClick
+        AddHandler OtherQuestionsButton.Click, AddressOf OnOtherQuestionsClick
         AddHandler BtnBadAnswer.Click, AddressOf ResetRound
         AddHandler TopicsOkButton.Click, AddressOf OnTopicsConfirmed
         AddHandler SelectAllTopicsButton.Click, AddressOf OnSelectAllClick

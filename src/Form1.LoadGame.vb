@@ -41,7 +41,7 @@ Partial Public Class Form1
                     MenuButton.Visible = True
                     RestartButton.Visible = True
                     OtherQuestionsButton.Visible = True
-                    OnFinishClick()
+                    StoreAnswerAndStopFlash()
                     Redraw()
                     PreviousButton.Enabled = True
                     NextButton.Enabled = True

@@ -176,7 +176,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Redraws the timer bar and the form after the test was paused or resumed.
     ''' </summary>
-    Private Sub RefreshMenu()
+    Private Sub RedrawTimerAndForm()
         DrawTimerBar()
         Redraw()
     End Sub

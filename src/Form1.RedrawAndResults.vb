@@ -405,7 +405,7 @@ Partial Public Class Form1
     ''' The answer arrays must be sized to _questionCount before ShowQuestion and Redraw, because
     ''' Redraw indexes AnswerCounters by slice.
     ''' </summary>
-    Private Sub OnStartClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRestartClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.IsLocked = False
         Me.UpdateTotals()
         If SET_NA_CAS Then PicCas.Visible = True
@@ -430,7 +430,7 @@ Partial Public Class Form1
         ' Counts tests started. It is drawn in the TestCount label under the session area.
         Me.TestCount = CType(TestCount + 1, Short)
         Me.RoundIndex = 0
-        Me.OnFinishClick()
+        Me.StoreAnswerAndStopFlash()
         Me.ShowQuestion()
         Me.Redraw()
     End Sub
@@ -438,7 +438,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' _isLoaded is False only during the steps above and is True again before LoadGame runs.
     ''' </summary>
-    Private Sub OnResetClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnOtherQuestionsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         mazani_policek(False)
         Me.IsLocked = False
         Me._isLoaded = False
@@ -642,7 +642,7 @@ Partial Public Class Form1
         dalsi_otazka(True)
     End Sub
 
-    Private Sub OnFinishClick()
+    Private Sub StoreAnswerAndStopFlash()
 
 
         Me.FlashTimer.Enabled = False

@@ -303,7 +303,7 @@ Partial Public Class Form1
         TimerHover = 0
 
         DrawBackdrop(False, False)
-        OnFinishClick()
+        StoreAnswerAndStopFlash()
 
         OpenScreen(obrazovky.hlavni_menu)
 

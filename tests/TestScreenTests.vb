@@ -231,7 +231,7 @@ Public Class TestScreenTests
                     hlavni.SET_POCET_OTAZEK = hlavni.MAX_POCET_OTAZEK
                     ProgramRun.MenuButton(hlavni, "Spustit test").PerformClick()
                     For pokus As Integer = 1 To 20
-                        If pokus > 1 Then ProgramRun.Invoke(hlavni, "OnResetClick", Nothing, EventArgs.Empty)
+                        If pokus > 1 Then ProgramRun.Invoke(hlavni, "OnOtherQuestionsClick", Nothing, EventArgs.Empty)
                         Dim otazky As ArrayList = ProgramRun.Field(hlavni, "ActiveItems")
                         otazek += otazky.Count
                         For Each radek As String() In otazky
