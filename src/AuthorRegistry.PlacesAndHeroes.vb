@@ -25,7 +25,7 @@ Partial Public NotInheritable Class AuthorRegistry
             CzechPlaceIndex = CShort(My.Forms.Form1.mistaCZ.Count)
 
             'zvýšení počtu netažených míst pro nastavení podmínek pro konec hry
-            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mistcz += CShort(1)
+            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mistcz += 1
 
             'pokud místo už existuje, tak:
         Else
@@ -57,7 +57,7 @@ Partial Public NotInheritable Class AuthorRegistry
             PlaceIndex = CShort(My.Forms.Form1.mista.Count)
 
             'zvýšení počtu netažených míst pro nastavení podmínek pro konec hry
-            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mist += CShort(1)
+            If p_bool = False Then My.Forms.Form1.pocet_netazanych_mist += 1
 
             'pokud místo už existuje, tak:
         Else
@@ -91,7 +91,7 @@ Partial Public NotInheritable Class AuthorRegistry
             HeroIndex = CShort(My.Forms.Form1.hrdinove.Count - 1)
 
             'zvýšení počtu netažených hrdinů
-            If Not n_stav Then My.Forms.Form1.pocet_netazanych_hrdinu += CShort(1)
+            If Not n_stav Then My.Forms.Form1.pocet_netazanych_hrdinu += 1
 
             'pokud není hrdina zapsán u odpovídajícího autora, tak je doplněn
             If AuthorIndex - 1 > -1 AndAlso Array.IndexOf(Of String)(Split(My.Forms.Form1.autori(AuthorIndex - 1)(11).ToString, StringDecoder.DecodeString(-1785283527)), HeroIndex.ToString) = -1 Then
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class AuthorRegistry
 
             ' The links above store the zero-based index, so this increment must come after them;
             ' callers then see the one-based value that the existing-hero branch also sets.
-            HeroIndex = CShort(HeroIndex + 1)
+            HeroIndex += 1
 
         Else
 

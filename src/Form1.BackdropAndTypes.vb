@@ -27,13 +27,13 @@ Partial Public Class Form1
         _questionCount = ActiveItems.Count
         IsLocked = False
         ClearAnswers()
-        TestCount += CShort(1)
+        TestCount += 1
         ' With no items kept, _questionCount is 0, so ReDim (-1) gives empty arrays and the loop
         ' below does not run.
         ReDim _labels(_questionCount - 1)
         ReDim AnswerCounters(_questionCount - 1)
         Dim c As Short
-        For c = 0 To _labels.Length - CShort(1)
+        For c = 0 To _labels.Length - 1
             _labels(c) = String.Empty
             AnswerCounters(c) = CShort(0)
         Next
@@ -439,19 +439,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToggleButtonColor(ByVal sender As Object, ByVal e As EventArgs)
-        Dim sg As Button = NextButton
-
         ' Each call flips NextButton between SandyBrown and SlateGray.
         If Not ButtonHighlighted Then
-            sg.BackColor = Color.SandyBrown
-            sg.FlatStyle = FlatStyle.Flat
+            NextButton.BackColor = Color.SandyBrown
+            NextButton.FlatStyle = FlatStyle.Flat
         Else
-            sg.BackColor = Color.SlateGray
-            sg.FlatStyle = FlatStyle.Flat
+            NextButton.BackColor = Color.SlateGray
+            NextButton.FlatStyle = FlatStyle.Flat
         End If
 
         ButtonHighlighted = Not ButtonHighlighted
-        sg = Nothing
     End Sub
 
     Private Sub OpenAboutScreen(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)

@@ -258,7 +258,7 @@ Partial Public Class Form1
 
                 fnt1 = New Font(_fontFamily, 12 + _fontOffset, FontStyle.Bold)
 
-                wholetextsize = g.MeasureString(CType(RoundIndex + 1, Short) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1)
+                wholetextsize = g.MeasureString((RoundIndex + 1) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1)
 
                 ' Resets the alpha so the result slices stay nearly opaque even at night. The
                 ' night value of 70 only reaches the progress brush created above.
@@ -275,7 +275,7 @@ Partial Public Class Form1
                         g.DrawPie(Pens.RoyalBlue, Me._pieBounds, -90, poct)
                     End If
 
-                    g.DrawString(CType(RoundIndex + 1, Short) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1, Brushes.WhiteSmoke, _
+                    g.DrawString((RoundIndex + 1) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1, Brushes.WhiteSmoke, _
                        CType(Me._pieBounds.Left() + Me._pieBounds.Width / 2 - wholetextsize.Width / 2, Single), _
                        CType(Me._pieBounds.Top() + Me._pieBounds.Height / 2 - wholetextsize.Height / 2, Single))
                 Else
@@ -342,7 +342,7 @@ Partial Public Class Form1
                     Next
                     brush_writnig3.Dispose()
                     brush_writnig4.Dispose()
-                    g.DrawString(CType(RoundIndex + 1, Short) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1, Brushes.WhiteSmoke, _
+                    g.DrawString((RoundIndex + 1) & StringDecoder.DecodeString(-1785298626) & Me._questionCount, fnt1, Brushes.WhiteSmoke, _
                        CType(Me._pieBounds.Left() + Me._pieBounds.Width / 2 - wholetextsize.Width / 2, Single), _
                        CType(Me._pieBounds.Top() + Me._pieBounds.Height / 2 - wholetextsize.Height / 2, Single))
                 End If
@@ -428,7 +428,7 @@ Partial Public Class Form1
         Me.TimerHover = 0
         Me.TimerBar.Caption = FormatTime(0, False)
         ' Counts tests started. It is drawn in the TestCount label under the session area.
-        Me.TestCount = CType(TestCount + 1, Short)
+        Me.TestCount += 1
         Me.RoundIndex = 0
         Me.StoreAnswerAndStopFlash()
         Me.ShowQuestion()
