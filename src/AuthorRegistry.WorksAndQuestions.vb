@@ -57,18 +57,18 @@ Partial Public NotInheritable Class AuthorRegistry
                             If parts(partIndex) <> String.Empty Then
                                 Dim pair() As String = parts(partIndex).ToString.Split("_"c)
                                 If pair(0) = String.Empty Then
-                                    For workIndex As Short = 0 To My.Forms.Form1.arr_dila.Count - 1
-                                        If My.Forms.Form1.arr_dila(workIndex) = pair(1) Then
-                                            related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & workIndex.ToString
+                                    For workRow As Short = 0 To My.Forms.Form1.arr_dila.Count - 1
+                                        If My.Forms.Form1.arr_dila(workRow) = pair(1) Then
+                                            related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & workRow.ToString
                                         End If
                                     Next
                                 ElseIf pair(1) = String.Empty Then
-                                    Dim authorIndex As Short = CShort(Array.IndexOf(My.Forms.Form1.arr_autori.ToArray(), pair(0)))
-                                    If authorIndex > -1 Then
-                                        Dim works() As String = Split(My.Forms.Form1.autori(authorIndex)(9).ToString, StringDecoder.DecodeString(-1785283527))
-                                        For workIndex As Short = 0 To works.Length - 1
-                                            If works(workIndex) <> String.Empty Then
-                                                related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workIndex)
+                                    Dim authorRow As Short = CShort(Array.IndexOf(My.Forms.Form1.arr_autori.ToArray(), pair(0)))
+                                    If authorRow > -1 Then
+                                        Dim works() As String = Split(My.Forms.Form1.autori(authorRow)(9).ToString, StringDecoder.DecodeString(-1785283527))
+                                        For workRow As Short = 0 To works.Length - 1
+                                            If works(workRow) <> String.Empty Then
+                                                related &= IIf(related <> String.Empty, StringDecoder.DecodeString(-1785283527), String.Empty) & works(workRow)
                                             End If
                                         Next
                                     End If
